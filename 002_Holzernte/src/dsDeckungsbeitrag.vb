@@ -1,0 +1,3 @@
+Partial Class dsDeckungsbeitrag
+
+End Class

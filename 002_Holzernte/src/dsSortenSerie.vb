@@ -1,0 +1,6 @@
+Partial Class dsSortenSerie
+    Partial Class tblSortenSerieDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class formadmin
+    Inherits System.Windows.Forms.Form
+End Class

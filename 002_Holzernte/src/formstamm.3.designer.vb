@@ -1,0 +1,4 @@
+Partial Class formstamm
+    Inherits System.Windows.Forms.Form
+
+End Class
