@@ -333,7 +333,7 @@ Public Class clsGlobal
     Public Const INTERFACERINDE As String = "libHESchaft.IfvaRinde"
     Public Const INTERFACEBHDVERTEIL As String = "libHEVerteilBHD.IfvaBHDVerteilung"
     Public Const INTERFACEHOEHENKURVEN As String = "libHEHoehen.IfvaHoehenkurven"
-    Public Const INTERFACEENERGIEHOLZ As String = "libHEEnergieholz.IfvaEnergieholz"
+    Public Const INTERFACEENERGIEHOLZ As String = "libEnergieHolz.IfvaEnergieholz"
     Public Const INTERFACEENBIOMASSE As String = "libHEBiomasse.IfvaBiomasse"
     Public Const INTERFACEFormQ03 As String = "libHESchaft.IfvaFormQ03"
     Public Const INTERFACEEST As String = "libEST.IfvaEST"
