@@ -764,6 +764,7 @@ Public Class clsGlobal
     '****************************************************************************************
     Public Shared Function CheckKomponentenOK() As Boolean
         Dim objInstance1 As Object = Holzernte.clsGlobal.GetHoehenkurvenKomponente()
+        Return objInstance1 IsNot Nothing
         '--------------------------------------------------------------
     End Function
     '****************************************************************************************
