@@ -4,8 +4,8 @@
 ''' and compartment.
 ''' </summary>
 Public Class clsBiomasseKompartiment
-    Private tblBA As DataTable 'kann evt. später durch Stammdaten-Table ersetzt werden
-    Private tblCoef As DataTable 'kann evt. später durch Stammdaten-Table ersetzt werden
+    Friend tblBA As DataTable 'kann evt. später durch Stammdaten-Table ersetzt werden
+    Friend tblCoef As DataTable 'kann evt. später durch Stammdaten-Table ersetzt werden
     Private sngBiomasseStock As Single
     Private sngBiomasseStockrinde As Single
     Private sngBiomasseStockMitRinde As Single

@@ -59,12 +59,12 @@ Public Class clsStoffgehalt
     ''' Maps IDBAHolzernte to the IDBaumart used in the content table. It is assigned only in the
     ''' constructors.
     ''' </summary>
-    Dim tblBA As DataTable
+    Friend tblBA As DataTable
     ''' <summary>
     ''' Content per element, species, compartment and soil class. Only the four ID columns and
     ''' Stoffgehalt_gProKg are read by the lookups here.
     ''' </summary>
-    Dim tblStoffGehalt As DataTable
+    Friend tblStoffGehalt As DataTable
 
 
     ''' <summary>
