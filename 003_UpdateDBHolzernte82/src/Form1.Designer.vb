@@ -120,7 +120,7 @@ Partial Class Form1
         Me.tbStandardpfad.Name = "tbStandardpfad"
         Me.tbStandardpfad.Size = New System.Drawing.Size(252, 20)
         Me.tbStandardpfad.TabIndex = 10
-        Me.tbStandardpfad.Text = "c:\Holzernte"
+        Me.tbStandardpfad.Text = "C:\Holzernte82"
         '
         'butStandardPfad
         '

@@ -25,7 +25,7 @@ Public Class Form1
     Public vErstVersion As Version = New Version("8.0.0.0")
 
     'Pfad und Dateiname Holzernte Access Datenbank (befüllt beim LOAD des Formulars)
-    Private Const constStandardpfad As String = "c:\Holzernte"
+    Private Const constStandardpfad As String = "C:\Holzernte82"
     Private strHolzernteStandardPfad As String
 
     Property HolzernteStandardPfad As String
@@ -57,10 +57,10 @@ Public Class Form1
         End If
 
         'Datenbanksicherung erstellen
-        SicherungDatenbank()
+        If Not SicherungDatenbank() Then Exit Sub
 
         'Programm-Exe-Sicherung erstellen
-        SicherungProgramm()
+        If Not SicherungProgramm() Then Exit Sub
 
         ' Built but not opened here; GetDBVersion opens it.
         connHieb = GetConnectionOleDb(strFullPfadDBSource)
@@ -321,7 +321,7 @@ Public Class Form1
 
     End Function
 
-    Private Sub SicherungDatenbank()
+    Private Function SicherungDatenbank() As Boolean
 
         'Datenbank-Dateisicherung erstellen
         Dim strFullPfadDBSource As String
@@ -329,7 +329,7 @@ Public Class Form1
 
         If strFullPfadDBSource.Trim = String.Empty Then
             MsgBox("Abbruch: Keine Datenbank im Textfeld angegeben !")
-            Exit Sub
+            Exit Function
         End If
 
         'Datei sichern wenn cbxUmfangDB und cbxBackupDB angeklickt
@@ -338,7 +338,7 @@ Public Class Form1
                 If Not SicherungErstellenDB(strFullPfadDBSource) Then
                     tbStatus.Text &= "Update abgebrochen - Datenbanksicherung gescheitert !"
                     MsgBox("Hinweis zur Selbsthilfe: " & "Erstellen Sie eine Sicherung der Datenbank netHieb.accdb von Hand " & "und deaktivieren Sie danach die Sicherungsoption bevor Sie das Update erneut starten.")
-                    Exit Sub
+                    Exit Function
                 Else
                     tbStatus.Text = "Sicherung Datenbank erfolgreich." & vbCrLf
 
@@ -348,10 +348,10 @@ Public Class Form1
             End If
         End If
 
+        Return True
+    End Function
 
-    End Sub
-
-    Private Sub SicherungProgramm()
+    Private Function SicherungProgramm() As Boolean
 
         'Programm-Dateisicherung erstellen
         Dim strFullPfadEXE As String
@@ -363,7 +363,7 @@ Public Class Form1
                 If Not SicherungErstellenEXE(strFullPfadEXE) Then
                     tbStatus.Text &= "Update abgebrochen - Sicherung bestehendes Programm gescheitert !"
                     MsgBox("Hinweis zur Selbsthilfe: " & "Erstellen Sie eine Sicherung der Holzernte Programmdatei Holzernte.exe von Hand " & "und deaktivieren Sie danach die Sicherungsoption bevor Sie das Update erneut starten.")
-                    Exit Sub
+                    Exit Function
 
                 Else
                     tbStatus.Text = "Sicherung Holzernte-Programm erfolgreich" & vbCrLf
@@ -374,7 +374,8 @@ Public Class Form1
 
         End If
 
-    End Sub
+        Return True
+    End Function
 
     Public Function GetDBVersion(oleDBConnection As OleDbConnection) As Version
 
@@ -677,9 +678,9 @@ Public Class Form1
 
 
         Try
-            ' Overwrite is False, so if a file of that name already exists in the App folder, the
-            ' copy fails and is reported, and the existing file stays.
-            System.IO.File.Copy(strExePfadSource, tbStandardpfad.Text & "\App\" & strExeNameNeu, False)
+            ' Overwrite is True, so a file of that name in the App folder is replaced; the backup
+            ' step saved the old program before.
+            System.IO.File.Copy(strExePfadSource, tbStandardpfad.Text & "\App\" & strExeNameNeu, True)
             ret = True
             tbStatus.Text &= "Neue Programmdatei nach " & tbStandardpfad.Text & "\App\ erfolgreich kopiert" & vbCrLf
 
