@@ -1,0 +1,33 @@
+''' <summary>
+''' The main window: an MDI container whose menu opens the program's forms. An item stays
+''' disabled while its form is open.
+''' </summary>
+Public Class form1HE
+
+    Private Sub form1HE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        clsDB.Programmstart()
+    End Sub
+
+    ''' <summary>
+    ''' Opens frm as a child of this window and disables its menu item until it closes.
+    ''' </summary>
+    Private Sub ZeigeForm(ByVal frm As Form, ByVal mnuItem As ToolStripMenuItem)
+        frm.MdiParent = Me
+        mnuItem.Enabled = False
+        AddHandler frm.FormClosed, Sub() mnuItem.Enabled = True
+        frm.Show()
+    End Sub
+
+    Private Sub EinstellungenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EinstellungenToolStripMenuItem.Click
+        ZeigeForm(New formConfig, EinstellungenToolStripMenuItem)
+    End Sub
+
+    Private Sub AddInsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddInsToolStripMenuItem.Click
+        ZeigeForm(New formAddIn, AddInsToolStripMenuItem)
+    End Sub
+
+    Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+End Class
