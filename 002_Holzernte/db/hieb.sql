@@ -193,7 +193,7 @@ INSERT INTO DefM2HoehenArt(IDHoeArt,Germ,Standard) VALUES (1,'gemessen',0),(2,'H
 INSERT INTO DefM2EinheitSL(IDEHSL,Germ,Standard,Proz) VALUES (1,'m',-1,0),(2,'% Mittelhöhe',0,-1),(3,'% Baumhöhe',0,-1);
 INSERT INTO DefM2ESTHoehenstufe(IDHoeEST,Germ,Standard) VALUES (1,'Höhenstufe 1',-1),(2,'Höhenstufe 2',0),(3,'Höhenstufe 3',0),(4,'Höhenstufe 4',0);
 INSERT INTO DefM2Schaetzart(IDSA,Germ,Standard) VALUES (1,'Schätzart 1',0),(2,'Schätzart 2',-1);
-INSERT INTO DefM2EinheitAushieb(IDEHAus,Germ,Standard,ha) VALUES (1,'Stück',0,0),(2,'Stück/ha',-1,-1),(3,'Vfm',0,0),(4,'Vfm/ha',0,-1),(5,'Efm',0,0),(6,'Efm/ha',0,-1);
+INSERT INTO DefM2EinheitAushieb(IDEHAus,Germ,Standard,ha) VALUES (1,'Stück/ha',0,-1),(2,'Stück',-1,0),(3,'Vfm/ha',0,-1),(4,'Vfm',0,0),(5,'Efm/ha',0,-1),(6,'Efm',0,0);
 INSERT INTO DefM2VerteilungsBreite(IDVB,Germ,Standard) VALUES (1,'Breite 1',0),(2,'Breite 2',0),(3,'Breite 3',-1),(4,'Breite 4',0),(5,'Breite 5',0);
 INSERT INTO DefM2BHDRund(IDBHDRund,Germ,Standard,Korrektur) VALUES (1,'abrunden',-1,0),(2,'runden',0,-1);
 INSERT INTO DefM2Formigkeit(IDForm,Germ,Marker,OberGrenze,StufenMitte) VALUES (1,'Formstufe 1',NULL,1.0,0.5);
