@@ -81,7 +81,7 @@ Namespace Global.System.Data.OleDb
             If path = "" OrElse Not File.Exists(path) Then Throw New OleDbException("Could not find file '" & path & "'.")
             OleDbSql.RegisterFunctions()
             Try
-                Inner = New SqliteConnection("Data Source=" & path & ";Version=3")
+                Inner = New SqliteConnection("Data Source=" & path & ";Version=3;Journal Mode=WAL;Default Timeout=15")
                 Inner.Open()
                 Pragma("PRAGMA busy_timeout=15000")
                 Pragma("PRAGMA journal_mode=WAL")
