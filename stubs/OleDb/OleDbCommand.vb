@@ -146,8 +146,9 @@ Namespace Global.System.Data.OleDb
                 If p.IntoTable IsNot Nothing Then Return SelectInto(p)
                 Using c = Make(p.Text, p.ParamCount)
                     Dim n = c.ExecuteNonQuery()
-                    If Regex.IsMatch(p.Text, "^\s*(CREATE|ALTER|DROP)\b", RegexOptions.IgnoreCase) Then _conn.ColumnCache.Clear()
-                    Return n
+                    If Not Regex.IsMatch(p.Text, "^\s*(CREATE|ALTER|DROP)\b", RegexOptions.IgnoreCase) Then Return n
+                    _conn.ColumnCache.Clear()
+                    Return 0
                 End Using
             Catch ex As SqliteException
                 Throw New OleDbException(ex.Message, ex)
@@ -167,7 +168,7 @@ Namespace Global.System.Data.OleDb
             Try
                 Dim cols As New List(Of String)
                 Using c = Make(p.Text, p.ParamCount)
-                    Using r As New OleDbDataReader(Me, c.ExecuteReader(), CommandBehavior.Default, p.Text)
+                    Using r As New OleDbDataReader(Me, c, CommandBehavior.Default, p.Text)
                         For i = 0 To r.FieldCount - 1
                             cols.Add("[" & r.GetName(i) & "] " & OleDbValues.DeclOf(r.GetFieldType(i)))
                         Next
@@ -205,7 +206,7 @@ Namespace Global.System.Data.OleDb
             Try
                 If p.IntoTable IsNot Nothing Then SelectInto(p) : p = OleDbSql.Translate("SELECT 1 WHERE 0")
                 Dim c = Make(p.Text, p.ParamCount)
-                Return New OleDbDataReader(Me, c.ExecuteReader(), behavior, p.Text) With {.InnerCommand = c}
+                Return New OleDbDataReader(Me, c, behavior, p.Text)
             Catch ex As SqliteException
                 Throw New OleDbException(ex.Message, ex)
             End Try

@@ -5,6 +5,7 @@ Imports System.Collections
 Imports System.Data.Common
 Imports System.Globalization
 Imports System.IO
+Imports System.Linq
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
@@ -138,37 +139,49 @@ Namespace Global.System.Data.OleDb
         Inherits DbDataReader
 
         Private ReadOnly _cmd As OleDbCommand
-        Private _r As SqliteDataReader
         Private ReadOnly _behavior As CommandBehavior
         Private ReadOnly _types() As Type
-        Private ReadOnly _decl() As String
-        Private ReadOnly _hasRows As Boolean
-        Private _pending As Boolean
+        Private ReadOnly _names() As String
+        Private ReadOnly _rows As New List(Of Object())
+        Private ReadOnly _records As Integer
+        Private _pos As Integer = -1
         Private _closed As Boolean
-        Private _schema As DataTable
-        Friend InnerCommand As SqliteCommand
+        Private ReadOnly _schema As DataTable
 
-        Friend Sub New(cmd As OleDbCommand, r As SqliteDataReader, behavior As CommandBehavior, selectText As String)
-            _cmd = cmd : _r = r : _behavior = behavior
-            Dim n = r.FieldCount
-            ReDim _types(n - 1) : ReDim _decl(n - 1)
-            _hasRows = n > 0 AndAlso r.Read()
-            _pending = _hasRows
-            Dim items = SelectItems(selectText)
-            For i = 0 To n - 1
-                _decl(i) = r.GetDataTypeName(i)
-                Dim t = OleDbValues.TypeOfDecl(_decl(i))
-                If t Is Nothing AndAlso i < items.Count AndAlso items.Count = n Then t = ExpressionType(items(i), selectText)
-                If t Is Nothing AndAlso _hasRows Then
-                    Dim raw = RawValue(i)
-                    If TypeOf raw Is Long Then
-                        t = GetType(Integer)
-                    ElseIf Not TypeOf raw Is DBNull Then
-                        t = raw.GetType()
+        ' All rows are read at once and the SQLite statement is closed, so that a reader the
+        ' caller leaves open holds no lock on the file.
+        Friend Sub New(cmd As OleDbCommand, inner As SqliteCommand, behavior As CommandBehavior, selectText As String)
+            _cmd = cmd : _behavior = behavior
+            Using r = inner.ExecuteReader()
+                Dim n = r.FieldCount
+                ReDim _types(n - 1) : ReDim _names(n - 1)
+                While n > 0 AndAlso r.Read()
+                    Dim vals(n - 1) As Object
+                    For i = 0 To n - 1
+                        Try
+                            vals(i) = r.GetValue(i)
+                        Catch ex As FormatException
+                            vals(i) = DBNull.Value ' Mono converts by declared type and rejects text it cannot parse as a date
+                        End Try
+                    Next
+                    _rows.Add(vals)
+                End While
+                Dim items = SelectItems(selectText)
+                For i = 0 To n - 1
+                    _names(i) = r.GetName(i)
+                    Dim t = OleDbValues.TypeOfDecl(r.GetDataTypeName(i))
+                    If t Is Nothing AndAlso items.Count = n Then t = ExpressionType(items(i), selectText)
+                    If t Is Nothing Then
+                        Dim k = i
+                        Dim raw = _rows.Select(Function(v) v(k)).FirstOrDefault(Function(v) Not TypeOf v Is DBNull)
+                        If TypeOf raw Is Long Then t = GetType(Integer) Else If raw IsNot Nothing Then t = raw.GetType()
                     End If
-                End If
-                _types(i) = If(t, GetType(Object))
-            Next
+                    _types(i) = If(t, GetType(Object))
+                Next
+                If n > 0 Then _schema = BuildSchema(r.GetSchemaTable())
+                _records = r.RecordsAffected
+            End Using
+            inner.Dispose()
         End Sub
 
         ' The items of the outer select list, so that aggregates get Jet's result types.
@@ -217,24 +230,15 @@ Namespace Global.System.Data.OleDb
             Return Nothing
         End Function
 
-        ' Mono's reader converts by declared type itself and throws on text it cannot parse as a date.
         Private Function RawValue(i As Integer) As Object
-            Try
-                Return _r.GetValue(i)
-            Catch ex As FormatException
-                Return DBNull.Value
-            End Try
+            If _closed OrElse _pos < 0 OrElse _pos >= _rows.Count Then Throw New InvalidOperationException("No data exists for the row/column.")
+            Return _rows(_pos)(i)
         End Function
 
         Public Overrides Function Read() As Boolean
             If _closed Then Throw New InvalidOperationException("Invalid attempt to call Read when reader is closed.")
-            If _pending Then _pending = False : Return True
-            If Not _hasRows Then Return False
-            Try
-                Return _r.Read()
-            Catch ex As SqliteException
-                Throw New OleDbException(ex.Message, ex)
-            End Try
+            If _pos < _rows.Count Then _pos += 1
+            Return _pos < _rows.Count
         End Function
 
         Public Overrides Function GetValue(ordinal As Integer) As Object
@@ -273,7 +277,7 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides ReadOnly Property HasRows As Boolean
             Get
-                Return _hasRows
+                Return _rows.Count > 0
             End Get
         End Property
 
@@ -285,7 +289,7 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides ReadOnly Property RecordsAffected As Integer
             Get
-                Return _r.RecordsAffected
+                Return _records
             End Get
         End Property
 
@@ -300,7 +304,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetName(ordinal As Integer) As String
-            Return _r.GetName(ordinal)
+            Return _names(ordinal)
         End Function
 
         Public Overrides Function GetOrdinal(name As String) As Integer
@@ -389,16 +393,17 @@ Namespace Global.System.Data.OleDb
         Public Overrides Sub Close()
             If _closed Then Return
             _closed = True
-            _r.Close()
-            If InnerCommand IsNot Nothing Then InnerCommand.Dispose()
             If (_behavior And CommandBehavior.CloseConnection) <> 0 Then _cmd.Connection.Close()
         End Sub
 
         ''' <summary>Column metadata as ADO.NET expects it (DataAdapter with AddWithKey, FillSchema,
         ''' CommandBuilder): key columns only when a table's whole primary key is selected.</summary>
         Public Overrides Function GetSchemaTable() As DataTable
-            If _schema IsNot Nothing Then Return _schema
-            Dim st = _r.GetSchemaTable().Copy()
+            Return _schema
+        End Function
+
+        Private Function BuildSchema(monoSchema As DataTable) As DataTable
+            Dim st = monoSchema.Copy()
             For Each c As DataColumn In st.Columns
                 c.ReadOnly = False
             Next
@@ -434,7 +439,6 @@ Namespace Global.System.Data.OleDb
                 Dim decl = info(i)("type").ToString().ToUpperInvariant()
                 row("IsAutoIncrement") = pkCount(tbl) = 1 AndAlso (decl = "INTEGER" OrElse decl = "COUNTER" OrElse decl = "AUTOINCREMENT")
             Next
-            _schema = st
             Return st
         End Function
     End Class
