@@ -346,7 +346,8 @@ Namespace Global.System.Data.OleDb
 
         Public Sub New(message As String, inner As Exception)
             MyBase.New(Text.RegularExpressions.Regex.Replace(message, "^SQLite error\s*", ""), inner)
-            HResult = -2147467259
+            ' Jet reports a missing table as DB_E_NOTABLE.
+            HResult = If(message.Contains("no such table"), -2147217865, -2147467259)
         End Sub
     End Class
 
