@@ -1,0 +1,166 @@
+Imports System.Data.OleDb
+
+Partial Public Class clsDB
+
+#Region "M6 Arbeitsverfahren"
+
+    ''' <summary>
+    ''' Schreibt die in InsertM6BaumSortenDaten gebildeten Modellbäume (clsGlobal.stcM6ModellBaum)
+    ''' in die Arbeitstabelle M6Modellbaum. Vorhandene Zeilen bleiben stehen.
+    ''' </summary>
+    Public Shared Sub InsertM6Modellbaum(ByVal arlM6ModellBaum As ArrayList)
+
+        Dim strSQL As String = "INSERT INTO M6Modellbaum (IdHieb, IdBa, IDKollektiv, BaumNr, BaumAnzahl, " & _
+                 "SumVolVorrat_Vfm, SumVolDerb_EfmoR, SumVolAzopf_EfmoR, SumVolBaum_EfmmR, " & _
+                 "SortVol_mitNvD_EfmoR, SortVol_ohneNvD_EfmoR, SortVol_ohneNvD_EfmmR, " & _
+                 "KSV_StueckzahlSTH, KSV_StueckzahlKranAbgelaengt, KSV_StueckzahlKranUnvermessen, " & _
+                 "IdBaumfallOderKranLaenge, BaumBHD, HKSKlasse, XHolzLang) " & _
+                 "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?);"
+
+        If clsGlobal.cnnDbWork.State = ConnectionState.Closed Then clsGlobal.cnnDbWork.Open()
+
+        Dim cmd As New OleDbCommand(strSQL, clsGlobal.cnnDbWork)
+        For Each oBaum As clsGlobal.stcM6ModellBaum In arlM6ModellBaum
+            ' Reihenfolge der Parameter = Reihenfolge der Spalten ("?" wird nach Position gebunden)
+            cmd.Parameters.Clear()
+            With oBaum
+                cmd.Parameters.Add("@IdHieb", OleDbType.Integer).Value = .IdHieb
+                cmd.Parameters.Add("@IdBa", OleDbType.SmallInt).Value = .IdBA
+                cmd.Parameters.Add("@IDKollektiv", OleDbType.SmallInt).Value = .IdKollektiv
+                cmd.Parameters.Add("@BaumNr", OleDbType.SmallInt).Value = .BaumNr
+                cmd.Parameters.Add("@BaumAnzahl", OleDbType.Single).Value = .BaumAnzahl
+                cmd.Parameters.Add("@SumVolVorrat_Vfm", OleDbType.Single).Value = .SumVolVorrat_Vfm
+                cmd.Parameters.Add("@SumVolDerb_EfmoR", OleDbType.Single).Value = .SumVolDerb_EfmoR
+                cmd.Parameters.Add("@SumVolAzopf_EfmoR", OleDbType.Single).Value = .SumVolAzopf_EfmoR
+                cmd.Parameters.Add("@SumVolBaum_EfmmR", OleDbType.Single).Value = .SumVolBaum_EfmmR
+                cmd.Parameters.Add("@SortVol_mitNvD_EfmoR", OleDbType.Single).Value = .SortVol_mitNvD_EfmoR
+                cmd.Parameters.Add("@SortVol_ohneNvD_EfmoR", OleDbType.Single).Value = .SortVol_ohneNvD_EfmoR
+                cmd.Parameters.Add("@SortVol_ohneNvD_EfmmR", OleDbType.Single).Value = .SortVol_ohneNvD_EfmmR
+                cmd.Parameters.Add("@KSV_StueckzahlSTH", OleDbType.SmallInt).Value = .KSV_StueckzahlSTH
+                cmd.Parameters.Add("@KSV_StueckzahlKranAbgelaengt", OleDbType.SmallInt).Value = .KSV_StueckzahlKranAbgelaengt
+                cmd.Parameters.Add("@KSV_StueckzahlKranUnvermessen", OleDbType.SmallInt).Value = .KSV_StueckzahlKranUnvermessen
+                cmd.Parameters.Add("@IdBaumfallOderKranLaenge", OleDbType.SmallInt).Value = .IdLaenge_BaumfallOderKran
+                cmd.Parameters.Add("@BaumBHD", OleDbType.Single).Value = .BaumBHD
+                cmd.Parameters.Add("@HKSKlasse", OleDbType.SmallInt).Value = .HksKlasse
+                ' Ja/Nein wie in der übrigen WorkDB als Zahl (ReadModellbaumForStueckmasseII vergleicht mit intTrue_WORK)
+                cmd.Parameters.Add("@XHolzLang", OleDbType.SmallInt).Value = IIf(.XHolzLang, intTrue_WORK, intFalse_WORK)
+            End With
+            cmd.ExecuteNonQuery()
+        Next
+
+    End Sub
+
+    ''' <summary>
+    ''' Liest zur Zeiteinheit (M6Teilarbeit.ZeitEinheitID = DefM6EinheitZeit.IDEHZeitPK) die Kennung
+    ''' motormanuell/maschinell und die Einheit IDEHZeit. Ohne Treffer bleiben beide Werte unverändert.
+    ''' </summary>
+    Public Shared Sub ReadDefM6EinheitZeit(ByVal intIDEHZeitPK As Integer, ByRef shtMotormanuellID As Short, ByRef shtEinheitID As Short)
+
+        If clsGlobal.cnnDbHieb.State = ConnectionState.Closed Then clsGlobal.cnnDbHieb.Open()
+
+        Dim cmd As New OleDbCommand("SELECT IDMotormanuell, IDEHZeit FROM DefM6EinheitZeit WHERE IDEHZeitPK = ? ;", clsGlobal.cnnDbHieb)
+        cmd.Parameters.Add("@IDEHZeitPK", OleDbType.SmallInt).Value = intIDEHZeitPK
+
+        Dim reader As OleDbDataReader = cmd.ExecuteReader
+        If reader.Read() Then
+            If Not reader.IsDBNull(0) Then shtMotormanuellID = CShort(reader.GetValue(0))
+            If Not reader.IsDBNull(1) Then shtEinheitID = CShort(reader.GetValue(1))
+        End If
+        reader.Close()
+
+    End Sub
+
+    ''' <summary>
+    ''' Name der Maschine aus Def1Maschine; String.Empty, wenn die Maschine fehlt.
+    ''' </summary>
+    Public Shared Function GetDef1MaschineName(ByVal shtIDMasch As Short) As String
+
+        If clsGlobal.cnnDbHieb.State = ConnectionState.Closed Then clsGlobal.cnnDbHieb.Open()
+
+        Dim cmd As New OleDbCommand("SELECT MaschName FROM Def1Maschine WHERE IDMasch = ? ;", clsGlobal.cnnDbHieb)
+        cmd.Parameters.Add("@IDMasch", OleDbType.SmallInt).Value = shtIDMasch
+
+        Dim objName As Object = cmd.ExecuteScalar
+        If objName Is Nothing OrElse IsDBNull(objName) Then Return String.Empty
+        Return CStr(objName)
+
+    End Function
+
+    ''' <summary>
+    ''' Liefert alle Teilarbeiten eines Hiebs als clsTeilarbeit (ohne Lose), nach IDTeilarbeit
+    ''' sortiert. Die Eigenschaften prüfen beim Setzen ihren Wertebereich und füllen die Fehlerliste.
+    ''' </summary>
+    Public Shared Function GetM6Teilarbeiten(ByVal intHiebID As Integer) As ArrayList
+
+        Dim arlTeilarbeiten As New ArrayList
+        Dim strSQL As String = "SELECT IDTeilarbeit, TeilarbeitArtID, EinsatzID, LohnformID, Flaechenanteil_pz, " & _
+                 "BegrenzungsartID, Begrenzung, BaID, SeilTarifID, ZeitTarifID, StckTarifID, MwSt_pz " & _
+                 "FROM M6Teilarbeit WHERE IDHieb = ? ORDER BY IDTeilarbeit;"
+
+        If clsGlobal.cnnDbHieb.State = ConnectionState.Closed Then clsGlobal.cnnDbHieb.Open()
+
+        Dim cmd As New OleDbCommand(strSQL, clsGlobal.cnnDbHieb)
+        cmd.Parameters.Add("@IDHieb", OleDbType.Integer).Value = intHiebID
+
+        Dim reader As OleDbDataReader = cmd.ExecuteReader
+        While reader.Read()
+            Dim oTeilarbeit As New clsTeilarbeit
+            With oTeilarbeit
+                ' ID zuerst, damit die Meldungen der folgenden Prüfungen die Nummer tragen
+                .ID = CShort(reader.GetValue(0))
+                If Not reader.IsDBNull(1) Then .TeilarbeitArtID = CShort(reader.GetValue(1))
+                If Not reader.IsDBNull(2) Then .EinsatzartID = CShort(reader.GetValue(2))
+                .LohnformID = IIf(reader.IsDBNull(3), 0, reader.GetValue(3))
+                If Not reader.IsDBNull(4) Then .Flaechenanteil_pz = CShort(reader.GetValue(4))
+                If Not reader.IsDBNull(5) Then .BegrenzungArtID = CShort(reader.GetValue(5))
+                ' Begrenzung ist Text: der Wert (BHD bzw. HKS-Klasse) steht als Zahl darin
+                If Not reader.IsDBNull(6) Then .BegrenzungWert = CShort(Val(reader.GetValue(6)))
+                If Not reader.IsDBNull(7) Then .BaumartID = CShort(reader.GetValue(7))
+                If Not reader.IsDBNull(8) Then .TarifIDSeil = CShort(reader.GetValue(8))
+                If Not reader.IsDBNull(9) Then .TarifIDZeit = CShort(reader.GetValue(9))
+                If Not reader.IsDBNull(10) Then .TarifIDStueck = CShort(reader.GetValue(10))
+                If Not reader.IsDBNull(11) Then .MwSt_pz = CSng(reader.GetValue(11))
+            End With
+            arlTeilarbeiten.Add(oTeilarbeit)
+        End While
+        reader.Close()
+
+        Return arlTeilarbeiten
+
+    End Function
+
+    ''' <summary>
+    ''' Tarifwerte der Zeile von Def1TarifZeitWert bzw. Def1TarifStueckWert, in deren Bereich
+    ''' BezugVon bis BezugBis der Bezugswert fällt (z.B. Stückmasse oder BHD). strSpalten nennt die
+    ''' Wertspalten; Nothing, wenn keine Zeile passt.
+    ''' </summary>
+    Public Shared Function GetDef1TarifWertBezug(ByVal strTabelle As String, ByVal strSpalten As String, _
+                                                 ByVal shtTarifID As Short, ByVal sngBezug As Single) As Single()
+
+        Dim sngWerte() As Single = Nothing
+        Dim strSQL As String = "SELECT " & strSpalten & " FROM " & strTabelle & _
+                 " WHERE IDTarifNr = ? AND BezugVon <= ? AND BezugBis >= ? ORDER BY BezugVon;"
+
+        If clsGlobal.cnnDbHieb.State = ConnectionState.Closed Then clsGlobal.cnnDbHieb.Open()
+
+        Dim cmd As New OleDbCommand(strSQL, clsGlobal.cnnDbHieb)
+        cmd.Parameters.Add("@IDTarifNr", OleDbType.SmallInt).Value = shtTarifID
+        cmd.Parameters.Add("@BezugVon", OleDbType.Single).Value = sngBezug
+        cmd.Parameters.Add("@BezugBis", OleDbType.Single).Value = sngBezug
+
+        Dim reader As OleDbDataReader = cmd.ExecuteReader
+        If reader.Read() Then
+            ReDim sngWerte(reader.FieldCount - 1)
+            For i As Integer = 0 To reader.FieldCount - 1
+                If Not reader.IsDBNull(i) Then sngWerte(i) = CSng(reader.GetValue(i))
+            Next
+        End If
+        reader.Close()
+
+        Return sngWerte
+
+    End Function
+
+#End Region
+
+End Class
