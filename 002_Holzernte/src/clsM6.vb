@@ -1,0 +1,409 @@
+''' <summary>
+''' M6 Arbeitsverfahren: Kosten aller Teilarbeiten eines Hiebs aus ihren Tarifen (Zeitlohn,
+''' Stücklohn, EST-Stücksätze), Maschinen, Löhnen und Lohnnebenkosten. Die Kosten einer Teilarbeit
+''' werden nach dem Volumen auf ihre Lose verteilt und als Zeilen in WORK.M6ResKosten geschrieben;
+''' daraus entsteht HIEB.ResKostzeit.
+''' </summary>
+Public Class clsM6
+
+    ''' <summary>Fehlertexte des letzten StartM6-Laufs.</summary>
+    Public arlFehlerListe As New ArrayList
+
+    Private blnVorkalkulation As Boolean
+    Private blnMeldung As Boolean
+    Private oPlausi As clsPlausiM6
+
+    ''' <summary>
+    ''' Vorkalkulation: Stückmassen aus den Modellbäumen (M6Stueckmasse), sonst die der
+    ''' Nachkalkulation (M6StueckmasseNK). MitMeldung: Fehler am Ende in einer MessageBox zeigen.
+    ''' </summary>
+    Public Sub New(ByVal Vorkalkulation As Boolean, ByVal MitMeldung As Boolean)
+        blnVorkalkulation = Vorkalkulation
+        blnMeldung = MitMeldung
+        oPlausi = New clsPlausiM6(Vorkalkulation, False)
+    End Sub
+
+#Region "Berechnung"
+
+    Public Sub StartM6(ByVal intHiebID As Integer)
+
+        arlFehlerListe.Clear()
+        Try
+            ' Arbeitstabellen neu aufbauen: Lose mit Volumen (M6ResLos), Modellbäume (M6Modellbaum)
+            DeleteTabelleWork("M6ResKosten")
+            DeleteTabelleWork("M6ResLos")
+            DeleteTabelleWork("M6Modellbaum")
+            InsertM6ResLos(intHiebID)
+            InsertM6BaumSortenDaten(intHiebID)
+
+            Dim sngHiebsflaeche_ha As Single = Math.Max(FnGetHiebsflaeche_ha(intHiebID), 0)
+
+            For Each oTeilarbeit As clsTeilarbeit In GetM6Teilarbeiten(intHiebID)
+                Try
+                    ReadM6TeilarbeitLos(intHiebID, oTeilarbeit)
+                    If blnVorkalkulation Then BerechneStueckmasse(intHiebID, oTeilarbeit)
+                    RechneTeilarbeit(intHiebID, oTeilarbeit, sngHiebsflaeche_ha)
+                Catch ex As Exception
+                    arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": " & ex.Message)
+                End Try
+            Next
+
+            ' Ergebnisse je Teilarbeit, Tarif, Baumart und Kostenart in den Hieb übernehmen
+            DeleteTabelleHieb("ResKostzeit", intHiebID)
+            InsertHiebResKostzeit(intHiebID, sngHiebsflaeche_ha)
+        Catch ex As Exception
+            arlFehlerListe.Add("M6; Hieb " & CStr(intHiebID) & ": " & ex.Message)
+        End Try
+
+        If blnMeldung And arlFehlerListe.Count > 0 Then
+            MsgBox(String.Join(vbNewLine, arlFehlerListe.ToArray), MsgBoxStyle.Exclamation, "Arbeitsverfahren (M6)")
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Kostenposten der Teilarbeit nach Lohnform bilden und auf ihre Lose verteilen.
+    ''' Lohn (Kostenart 1) trägt bei Regie die Lohnnebenkosten, Sachkosten sind Kostenart 2;
+    ''' Unternehmerkosten (Einsatzart 2) stellt InsertWorkM6ResKostenEST auf Kostenart 3 um.
+    ''' </summary>
+    Private Sub RechneTeilarbeit(ByVal intHiebID As Integer, ByVal oTeilarbeit As clsTeilarbeit, ByVal sngHiebsflaeche_ha As Single)
+
+        Dim arlLose As ArrayList = GetLoseTeilarbeit(intHiebID, oTeilarbeit)
+        ' Flächenanteil 0 (nicht erfasst) gilt als ganzer Hieb
+        Dim sngAnteilFlaeche As Single = IIf(oTeilarbeit.Flaechenanteil_pz > 0, oTeilarbeit.Flaechenanteil_pz / 100, 1)
+        Dim sngVolumen As Single = 0
+        For Each oLos As clsM6Los In arlLose
+            sngVolumen += oLos.SumVol_EfmoR * sngAnteilFlaeche
+        Next
+        Dim blnRegie As Boolean = (oTeilarbeit.EinsatzartID = 1)
+        Dim arlPosten As New ArrayList
+
+        If oTeilarbeit.TeilarbeitArtID = enuTeilarbeitArt.KombinierteSeillinienverfahren Then
+            arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": Seillinientarife werden nicht berechnet.")
+            Exit Sub
+        End If
+
+        Select Case oTeilarbeit.LohnformID
+            Case 1 ' Zeitlohn
+                Dim oZeit As New clsKosten.Zeit(oTeilarbeit)
+                ReadM6TeilarbeitZeit(intHiebID, oZeit)
+                If oZeit.TarifID > 0 And oZeit.BezugsEinheitID <> 3 Then
+                    Dim sngArbeiter, sngMotorsaege, sngLeistung As Single
+                    Dim blnFehler As Boolean
+                    oPlausi.Leistung(oZeit, sngArbeiter, sngMotorsaege, sngLeistung, blnFehler)
+                    If blnFehler Then
+                        arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": kein Tarifwert im Zeittarif " & CStr(oZeit.TarifID))
+                    ElseIf oZeit.MotormanuellID = -1 Then
+                        oZeit.LeistungMaschine = sngLeistung
+                    Else
+                        oZeit.ZeitbedarfArbeiter = sngArbeiter
+                        oZeit.ZeitbedarfMotorsaege = sngMotorsaege
+                    End If
+                    UpdateM6Teilarbeit(intHiebID, oZeit)
+                End If
+                With oZeit
+                    ' Zeiten in Std/Efm, Leistung der Maschine in Efm je Maschinenarbeitsstunde (MAS)
+                    Dim sngMAS As Single = 0
+                    If .LeistungMaschine > 0 Then sngMAS = sngVolumen / .LeistungMaschine
+                    Dim sngArbStd As Single = sngVolumen * .ZeitbedarfArbeiter + sngMAS * .FASproMAS
+                    Dim sngMSStd As Single = sngVolumen * .ZeitbedarfMotorsaege
+                    Dim sngDauer_h As Single = IIf(sngMAS > 0, sngMAS, sngArbStd / Math.Max(.Gruppengroesse, 1S))
+                    Dim oPosten As stcTeilarbeitResultat = NeuerPosten(oTeilarbeit, .Gruppengroesse, sngDauer_h, .MwSteuerID, .MwSteuer_pz, .BezugsEinheitID)
+                    oPosten.Zuschlag_pz = .Zuschlag_pz
+                    oPosten.KostenZeit_h = sngArbStd
+                    oPosten.ESTSeilZeit_EUR_h = .Lohn_EURh
+                    arlPosten.Add(Lohnposten(oPosten, sngArbStd * .Lohn_EURh, .LohnNebenKosten_pz, blnRegie, sngArbStd))
+                    arlPosten.Add(Sachposten(oPosten, sngMSStd * .MotorsaegeSatz_EURh + sngArbStd * .Werkzeug_EURh + _
+                                             sngMAS * .MietsatzMaschine_EURpMas + .SonstigeKosten_EUR))
+                End With
+
+            Case 2 ' Stücklohn
+                Dim oStueck As New clsKosten.Stueck(oTeilarbeit)
+                ReadM6TeilarbeitStueck(intHiebID, oStueck)
+                If oStueck.TarifID > 0 And oStueck.BezugsEinheitID <> 3 Then
+                    Dim sngLohnkosten, sngSachkosten, sngStueckmasse As Single
+                    Dim blnFehler As Boolean
+                    oPlausi.Leistung(oStueck, sngLohnkosten, sngSachkosten, sngStueckmasse, blnFehler)
+                    If blnFehler Then
+                        arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": kein Tarifwert im Stücktarif " & CStr(oStueck.TarifID))
+                    Else
+                        oStueck.LohnKosten = sngLohnkosten
+                        oStueck.SachKosten = sngSachkosten
+                        oStueck.BezugWert = sngStueckmasse
+                    End If
+                    UpdateM6Teilarbeit(intHiebID, oStueck)
+                End If
+                arlPosten.AddRange(StueckPosten(oTeilarbeit, oStueck, sngVolumen, blnRegie, String.Empty))
+
+            Case 3 ' EST: Stücksätze je Kostenart
+                Dim oEST As New clsKosten.EST(oTeilarbeit)
+                ReadM6ESTStuecksatz(intHiebID, oEST)
+                For Each oStueck As clsKosten.Stueck In oEST.GetStücksatzListe.Values
+                    arlPosten.AddRange(StueckPosten(oTeilarbeit, oStueck, sngVolumen, blnRegie, GetTextKostenart(1, oStueck.KostenartID)))
+                Next
+        End Select
+
+        ' Verteilung auf die Lose nach Volumen (ohne Volumen zu gleichen Teilen)
+        For Each oPosten As stcTeilarbeitResultat In arlPosten
+            If oPosten.Kosten = 0 Then Continue For
+            For Each oLos As clsM6Los In arlLose
+                Dim sngAnteil As Single = IIf(sngVolumen > 0, oLos.SumVol_EfmoR * sngAnteilFlaeche / sngVolumen, 1 / arlLose.Count)
+                Dim oResultat As stcTeilarbeitResultat = oPosten
+                With oResultat
+                    .LosNrID = oLos.LosNrID
+                    .BaumartID = oLos.BaumartID
+                    .BaumartName = FnGetBaumartName(oLos.BaumartID, strSprache)
+                    .NbLbHolzart = FnGetBaumartNbLb(oLos.BaumartID)
+                    .HksSorteID = oLos.HKSSorteID
+                    .SortimentName = oLos.SortimentName
+                    .Volumen_EfmoR = oLos.SumVol_EfmoR * sngAnteilFlaeche
+                    .Volumen_EfmmR = oLos.SumVol_EfmmR * sngAnteilFlaeche
+                    .FlaecheBearbeitet_ha = sngHiebsflaeche_ha * sngAnteilFlaeche * sngAnteil
+                    .Kosten *= sngAnteil
+                    .Dauer_h *= sngAnteil
+                    .KostenZeit_h *= sngAnteil
+                    .Verdienst *= sngAnteil
+                    .VerdienstZeit *= sngAnteil
+                End With
+                InsertWorkM6ResKostenEST(oResultat, oTeilarbeit)
+            Next
+        Next
+
+    End Sub
+
+    ''' <summary>
+    ''' Posten eines Stücksatzes: Menge ist die erfasste Anzahl, sonst das bearbeitete Volumen (Efm).
+    ''' </summary>
+    Private Function StueckPosten(ByVal oTeilarbeit As clsTeilarbeit, ByVal oStueck As clsKosten.Stueck, ByVal sngVolumen As Single, _
+                                 ByVal blnRegie As Boolean, ByVal strArbeit As String) As ArrayList
+        With oStueck
+            Dim sngMenge As Single = IIf(.Anzahl > 0, .Anzahl, sngVolumen)
+            Dim sngZuschlag As Single = 1 + .Zuschlag_pz / 100
+            Dim oPosten As stcTeilarbeitResultat = NeuerPosten(oTeilarbeit, .Gruppengroesse, .Dauer_h, .MwSteuerID, .MwSteuer_pz, .BezugsEinheitID)
+            oPosten.ArbeitDefinition = strArbeit
+            oPosten.Zuschlag_pz = .Zuschlag_pz
+            oPosten.AnzahlBaumOderSorte = sngMenge
+            Return New ArrayList From {Lohnposten(oPosten, sngMenge * .LohnKosten * sngZuschlag, .LohnNebenKosten_pz, blnRegie, .Dauer_h * oPosten.Rotte),
+                                       Sachposten(oPosten, sngMenge * .SachKosten * sngZuschlag)}
+        End With
+    End Function
+
+    Private Function NeuerPosten(ByVal oTeilarbeit As clsTeilarbeit, ByVal shtRotte As Short, ByVal sngDauer_h As Single, _
+                                 ByVal blnMwSt As Boolean, ByVal sngMwSt_pz As Single, ByVal shtBezugID As Short) As stcTeilarbeitResultat
+        Dim oPosten As New stcTeilarbeitResultat
+        With oPosten
+            ' Texte nie Nothing: InsertWorkM6ResKostenEST schreibt sie in DataRow-Spalten
+            .TeilarbeitName = String.Empty
+            .TarifName = String.Empty
+            .ArbeitDefinition = String.Empty
+            .HksKlasseName = String.Empty
+            .BezugName = GetDefM6EinheitBezugName(1, shtBezugID)
+            .Rotte = Math.Max(shtRotte, 1S)
+            .Dauer_h = sngDauer_h
+            .MwSteuerID = blnMwSt
+            .MwSteuer_pz = sngMwSt_pz
+            .FlagVolumen = True
+        End With
+        Return oPosten
+    End Function
+
+    Private Function Lohnposten(ByVal oPosten As stcTeilarbeitResultat, ByVal sngLohn As Single, ByVal sngLNK_pz As Single, _
+                                ByVal blnRegie As Boolean, ByVal sngVerdienstZeit_h As Single) As stcTeilarbeitResultat
+        oPosten.KostenartNr = 1
+        oPosten.Verdienst = sngLohn
+        oPosten.VerdienstZeit = sngVerdienstZeit_h
+        oPosten.Lohnnebenkosten_pz = IIf(blnRegie, sngLNK_pz, 0)
+        oPosten.Kosten = sngLohn * (1 + oPosten.Lohnnebenkosten_pz / 100)
+        Return oPosten
+    End Function
+
+    Private Function Sachposten(ByVal oPosten As stcTeilarbeitResultat, ByVal sngSachkosten As Single) As stcTeilarbeitResultat
+        oPosten.KostenartNr = 2
+        oPosten.Kosten = sngSachkosten
+        oPosten.KostenZeit_h = 0
+        Return oPosten
+    End Function
+
+    ''' <summary>
+    ''' Lose der Teilarbeit aus M6ResLos: die zugeordneten Lose, ohne Zuordnung alle Lose (der
+    ''' Baumart der Teilarbeit). Ohne Los ein leeres Los, damit pauschale Kosten nicht verloren gehen.
+    ''' </summary>
+    Private Function GetLoseTeilarbeit(ByVal intHiebID As Integer, ByVal oTeilarbeit As clsTeilarbeit) As ArrayList
+        Dim arlLose As New ArrayList
+        Dim strFilter As String = String.Empty
+        If oTeilarbeit.GetLosListe.Count > 0 Then
+            For Each oLos As clsTeilarbeit.TeilarbeitLos In oTeilarbeit.GetLosListe.Values
+                strFilter &= IIf(strFilter = String.Empty, "", " OR ") & "(IDBa = " & CStr(oLos.BaumartID) & _
+                             " AND IDKollektiv = " & CStr(oLos.KollektivID) & " AND IDLosNr = " & CStr(oLos.LosNrID) & ")"
+            Next
+            strFilter = " AND (" & strFilter & ")"
+        ElseIf oTeilarbeit.BaumartID > 0 Then
+            strFilter = " AND IDBa = " & CStr(oTeilarbeit.BaumartID)
+        End If
+        ReadM6ResLos(intHiebID, strFilter, arlLose)
+        If arlLose.Count = 0 Then arlLose.Add(New clsM6Los With {.BaumartID = oTeilarbeit.BaumartID, .SortimentName = String.Empty})
+        Return arlLose
+    End Function
+
+    ''' <summary>
+    ''' Stückmassen der Teilarbeit je Baumart und gesamt (BaumartID -3) aus den Modellbäumen ihrer
+    ''' Lose bzw. Baumart in WORK.M6Stueckmasse schreiben. Stückmasse = Sortenvolumen je Baum.
+    ''' </summary>
+    Public Shared Sub BerechneStueckmasse(ByVal intHiebID As Integer, ByVal oTeilarbeit As clsTeilarbeit)
+
+        If GetM6ModellbaumAnzahlBA(intHiebID, String.Empty) = 0 Then InsertM6BaumSortenDaten(intHiebID)
+
+        Dim strBedingung As String = String.Empty
+        If oTeilarbeit.GetLosListe.Count > 0 Then
+            For Each oLos As clsTeilarbeit.TeilarbeitLos In oTeilarbeit.GetLosListe.Values
+                strBedingung &= IIf(strBedingung = String.Empty, "", " OR ") & "(M6Modellbaum.IdBa = " & CStr(oLos.BaumartID) & _
+                                " AND M6Modellbaum.IdKollektiv = " & CStr(oLos.KollektivID) & ")"
+            Next
+        ElseIf oTeilarbeit.BaumartID > 0 Then
+            strBedingung = "M6Modellbaum.IdBa = " & CStr(oTeilarbeit.BaumartID)
+        End If
+        Dim strFilter As String = IIf(strBedingung = String.Empty, String.Empty, " AND (" & strBedingung & ")")
+
+        Dim shtAnzahl As Short = GetM6ModellbaumAnzahlBA(intHiebID, strFilter)
+        Dim shtBA(shtAnzahl), shtStamm(shtAnzahl) As Short
+        Dim sngMitNvD_EfmoR(shtAnzahl), sngOhneNvD_EfmoR(shtAnzahl), sngOhneNvD_EfmmR(shtAnzahl), sngSumBHD(shtAnzahl) As Single
+        ReadModellbaumForStueckmasseI(intHiebID, strFilter, shtBA, sngMitNvD_EfmoR, sngOhneNvD_EfmoR, sngOhneNvD_EfmmR, sngSumBHD, shtStamm)
+        Dim alBAXlang As New ArrayList, alAnzahlXlang As New ArrayList, alBHDXlang As New ArrayList, alVolXlang As New ArrayList
+        ReadModellbaumForStueckmasseII(intHiebID, strBedingung, alBAXlang, alAnzahlXlang, alBHDXlang, alVolXlang)
+
+        DeleteWorkStueckmasse(oTeilarbeit.ID)
+        Dim oGesamt As New clsStueckmasse With {.IDTeilarbeit = oTeilarbeit.ID, .BaumartID = -3, .AktMasseFlag = True, _
+            .Stueckzahl = 0, .BHD_cmmR = 0, .VolumenVerwertet_EfmoR = 0, .VolumenVerwertet_EfmmR = 0, .VolumenBaum_EfmoR = 0, _
+            .XlangStueckzahl = 0, .XlangBHD_cmmR = 0, .XlangVolumenBaum_EfmoR = 0}
+        For i As Integer = 0 To shtAnzahl - 1
+            If shtStamm(i) <= 0 Then Continue For
+            Dim oStm As New clsStueckmasse With {.IDTeilarbeit = oTeilarbeit.ID, .BaumartID = shtBA(i), .AktMasseFlag = True, _
+                .NbLb = FnGetBaumartNbLb(shtBA(i)), .Stueckzahl = shtStamm(i), .BHD_cmmR = sngSumBHD(i) / shtStamm(i), _
+                .VolumenVerwertet_EfmoR = sngOhneNvD_EfmoR(i), .VolumenVerwertet_EfmmR = sngOhneNvD_EfmmR(i), _
+                .VolumenSorten_EfmoR = sngOhneNvD_EfmoR(i) / shtStamm(i), .VolumenBaum_EfmoR = sngMitNvD_EfmoR(i) / shtStamm(i)}
+            Dim intX As Integer = alBAXlang.IndexOf(CObj(shtBA(i)))
+            If intX > -1 AndAlso CSng(alAnzahlXlang(intX)) > 0 Then
+                oStm.XlangStueckzahl = CInt(alAnzahlXlang(intX))
+                oStm.XlangBHD_cmmR = CSng(alBHDXlang(intX))
+                oStm.XlangVolumenBaum_EfmoR = CSng(alVolXlang(intX)) / oStm.XlangStueckzahl
+                oGesamt.XlangStueckzahl += oStm.XlangStueckzahl
+                oGesamt.XlangBHD_cmmR += oStm.XlangBHD_cmmR * oStm.XlangStueckzahl
+                oGesamt.XlangVolumenBaum_EfmoR += CSng(alVolXlang(intX))
+            End If
+            InsertEditRecordStueckmasse(oStm)
+            oGesamt.Stueckzahl += oStm.Stueckzahl
+            oGesamt.BHD_cmmR += sngSumBHD(i)
+            oGesamt.VolumenVerwertet_EfmoR += oStm.VolumenVerwertet_EfmoR
+            oGesamt.VolumenVerwertet_EfmmR += oStm.VolumenVerwertet_EfmmR
+            oGesamt.VolumenBaum_EfmoR += sngMitNvD_EfmoR(i)
+        Next
+        ' Gesamtzeile: mit der Stammzahl gewichtete Mittel
+        With oGesamt
+            If .Stueckzahl > 0 Then
+                .BHD_cmmR /= .Stueckzahl
+                .VolumenSorten_EfmoR = .VolumenVerwertet_EfmoR / .Stueckzahl
+                .VolumenBaum_EfmoR /= .Stueckzahl
+            End If
+            If .XlangStueckzahl > 0 Then
+                .XlangBHD_cmmR /= .XlangStueckzahl
+                .XlangVolumenBaum_EfmoR /= .XlangStueckzahl
+            End If
+        End With
+        InsertEditRecordStueckmasse(oGesamt)
+
+    End Sub
+
+#End Region
+
+#Region "Klassen"
+
+    ''' <summary>
+    ''' Zeile von WORK.M6Stueckmasse (Stückmasse einer Teilarbeit je Baumart; BaumartID -3 =
+    ''' gesamt). -1 bedeutet "nicht gesetzt" und wird als NULL gespeichert.
+    ''' </summary>
+    Public Class clsStueckmasse
+        Public Property IDTeilarbeit As Short
+        Public Property LosNrID As Short = -1
+        Public Property NbLb As Short = -1
+        Public Property BaumartID As Short
+        Public Property HksSorteID As Short = -1
+        Public Property SortimentName As String = String.Empty
+        Public Property BHD_cmmR As Single = -1
+        Public Property Stueckzahl As Single = -1
+        Public Property VolumenVerwertet_EfmoR As Single = -1
+        Public Property VolumenVerwertet_EfmmR As Single = -1
+        Public Property VolumenEnergieholz_SrmmR As Single = -1
+        Public Property VolumenBaum_EfmoR As Single = -1
+        Public Property VolumenBaum_EfmmR As Single = -1
+        Public Property VolumenSorten_EfmoR As Single = -1
+        Public Property XlangBHD_cmmR As Single = -1
+        Public Property XlangStueckzahl As Integer = -1
+        Public Property XlangVolumenBaum_EfmoR As Single = -1
+        Public Property Kurzholz As Boolean
+        Public Property Vermessen As Boolean
+        Public Property IDEinheitBezug As Short = -1
+        Public Property AktMasseFlag As Boolean
+        ' Nachkalkulation (M6StueckmasseNK)
+        Public Property NkEntrindet As Boolean
+        Public Property NkVolumenStueck_EfmoR As Single
+        Public Property NkVolumenEnergieholz_EfmmR As Single
+    End Class
+
+    ''' <summary>Los aus WORK.M6ResLos.</summary>
+    Public Class clsM6Los
+        Public Property KollektivID As Short
+        Public Property LosNrID As Short
+        Public Property BaumartID As Short
+        Public Property SortimentName As String
+        Public Property HKSSorteID As Short
+        Public Property KurzHolz As Boolean
+        Public Property Entrindet As Boolean
+        Public Property Mittenring As Boolean
+        Public Property Vermessen As Boolean
+        Public Property Abgelaengt As Boolean
+        Public Property Gesetzt As Boolean
+        Public Property Abgelegt As Boolean
+        Public Property SumVol_EfmoR As Single
+        Public Property SumVol_EfmmR As Single
+    End Class
+
+    ''' <summary>Eine Kostenzeile von WORK.M6ResKosten (InsertWorkM6ResKostenEST).</summary>
+    Public Structure stcTeilarbeitResultat
+        Dim TeilarbeitName As String
+        Dim TarifName As String
+        Dim ArbeitDefinition As String
+        Dim FlaecheBearbeitet_ha As Single
+        Dim LosNrID As Short
+        Dim BaumartID As Short
+        Dim BaumartName As String
+        Dim NbLbHolzart As Short
+        Dim HksSorteID As Short
+        Dim SortimentName As String
+        Dim HksKlasseID As Short
+        Dim HksKlasseName As String
+        Dim Volumen_EfmoR As Single
+        Dim Volumen_EfmmR As Single
+        Dim mDm_cmoR As Single
+        Dim AnzahlBaumOderSorte As Single
+        Dim FlagVolumen As Boolean
+        Dim EST_TabellenNr As Short
+        Dim ESTSeil_Vorgabezeit As Single
+        Dim ESTSeilZeit_EUR_h As Single
+        Dim Zuschlag_pz As Single
+        Dim Zeitgrad_pz As Single
+        Dim Dauer_h As Single
+        Dim KostenZeit_h As Single
+        Dim Rotte As Short
+        Dim KostenartNr As Integer
+        Dim Kosten As Single
+        Dim Lohnnebenkosten_pz As Single
+        Dim Verdienst As Single
+        Dim VerdienstZeit As Single
+        Dim MwSteuerID As Boolean
+        Dim MwSteuer_pz As Double
+        Dim BezugName As String
+    End Structure
+
+#End Region
+
+End Class
