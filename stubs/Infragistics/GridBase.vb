@@ -154,7 +154,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         ' Writes a cell's value into the bound row (pending until the row's edit ends).
         Friend Overridable Sub SetCellValue(cell As UltraGridCell, value As Object)
-            cell.Store(value)
+            cell.Store(value, False)
         End Sub
 
         Friend Overridable Function CellText(cell As UltraGridCell) As String
@@ -398,8 +398,9 @@ Namespace Infragistics.Win.UltraWinGrid
             End Set
         End Property
 
-        ' Puts a value into the bound row; an empty text or Nothing in a non-text column is DBNull.
-        Friend Sub Store(value As Object)
+        ' Puts a value into the bound row, pending (in an edit) or at once; an empty text or
+        ' Nothing in a non-text column is DBNull.
+        Friend Sub Store(value As Object, pending As Boolean)
             Dim drv = TryCast(_row.Item, DataRowView)
             If drv Is Nothing Then
                 TypeDescriptor.GetProperties(_row.Item)(Key).SetValue(_row.Item, value)
@@ -407,7 +408,9 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
             Dim col = drv.Row.Table.Columns(Key)
             If value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value) = "" AndAlso col IsNot Nothing AndAlso col.DataType IsNot GetType(String)) Then value = DBNull.Value
+            If pending AndAlso Not drv.IsEdit Then drv.BeginEdit()
             drv(Key) = value
+            If Not pending AndAlso drv.IsEdit Then drv.EndEdit()
         End Sub
 
         Public ReadOnly Property Text As String
@@ -423,7 +426,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim r = drv.Row
                 If r.HasVersion(DataRowVersion.Proposed) Then
                     Dim before = If(r.HasVersion(DataRowVersion.Current), r(Key, DataRowVersion.Current), DBNull.Value)
-                    Return Not UltraGridBase.SameValue(r(Key, DataRowVersion.Proposed), before)
+                    Return Not Object.Equals(r(Key, DataRowVersion.Proposed), before)
                 End If
                 Return False
             End Get
@@ -541,7 +544,7 @@ Namespace Infragistics.Win.UltraWinGrid
     Public Class CancelablePrintPreviewEventArgs
         Inherits CancelEventArgs
         Friend Sub New(grid As UltraGrid)
-            PrintDocument = New UltraGridPrintDocument(grid)
+            PrintDocument = New UltraGridPrintDocument()
             PrintLayout = grid.DisplayLayout
         End Sub
         Public ReadOnly Property DefaultLogicalPageLayoutInfo As New LogicalPageLayoutInfo()

@@ -126,6 +126,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _value As Object
         Private _filling As Boolean
         Private _sync As Boolean
+        Private _open As Boolean
 
         Public Event AfterCloseUp As EventHandler
         Public Event BeforeDropDown As EventHandler(Of CancelEventArgs)
@@ -252,18 +253,48 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public ReadOnly Property IsDroppedDown As Boolean
             Get
-                Return Cb.DroppedDown
+                Return _open
             End Get
         End Property
 
         Public Sub ToggleDropdown()
-            Cb.DroppedDown = Not Cb.DroppedDown
+            If _open Then
+                CloseUp()
+            Else
+                Open()
+            End If
+        End Sub
+
+        ' Opening raises BeforeDropDown (Cancel keeps it shut); closing raises AfterCloseUp.
+        Private Sub Open()
+            Dim c As New CancelEventArgs()
+            RaiseEvent BeforeDropDown(Me, c)
+            If c.Cancel Then Return
+            _open = True
+            If Not Cb.DroppedDown Then
+                Try
+                    Cb.DroppedDown = True
+                Catch ex As Exception
+                End Try
+            End If
+        End Sub
+
+        Private Sub CloseUp()
+            If Not _open Then Return
+            _open = False
+            If Cb.DroppedDown Then
+                Try
+                    Cb.DroppedDown = False
+                Catch ex As Exception
+                End Try
+            End If
+            RaiseEvent AfterCloseUp(Me, EventArgs.Empty)
         End Sub
 
         Public Function PerformAction(action As UltraComboAction) As Boolean
             Select Case action
                 Case UltraComboAction.CloseDropdown
-                    Cb.DroppedDown = False
+                    CloseUp()
                 Case UltraComboAction.FirstRow
                     If List.Count > 0 Then ActiveRow = Rows(0)
             End Select
@@ -289,13 +320,12 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Private Sub Cb_DropDown(sender As Object, e As EventArgs) Handles Cb.DropDown
-            Dim c As New CancelEventArgs()
-            RaiseEvent BeforeDropDown(Me, c)
-            If c.Cancel Then Cb.DroppedDown = False
+            If Not _open Then Open()
+            If Not _open Then Cb.DroppedDown = False
         End Sub
 
         Private Sub Cb_DropDownClosed(sender As Object, e As EventArgs) Handles Cb.DropDownClosed
-            RaiseEvent AfterCloseUp(Me, EventArgs.Empty)
+            CloseUp()
         End Sub
 
         Private Sub Cb_KeyDown(sender As Object, e As KeyEventArgs) Handles Cb.KeyDown

@@ -11,8 +11,10 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private WithEvents Dgv As New DataGridView()
         Private _pending As DataRowView
-        Private _deleting As Boolean
         Private _syncing As Boolean
+        Private _allowDelete As Boolean = True
+        Private _allowAdd As Boolean
+        Private _inserted As DataRowView
 
         Public Event InitializeLayout As EventHandler(Of InitializeLayoutEventArgs)
         Public Event InitializePrintPreview As EventHandler(Of CancelablePrintPreviewEventArgs)
@@ -32,6 +34,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Sub New()
             Dgv.Dock = DockStyle.Fill
             Dgv.AllowUserToAddRows = False
+            Dgv.AllowUserToDeleteRows = False
             Controls.Add(Dgv)
         End Sub
 
@@ -61,7 +64,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 _syncing = False
             End Try
             SyncAll()
-            RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout))
+            If Cm IsNot Nothing Then RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout))
         End Sub
 
         Private Sub SyncAll()
@@ -102,8 +105,8 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim add = Setting(Function(o) o.AllowAddNew, AllowAddNew.Default)
             Dim del = Setting(Function(o) o.AllowDelete, DefaultableBoolean.Default)
             Dim upd = Setting(Function(o) o.AllowUpdate, DefaultableBoolean.Default)
-            Dgv.AllowUserToAddRows = Cm IsNot Nothing AndAlso add <> AllowAddNew.Default AndAlso add <> AllowAddNew.No
-            Dgv.AllowUserToDeleteRows = del <> DefaultableBoolean.False
+            _allowAdd = add <> AllowAddNew.Default AndAlso add <> AllowAddNew.No
+            _allowDelete = del <> DefaultableBoolean.False
             Dgv.ReadOnly = upd = DefaultableBoolean.False
         End Sub
 
@@ -142,7 +145,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If b.Cancel Then Return
             Dim drv = TryCast(cell.Row.Item, DataRowView)
             If drv IsNot Nothing AndAlso _pending IsNot Nothing AndAlso _pending.Row IsNot drv.Row Then CommitRow()
-            cell.Store(value)
+            cell.Store(value, True)
             If drv IsNot Nothing Then _pending = drv
             Dgv.Invalidate()
             CellChanged(cell)
@@ -187,6 +190,11 @@ Namespace Infragistics.Win.UltraWinGrid
             MyBase.OnLeave(e)
         End Sub
 
+        Protected Overrides Sub OnValidating(e As CancelEventArgs)
+            UpdateData()
+            MyBase.OnValidating(e)
+        End Sub
+
         Public Property ActiveRow As UltraGridRow
             Get
                 If Cm Is Nothing OrElse Cm.Position < 0 OrElse Cm.Position >= Cm.Count Then Return Nothing
@@ -206,11 +214,23 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Protected Overrides Sub CmPositionChanged(sender As Object, e As EventArgs)
             If _syncing Then Return
+            If _pending IsNot Nothing AndAlso Cm.Position >= 0 AndAlso Cm.Position < Cm.Count AndAlso Cm.Current IsNot _pending Then CommitRow()
             RaiseEvent AfterRowActivate(Me, EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub CmListChanged(sender As Object, e As ListChangedEventArgs)
             If e.ListChangedType = ListChangedType.Reset OrElse e.ListChangedType = ListChangedType.ItemAdded Then ApplyFilters()
+            If e.ListChangedType = ListChangedType.ItemAdded AndAlso e.NewIndex >= 0 AndAlso e.NewIndex < Cm.Count Then
+                RowAdded(TryCast(Cm.List(e.NewIndex), DataRowView))
+            End If
+        End Sub
+
+        ' A new row was started (add row of the shown grid or AddNew on the currency manager).
+        Private Sub RowAdded(drv As DataRowView)
+            If drv Is Nothing OrElse Not drv.IsNew OrElse drv Is _inserted Then Return
+            _inserted = drv
+            _pending = drv
+            RaiseEvent AfterRowInsert(Me, New RowEventArgs(RowOf(drv)))
         End Sub
 
         Public Property ActiveCell As UltraGridCell
@@ -274,14 +294,23 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim e As New CancelablePrintPreviewEventArgs(Me)
             RaiseEvent InitializePrintPreview(Me, e)
             If e.Cancel Then Return
-            e.PrintDocument.PageInfo = e.DefaultLogicalPageLayoutInfo
-            Dim dlg As New PrintPreviewDialog()
-            dlg.Document = e.PrintDocument
+            ' The preview is a plain window listing the rows as the print would show them.
+            Dim lines As New List(Of String)
+            If Not String.IsNullOrEmpty(e.DefaultLogicalPageLayoutInfo.PageHeader) Then lines.Add(e.DefaultLogicalPageLayoutInfo.PageHeader)
+            For Each r In VisibleTable()
+                lines.Add(String.Join(vbTab, r))
+            Next
+            Dim dlg As New Form()
+            dlg.Text = e.PrintDocument.DocumentName
+            Dim tb As New TextBox()
+            tb.Multiline = True
+            tb.ReadOnly = True
+            tb.ScrollBars = ScrollBars.Both
+            tb.Dock = DockStyle.Fill
+            tb.Text = String.Join(vbCrLf, lines)
+            dlg.Controls.Add(tb)
             If e.PrintPreviewSettings.DialogWidth > 0 AndAlso e.PrintPreviewSettings.DialogHeight > 0 Then dlg.Size = New Size(e.PrintPreviewSettings.DialogWidth, e.PrintPreviewSettings.DialogHeight)
-            Try
-                dlg.Show()
-            Catch ex As Exception
-            End Try
+            dlg.Show()
         End Sub
 
         ' The shown columns and rows as text, for print and export.
@@ -334,27 +363,31 @@ Namespace Infragistics.Win.UltraWinGrid
             If Not CommitRow() Then e.Cancel = True
         End Sub
 
-        Private Sub Dgv_UserAddedRow(sender As Object, e As DataGridViewRowEventArgs) Handles Dgv.UserAddedRow
-            If Cm Is Nothing OrElse Cm.Current Is Nothing Then Return
-            _pending = TryCast(Cm.Current, DataRowView)
-            RaiseEvent AfterRowInsert(Me, New RowEventArgs(RowOf(Cm.Current)))
-        End Sub
-
-        Private Sub Dgv_UserDeletingRow(sender As Object, e As DataGridViewRowCancelEventArgs) Handles Dgv.UserDeletingRow
-            If _deleting Then Return
+        ' Down key on the last row starts a new row (the add row; AfterRowInsert).
+        ' Delete key: the selected rows (or the active row) go, unless BeforeRowsDeleted cancels.
+        Private Sub Dgv_KeyDown(sender As Object, e As KeyEventArgs) Handles Dgv.KeyDown
+            OnKeyDown(e)
+            If e.KeyCode = Keys.Down AndAlso _allowAdd AndAlso Not Dgv.ReadOnly AndAlso Cm IsNot Nothing AndAlso Cm.Position = Cm.Count - 1 Then
+                Dim cur = TryCast(Cm.Current, DataRowView)
+                If cur IsNot Nothing AndAlso cur.IsNew Then Return
+                UpdateData()
+                Cm.AddNew()
+                e.Handled = True
+                Return
+            End If
+            If e.KeyCode <> Keys.Delete OrElse Dgv.IsCurrentCellInEditMode OrElse Not _allowDelete OrElse Dgv.ReadOnly Then Return
             Dim rows = SelectedRowList()
-            If rows.Count = 0 AndAlso e.Row.DataBoundItem IsNot Nothing Then rows.Add(RowOf(e.Row.DataBoundItem))
+            If rows.Count = 0 AndAlso ActiveRow IsNot Nothing Then rows.Add(ActiveRow)
+            If rows.Count = 0 Then Return
+            e.Handled = True
             Dim b As New BeforeRowsDeletedEventArgs(rows.ToArray())
             RaiseEvent BeforeRowsDeleted(Me, b)
-            e.Cancel = b.Cancel
-            _deleting = Not b.Cancel
-        End Sub
-
-        Private Sub Dgv_UserDeletedRow(sender As Object, e As DataGridViewRowEventArgs) Handles Dgv.UserDeletedRow
-            If Not _deleting Then Return
-            If Dgv.SelectedRows.Count > 0 Then Return
-            _deleting = False
+            If b.Cancel Then Return
             _pending = Nothing
+            For Each r In rows
+                Dim drv = TryCast(r.Item, DataRowView)
+                If drv IsNot Nothing Then drv.Delete()
+            Next
             RaiseEvent AfterRowsDeleted(Me, EventArgs.Empty)
         End Sub
 
@@ -402,39 +435,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
     Public Class UltraGridPrintDocument
         Inherits PrintDocument
-
-        Private ReadOnly _grid As UltraGrid
-        Private _lines As List(Of String())
-        Private _next As Integer
-        Friend PageInfo As LogicalPageLayoutInfo
-
-        Friend Sub New(grid As UltraGrid)
-            _grid = grid
-        End Sub
-
-        Protected Overrides Sub OnBeginPrint(e As PrintEventArgs)
-            _lines = _grid.VisibleTable()
-            _next = 1
-            MyBase.OnBeginPrint(e)
-        End Sub
-
-        Protected Overrides Sub OnPrintPage(e As PrintPageEventArgs)
-            MyBase.OnPrintPage(e)
-            Dim y As Single = e.MarginBounds.Top
-            Dim h = _grid.Font.GetHeight(e.Graphics) + 2
-            If PageInfo IsNot Nothing AndAlso Not String.IsNullOrEmpty(PageInfo.PageHeader) Then
-                e.Graphics.DrawString(PageInfo.PageHeader, _grid.Font, Brushes.Black, e.MarginBounds.Left, y)
-                y += h * 2
-            End If
-            e.Graphics.DrawString(String.Join("  |  ", _lines(0)), _grid.Font, Brushes.Black, e.MarginBounds.Left, y)
-            y += h
-            While _next < _lines.Count AndAlso y + h < e.MarginBounds.Bottom
-                e.Graphics.DrawString(String.Join("  |  ", _lines(_next)), _grid.Font, Brushes.Black, e.MarginBounds.Left, y)
-                y += h
-                _next += 1
-            End While
-            e.HasMorePages = _next < _lines.Count
-        End Sub
     End Class
 
 End Namespace
