@@ -104,9 +104,9 @@ Module modM3
     ''' Teilt die Modellbäume nach der Güteansprache des Kollektivs: Qualität der BHD-Stufe (M3GueteBHD),
     ''' Güte-Teilkollektive mit Stammanteil, Güten und Längen (M3GueteStamm), Industrieholzgüte (M3GueteIL);
     ''' ohne Ansprache gilt die Güteklasse der Qualität nach BHD-Minimum (Def1Gueteklassen). Jedes
-    ''' Teilkollektiv wird nach X-Holz- und Kronenbruchanteil weiter geteilt. Das Derbholz über dem Zopf
-    ''' zählt nur, soweit es verwertbar ist: ohne den Nichtverwertbar-Anteil der Krone (NV-Tafel), bei
-    ''' Kronenholz-Baumarten nach dem Kronen-Nutzungsgrad, bei Kronenbruch gar nicht.
+    ''' Teilkollektiv wird nach X-Holz- und Kronenbruchanteil weiter geteilt. Bei Kronenholz-Baumarten
+    ''' zählt vom Derbholz über dem Zopf nur der genutzte Kronenanteil (Kronen-Nutzungsgrad) ohne den
+    ''' Nichtverwertbar-Anteil der NV-Tafel, bei Kronenbruch nichts.
     ''' Bereits vorhandene Güten (externe Einzelbäume) bleiben.
     ''' </summary>
     Public Sub VerwertbaresDerbholz(ByVal NVDaten(,,) As Single, ByRef BaKoll As clsGlobal.stcBaKollektiv, ByVal arlGueten As ArrayList, ByVal arlBaum As ArrayList)
@@ -185,11 +185,10 @@ Module modM3
         If BaKoll.XholzAnteil > 0 AndAlso baum.Bhd >= BaKoll.XholzBHD Then intX = CInt(intN * BaKoll.XholzAnteil / 100)
         Dim intK As Integer = CInt((intN - intX) * BaKoll.M3_KbruchAnteil / 100)
 
-        ' Verwertbarer Anteil des Derbholzes über dem Zopf
-        If baum.VolAzopfmR > 0 Then
-            Dim sngFaktor As Single = 1
-            If shtNV = 1 Or shtNV = 2 Then sngFaktor = 1 - clsGlobal.FnFaktorKroneAnteilNV(NVDaten, baum.Azopf, baum.Bhd, baum.Ba, baum.VolVfm, baum.VolAzopfmR)
-            If blnKrone Then sngFaktor *= baum.KronenNutzungsGrad * 0.01!
+        ' Kronenholz-Baumarten: verwertbar ist nur der genutzte Anteil der Krone ohne ihren Nichtverwertbar-Anteil
+        If blnKrone AndAlso baum.VolAzopfmR > 0 Then
+            Dim sngFaktor As Single = baum.KronenNutzungsGrad * 0.01!
+            If shtNV = 1 Or shtNV = 2 Then sngFaktor *= 1 - clsGlobal.FnFaktorKroneAnteilNV(NVDaten, baum.Azopf, baum.Bhd, baum.Ba, baum.VolVfm, baum.VolAzopfmR)
             baum.VolAzopfmR *= sngFaktor
             baum.VolAzopfoR *= sngFaktor
         End If

@@ -50,14 +50,14 @@ Module modM4
 
                 Dim arlLose As New ArrayList
                 For Each drLos As DataRow In tblLos.Rows
-                    If CShort(drLos("IDLosNr")) > 0 Then arlLose.Add(drLos)
+                    If CShort(drLos("IDLosNr")) > 0 AndAlso FnWert(drLos("HKSSorteID")) <> 5 Then arlLose.Add(drLos)
                 Next
                 Dim arlSortenKoll As New ArrayList
                 Dim htRest As New Hashtable
                 SortiereKollektiv(Key, Hieb, tblLos, arlBaum, arlSortenKoll, arlSchnitt, htRest)
                 If blnProtokoll Then clsGlobal.ProtokollEintragSchreiben("M4 Hieb " & IDHieb.ToString & ", Baumart " & Key.IdBa.ToString & ", Kollektiv " & Key.IdKollektiv.ToString & ": " & arlSortenKoll.Count.ToString & " Sortenstücke")
 
-                ' Jedes Los mit positiver Nummer muss Sortimente erhalten
+                ' Jedes Los mit positiver Nummer (außer Energieholz) muss Sortimente erhalten
                 For Each drLos As DataRow In arlLose
                     Dim v As DataRowVersion = If(drLos.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)
                     Dim shtLos As Short = CShort(drLos("IDLosNr", v))
@@ -202,8 +202,9 @@ Module modM4
 
                 Dim shtGuete As Short = If(shtSorte = 2, CShort(baum.GueteIL), FnGueteStueck(baum, h, h + sngL))
                 Dim shtVon As Short = CShort(FnWert(drLos("GuetevonID"))), shtBis As Short = CShort(FnWert(drLos("GueteBisID")))
-                If shtVon > 0 AndAlso shtGuete < shtVon Then Continue For
+                ' bessere Güten gehen in die Mindestgüte des Loses ein (wie in modOptimierung)
                 If shtBis > 0 AndAlso shtGuete > shtBis Then Continue For
+                If shtGuete < shtVon Then shtGuete = shtVon
 
                 Dim sngDm As Single = modM2.FnDurchmesser(baum, h + sngL / 2, blnMitRinde)
                 If FnWert(drLos("DmMin_cm")) > 0 AndAlso sngDm < FnWert(drLos("DmMin_cm")) Then Continue For
@@ -356,7 +357,7 @@ Module modM4
         Dim strSQL As String = "INSERT INTO ResSorterloes (IDHieb, IDBa, IDKollektiv, IDLosNr, Prioritaet, GueteID, HKSKlasseID, ESTKlasseID, Anzahl, " &
             "mDm_cmoR, mLaenge_m, Vol_EfmoR, Vol_EfmmR, EinheitMengeID, HKSSorteID, PreisBetrag, NettoErloes, MwSt_Euro, Skonto, BruttoErloes, " &
             "Abschlagpz, SortenAnteilLos_pz, SortenAnteilGesamt_pz) VALUES (?, ?, ?, ?, ?, ?, ?, 0, ?, ?, ?, ?, ?, ?, ?, 0, 0, 0, 0, 0, 0, 0, 0)"
-        For Each w() As Single In htSumme.Values
+        For Each w As Single() In htSumme.Values
             Dim shtPrio As Short = 0, shtEinheit As Short = 0
             For Each dr As DataRow In tblLos.Select("IDLosNr = " & CShort(w(0)).ToString, "", DataViewRowState.CurrentRows Or DataViewRowState.Deleted)
                 Dim v As DataRowVersion = If(dr.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)

@@ -10,7 +10,7 @@ Module modM5
         Dim arlBaKoll As New ArrayList
         Try
             clsDB.ReadM2BaKollInfo(IDHieb, arlBaKoll)
-            Dim tblSorten As DataTable = FnTabelle("SELECT IDBa, IDKollektiv, IDLosNr, GueteID, HKSKlasseID, Vol_EfmoR FROM ResSorterloes WHERE IDHieb = ? AND IDLosNr > 0", IDHieb)
+            Dim tblSorten As DataTable = FnTabelle("SELECT IDBa, IDKollektiv, IDLosNr, GueteID, HKSKlasseID, Vol_EfmoR FROM ResSorterloes WHERE IDHieb = ?", IDHieb)
             If tblSorten.Rows.Count = 0 Then Return "FEHLER M5: Keine Sortenergebnisse im Hieb " & IDHieb.ToString & ", Lose neu berechnen !"
             Dim tblPreis As DataTable = FnTabelle("SELECT IDBa, IDKollektiv, IDLosNr, IDGuete, FlagDPreis, Dpreis, Skonto_pz, MwSt_pz, EinheitMengeID FROM M5Holzpreise WHERE IDHieb = ?", IDHieb)
             Dim tblKlPreis As DataTable = FnTabelle("SELECT IDBa, IDKollektiv, IDLosNr, IDGuete, HKSKlID, Preis FROM M5KLPreise WHERE IDHieb = ?", IDHieb)
