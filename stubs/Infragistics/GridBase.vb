@@ -48,9 +48,30 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public Sub SetDataBinding(dataSource As Object, dataMember As String)
             _dataSource = dataSource
-            _dataMember = If(dataMember, "")
+            _dataMember = Canonical(dataSource, If(dataMember, ""))
             Rebind()
         End Sub
+
+        ' Table and relation names as the DataSet spells them, so that controls bound to the
+        ' same list share one currency manager whatever case the caller wrote.
+        Private Shared Function Canonical(dataSource As Object, member As String) As String
+            Dim ds = TryCast(dataSource, DataSet)
+            If ds Is Nothing OrElse member = "" Then Return member
+            Dim parts = member.Split("."c)
+            Dim t = ds.Tables(parts(0))
+            If t Is Nothing Then Return member
+            parts(0) = t.TableName
+            For i = 1 To parts.Length - 1
+                Dim rel As DataRelation = Nothing
+                For Each r As DataRelation In t.ChildRelations
+                    If String.Equals(r.RelationName, parts(i), StringComparison.OrdinalIgnoreCase) Then rel = r
+                Next
+                If rel Is Nothing Then Return String.Join(".", parts)
+                parts(i) = rel.RelationName
+                t = rel.ChildTable
+            Next
+            Return String.Join(".", parts)
+        End Function
 
         Friend ReadOnly Property DataMemberPath As String
             Get
