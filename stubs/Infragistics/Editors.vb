@@ -95,6 +95,7 @@ Namespace Infragistics.Win.UltraWinEditors
             End Get
             Set(value As String)
                 Cb.Text = value
+                If Cb.SelectedIndex < 0 AndAlso Not LimitToList Then _value = value
             End Set
         End Property
 
@@ -192,8 +193,9 @@ Namespace Infragistics.Win.UltraWinEditors
                 End Select
             End Get
             Set(v As Object)
-                _null = v Is Nothing OrElse TypeOf v Is DBNull OrElse (TypeOf v Is String AndAlso CStr(v) = "")
-                Dim d = If(_null, 0D, CDec(v))
+                _null = Nullable AndAlso (v Is Nothing OrElse TypeOf v Is DBNull OrElse (TypeOf v Is String AndAlso CStr(v) = ""))
+                If v Is Nothing OrElse TypeOf v Is DBNull OrElse (TypeOf v Is String AndAlso CStr(v) = "") Then v = 0D
+                Dim d = CDec(v)
                 Nud.Value = Math.Min(Nud.Maximum, Math.Max(Nud.Minimum, d))
                 If _null Then Nud.Text = ""
             End Set
@@ -202,6 +204,15 @@ Namespace Infragistics.Win.UltraWinEditors
         Public Sub SelectAll()
             Nud.Select(0, Nud.Text.Length)
         End Sub
+
+        Public Overrides Property Text As String
+            Get
+                Return Nud.Text
+            End Get
+            Set(value As String)
+                Me.Value = value
+            End Set
+        End Property
     End Class
 
     Public Class UltraTextEditor

@@ -227,6 +227,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
             Set(value As String)
                 Cb.Text = value
+                If Cb.SelectedIndex < 0 Then _value = If(ValueOf(value), CObj(value))
             End Set
         End Property
 
