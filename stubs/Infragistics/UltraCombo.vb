@@ -89,6 +89,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Inherits UltraDropDownBase
 
         Private _active As UltraGridRow
+        Private _busy As Boolean
 
         Public Event AfterCloseUp As EventHandler(Of DropDownEventArgs)
         Public Event BeforeDropDown As EventHandler(Of CancelEventArgs)
@@ -110,12 +111,23 @@ Namespace Infragistics.Win.UltraWinGrid
             _active = Nothing
         End Sub
 
-        ' The grid chose a value in a column that uses this list.
+        ' The grid chose a value in a column that uses this list: a changed choice raises
+        ' RowSelected and AfterCloseUp (not again while their handlers run).
         Friend Sub SelectValue(value As Object)
             Dim i = FindValue(value)
-            _active = If(i < 0, Nothing, RowOf(List(i)))
-            RaiseEvent RowSelected(Me, New RowSelectedEventArgs(_active))
-            RaiseEvent AfterCloseUp(Me, New DropDownEventArgs())
+            Dim r = If(i < 0, Nothing, RowOf(List(i)))
+            If r Is _active OrElse _busy Then
+                _active = r
+                Return
+            End If
+            _active = r
+            _busy = True
+            Try
+                RaiseEvent RowSelected(Me, New RowSelectedEventArgs(r))
+                RaiseEvent AfterCloseUp(Me, New DropDownEventArgs())
+            Finally
+                _busy = False
+            End Try
         End Sub
     End Class
 
