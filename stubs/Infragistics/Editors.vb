@@ -54,7 +54,7 @@ Namespace Infragistics.Win.UltraWinEditors
                 For Each it In Items.List
                     Cb.Items.Add(it.ToString())
                 Next
-                Show(_value)
+                ShowValue(_value)
             Finally
                 _filling = False
             End Try
@@ -68,7 +68,7 @@ Namespace Infragistics.Win.UltraWinEditors
             Return -1
         End Function
 
-        Private Sub Show(value As Object)
+        Private Sub ShowValue(value As Object)
             Dim i = Find(value)
             Cb.SelectedIndex = If(i < Cb.Items.Count, i, -1)
             If i < 0 Then Cb.Text = UltraWinGrid.UltraGridBase.TextOf(value)
@@ -82,7 +82,7 @@ Namespace Infragistics.Win.UltraWinEditors
                 _value = v
                 _filling = True
                 Try
-                    Show(v)
+                    ShowValue(v)
                 Finally
                     _filling = False
                 End Try
@@ -133,7 +133,7 @@ Namespace Infragistics.Win.UltraWinEditors
             Host(Nud)
         End Sub
 
-        Public Property BorderStyle As UIElementBorderStyle
+        Public Shadows Property BorderStyle As UIElementBorderStyle
         Public Property DisplayStyle As EmbeddableElementDisplayStyle
         Public Property MaskClipMode As MaskMode
         Public Property Nullable As Boolean

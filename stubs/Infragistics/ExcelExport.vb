@@ -22,6 +22,7 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
         End Sub
 
         Public Function Export(grid As UltraGrid, fileName As String) As Infragistics.Excel.Workbook
+            If Path.DirectorySeparatorChar = "/"c Then fileName = fileName.Replace("\"c, "/"c)
             grid.UpdateData()
             Dim sb As New StringBuilder()
             For Each line In grid.VisibleTable()

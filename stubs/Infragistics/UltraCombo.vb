@@ -202,13 +202,13 @@ Namespace Infragistics.Win.UltraWinGrid
                     Cb.Items.Add(ItemText(o))
                 Next
                 Cb.EndUpdate()
-                Show(_value)
+                ShowValue(_value)
             Finally
                 _filling = False
             End Try
         End Sub
 
-        Private Sub Show(value As Object)
+        Private Sub ShowValue(value As Object)
             Dim i = FindValue(value)
             If i >= Cb.Items.Count Then i = -1
             Cb.SelectedIndex = i
@@ -224,7 +224,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 _value = v
                 _filling = True
                 Try
-                    Show(v)
+                    ShowValue(v)
                 Finally
                     _filling = False
                 End Try
