@@ -54,7 +54,7 @@ Namespace Infragistics.Win.UltraWinEditors
                 For Each it In Items.List
                     Cb.Items.Add(it.ToString())
                 Next
-                Show(_value)
+                ShowValue(_value)
             Finally
                 _filling = False
             End Try
@@ -68,7 +68,7 @@ Namespace Infragistics.Win.UltraWinEditors
             Return -1
         End Function
 
-        Private Sub Show(value As Object)
+        Private Sub ShowValue(value As Object)
             Dim i = Find(value)
             Cb.SelectedIndex = If(i < Cb.Items.Count, i, -1)
             If i < 0 Then Cb.Text = UltraWinGrid.UltraGridBase.TextOf(value)
@@ -82,7 +82,7 @@ Namespace Infragistics.Win.UltraWinEditors
                 _value = v
                 _filling = True
                 Try
-                    Show(v)
+                    ShowValue(v)
                 Finally
                     _filling = False
                 End Try
@@ -95,6 +95,7 @@ Namespace Infragistics.Win.UltraWinEditors
             End Get
             Set(value As String)
                 Cb.Text = value
+                If Cb.SelectedIndex < 0 AndAlso Not LimitToList Then _value = value
             End Set
         End Property
 
@@ -132,7 +133,7 @@ Namespace Infragistics.Win.UltraWinEditors
             Host(Nud)
         End Sub
 
-        Public Property BorderStyle As UIElementBorderStyle
+        Public Shadows Property BorderStyle As UIElementBorderStyle
         Public Property DisplayStyle As EmbeddableElementDisplayStyle
         Public Property MaskClipMode As MaskMode
         Public Property Nullable As Boolean
@@ -192,8 +193,9 @@ Namespace Infragistics.Win.UltraWinEditors
                 End Select
             End Get
             Set(v As Object)
-                _null = v Is Nothing OrElse TypeOf v Is DBNull OrElse (TypeOf v Is String AndAlso CStr(v) = "")
-                Dim d = If(_null, 0D, CDec(v))
+                _null = Nullable AndAlso (v Is Nothing OrElse TypeOf v Is DBNull OrElse (TypeOf v Is String AndAlso CStr(v) = ""))
+                If v Is Nothing OrElse TypeOf v Is DBNull OrElse (TypeOf v Is String AndAlso CStr(v) = "") Then v = 0D
+                Dim d = CDec(v)
                 Nud.Value = Math.Min(Nud.Maximum, Math.Max(Nud.Minimum, d))
                 If _null Then Nud.Text = ""
             End Set
@@ -202,6 +204,15 @@ Namespace Infragistics.Win.UltraWinEditors
         Public Sub SelectAll()
             Nud.Select(0, Nud.Text.Length)
         End Sub
+
+        Public Overrides Property Text As String
+            Get
+                Return Nud.Text
+            End Get
+            Set(value As String)
+                Me.Value = value
+            End Set
+        End Property
     End Class
 
     Public Class UltraTextEditor
