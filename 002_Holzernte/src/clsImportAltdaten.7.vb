@@ -3,7 +3,6 @@ Partial Public Class clsImportAltdaten
 #Region "Attribute"
 
 
-    Public Property tblZuordnungHiebID As DataTable
 #End Region
 
 #Region "Datenbank-Import"
