@@ -1,0 +1,16 @@
+-- FORSTAMT.MDB of a Holzernte 7.1 installation: its initialisation and the default data the import reads.
+CREATE TABLE INI(Staat_Nr SHORT,Land_Nr SHORT,Forstamt_Nr SHORT);
+CREATE TABLE Sortimente(Herkunft_Nr SINGLE,Datum DATETIME,Ba_Nr SHORT,Sortiment TEXT(255),HKS_Sorte_Nr SHORT,Masse_Einheit_Nr SHORT,HKSGut_von_Nr SHORT,HKSGut_bis_Nr SHORT,NaechstAbschnittC YESNO,Klammerstamm YESNO,Baumfallende YESNO,KranBaum YESNO,KranKrone YESNO,Lang_Min SINGLE,Lang_Max SINGLE,Lang_Zugabe SINGLE,Lang_ZugabeEinheit TEXT(255),Lang_Rund SINGLE,Dm_Min SHORT,Dm_Max SHORT,Zopf_Min SHORT,Zopf_Max SHORT,entrindet YESNO,Mittenring YESNO,vermessen YESNO,abgelaengt YESNO,gesetzt YESNO,abgelegt YESNO,Bemerkung TEXT(255));
+CREATE TABLE Holzpreise(Herkunft_Nr SINGLE,Herkunft TEXT(255),Datum DATETIME,Ba SHORT,Sortiment TEXT(255),HKS_Sorte_Nr SHORT,HKS_Guete_Nr SHORT,Kaeufer TEXT(255),Masse_Einheit_Nr SHORT,Erloes_Einheit_Nr SHORT,DPreis SINGLE,L1a SINGLE,L1b1 SINGLE,L1b2 SINGLE,L2a SINGLE,L2b SINGLE,L3a SINGLE,L3b SINGLE,L4 SINGLE,L5 SINGLE,L6 SINGLE,C_HolzAbschlag SINGLE,CGW_HolzAbschlag SINGLE,D_Holzpreis SINGLE,ZuAbschlag SINGLE,AbzugfHiR SINGLE,Skonto SINGLE,Bemerkung TEXT(255));
+CREATE TABLE Verfahren(Herkunft_Nr SINGLE,Verfahrens_Nr SHORT,Verfahrens_Name TEXT(255),Bemerkung TEXT(255),Herkunft TEXT(255),Datum DATETIME);
+CREATE TABLE Abschnitt(Herkunft_Nr SINGLE,VerfahrensNr SHORT,Ab_Nr SHORT,Ab_Art SHORT,Einsatz_Nr SHORT,Lohnform_Nr SHORT,Flaechenanteil SINGLE,Begrenzungsart_Nr SHORT,Begrenzung TEXT(255),Ba SHORT);
+CREATE TABLE Kosten_EST(Herkunft_Nr SINGLE,VerfahrensNr SHORT,Ab_Nr SHORT,Stundenlohn SINGLE,MS SINGLE,LNK SINGLE,Vorliefentf_IL SINGLE,Vorliefentf_IS SINGLE,Stosslaenge SINGLE,entrindet YESNO,ab_Klasse SHORT,imSaft SHORT,ausserSaft SHORT,nachtraeglich SHORT,Zeitgrad SINGLE,Rotte SHORT,Unternehmer_Zu SINGLE,MWSt SINGLE);
+CREATE TABLE Kosten_Seil(Herkunft_nr SINGLE,Verfahrensnr SHORT,Ab_Nr SHORT,Tarif_Nr SHORT,RueckEntf SHORT,KorrFakt SINGLE,LNK SINGLE,Mietsatz SINGLE,Zeitgrad SINGLE,Unternehmer_Zu SINGLE,MWSt SINGLE);
+CREATE TABLE Kosten_Stuecklohn(Herkunft_Nr SINGLE,VerfahrensNr SHORT,Ab_Nr SHORT,Kostenart_Nr SHORT,Kostenart TEXT(255),Ma_Name TEXT(255),TarifHerkunft_Nr SHORT,Ma_Nr SHORT,Tarif_Nr SHORT,Bezug_Nr SHORT,Einheit_Nr SHORT,LohnKosten SINGLE,Sachkosten SINGLE,GeldEinheit_Nr SHORT,MwSt SINGLE,Rotte SHORT,LNK SINGLE);
+CREATE TABLE Kosten_Zeitlohn(Herkunft_Nr SINGLE,VerfahrensNr SHORT,Ab_Nr SHORT,Ma_Nr SHORT,Tarif_Nr SHORT,Bezug_Nr SHORT,FAS_MAS SINGLE,Leistung_Einheit_Nr SHORT,Leistung_Masch SINGLE,ArbZeit SINGLE,MSZeit SINGLE,Lohn SINGLE,LNK SINGLE,Mietsatz SINGLE,Sonst_Kosten SINGLE,Rotte SHORT,Unternehmer_Zu SINGLE,MWSt SINGLE);
+INSERT INTO INI VALUES (71,7,71);
+INSERT INTO Sortimente VALUES (71,NULL,91,'Stammholz',1,1,3,4,0,0,0,0,0,4,20,1,'cm',0.5,10,60,0,0,0,0,-1,0,0,0,'Vorgabe 7.1');
+INSERT INTO Holzpreise VALUES (71,'Forstamt 71',NULL,91,'Stammholz',1,3,'Säge Nord',1,1,0,0,55,60,0,0,0,0,0,0,0,0,0,0,-5,0,2,NULL);
+INSERT INTO Verfahren VALUES (71,3,'Harvester','Vorgabe 7.1','Forstamt 71',NULL);
+INSERT INTO Abschnitt VALUES (71,3,1,10,1,1,100,0,'0',91),(71,3,2,30,1,1,100,0,'0',91);
+INSERT INTO Kosten_Zeitlohn VALUES (71,3,1,4,0,1,1.2,1,8,6,5,25,30,60,0,1,0,19),(71,3,2,5,0,1,1.0,1,6,6,5,24,30,55,0,1,0,19);
