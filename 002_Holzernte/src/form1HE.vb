@@ -18,6 +18,10 @@ Public Class form1HE
         frm.Show()
     End Sub
 
+    Private Sub AdministrationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdministrationToolStripMenuItem.Click
+        ZeigeForm(New formadmin, AdministrationToolStripMenuItem)
+    End Sub
+
     Private Sub EinstellungenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EinstellungenToolStripMenuItem.Click
         ZeigeForm(New formConfig, EinstellungenToolStripMenuItem)
     End Sub
