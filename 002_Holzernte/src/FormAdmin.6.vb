@@ -131,27 +131,16 @@ Partial Public Class formadmin
     ''' matching row to IniM0Formigkeit.
     ''' </summary>
     Private Sub ugrBaumzu_AfterRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles ugrBaumzu.AfterRowUpdate
-        ' Stays 1 when IniM0Formigkeit has no rows, so the first entry gets key 1.
-        Dim lngMaxKey As Integer = 1
+        ' The key of the new IniM0Formigkeit row: the IDBa of the new species.
+        Dim lngMaxKey As Integer
         Try
             ' VB's And does not short-circuit, so dbupdate always runs, even when blnBaumzuNew is
             ' False. The flag only decides whether the extra insert follows, and that insert runs
             ' only if the save succeeded.
             If blnBaumzuNew And dbupdate(daBazu, dsAdmin, ugrBaumzu, "Def1Bazu") Then
-                DbConnection1.Open()
-                ' Sorting descending puts the highest IdBa first, so a single Read gives the
-                ' current maximum.
-                strsql = "SELECT IdBa FROM IniM0Formigkeit ORDER BY IdBa DESC"
-                clsDB.sqlCommand = New OleDbCommand(strsql, DbConnection1)
-                clsDB.reader = clsDB.sqlCommand.ExecuteReader()
-                If clsDB.reader.HasRows Then
-                    clsDB.reader.Read()
-                    ' The next key is the highest IdBa in IniM0Formigkeit plus one: a maximum of
-                    ' 41 gives 42. It is taken from this table, not from the IDBa cell of the new
-                    ' grid row.
-                    lngMaxKey = CInt(clsDB.reader.GetValue(0)) + 1
-                End If
-                clsDB.reader.Close()
+                ' The connection stays open from the load, so it is opened only when closed.
+                If DbConnection1.State = ConnectionState.Closed Then DbConnection1.Open()
+                lngMaxKey = CInt(e.Row.Cells("IDBa").Value)
                 ' Every new species gets IDFormigkeit 10 here.
                 strsql = "INSERT INTO IniM0Formigkeit(IdBa, IDFormigkeit) VALUES(" & lngMaxKey & ",10)"
                 clsDB.sqlCommand = New OleDbCommand(strsql, DbConnection1)

@@ -55,10 +55,10 @@ Partial Public Class formadmin
             If DbConnection1.State = ConnectionState.Closed Then DbConnection1.Open()
 
             'Stückvolumen: Datenmodifikationen absenden
-            daDef1TarifStueck.Update(dsAdmin, "Def1TarifStueck")
-            ' Tariffs are sent before their value rows. Each Update sends all pending changes of
-            ' its table, not only the row that raised the event.
+            ' Value rows are sent before their tariffs, children before the parent. Each Update
+            ' sends all pending changes of its table, not only the row that raised the event.
             daDef1TarifStueckWert.Update(dsAdmin, "Def1TarifStueckWert")
+            daDef1TarifStueck.Update(dsAdmin, "Def1TarifStueck")
         Catch ex As Exception
             MsgBox(ex.Message)
             ' RejectChanges drops unsaved inserts and restores deleted and edited rows, so the
@@ -163,10 +163,10 @@ Partial Public Class formadmin
             If DbConnection1.State = ConnectionState.Closed Then DbConnection1.Open()
 
             'Zeitvolumen: Datenmodifikationen absenden
-            daDef1TarifZeit.Update(dsAdmin, "Def1TarifZeit")
-            ' Time tariffs are sent before their value rows; every pending change of both tables
+            ' Value rows are sent before their time tariffs; every pending change of both tables
             ' goes out, not only the deleted rows.
             daDef1TarifZeitWert.Update(dsAdmin, "Def1TarifZeitWert")
+            daDef1TarifZeit.Update(dsAdmin, "Def1TarifZeit")
         Catch ex As Exception
             MsgBox(ex.Message)
             ' Rows already written by a successful Update are accepted and stay saved; everything

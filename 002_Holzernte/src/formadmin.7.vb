@@ -194,7 +194,8 @@ Partial Public Class formadmin
                     ' status true means that this row was selected as standard before --> now no standard
                     If Not CBool(e.Cell.Value) Then
                         Lib_global.strsql = "SELECT IDMWST, Prozentsatz, Standard FROM Def1MWSTSatz WHERE Standard = " & clsDB.intTrue
-                        DbConnection1.Open()
+                        ' The connection stays open from the load, so it is opened only when closed.
+                        If DbConnection1.State = ConnectionState.Closed Then DbConnection1.Open()
                         clsDB.sqlCommand = New OleDbCommand(Lib_global.strsql, DbConnection1)
                         clsDB.reader = clsDB.sqlCommand.ExecuteReader()
                         ' Only the first Standard row is read. If several rows are already

@@ -173,7 +173,7 @@ Partial Public Class formadmin
     ''' the user types anything, and the cursor moves to the description cell.
     ''' </summary>
     Private Sub ugrAbschlag_AfterRowInsert(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles ugrAbschlag.AfterRowInsert
-        e.Row.Cells("ID").Value = GetLast("ID", "Def1Abschlag") + 1
+        e.Row.Cells("ID").Value = GetLast("IDZuAb", "Def1ZuAbschlagEH") + 1
         e.Row.Cells("Abschlagsbezeichnung").Activate()
     End Sub
 

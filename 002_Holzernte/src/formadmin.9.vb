@@ -34,10 +34,10 @@ Partial Public Class formadmin
     Private Sub ugrLohnStunde_AfterRowInsert(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) _
         Handles ugrLohnStunde.AfterRowInsert
 
-        ' The key is one more than GetLast returns for ID in Def1LohnStunde. If it returns 41, the
+        ' The key is one more than GetLast returns for IDStdLohn in Def1LohnStunde. If it returns 41, the
         ' new row gets 42. It is set before focus moves to StdLohn, so the row has its key before
         ' any value is typed.
-        e.Row.Cells("ID").Value = GetLast("ID", "Def1LohnStunde") + 1
+        e.Row.Cells("ID").Value = GetLast("IDStdLohn", "Def1LohnStunde") + 1
         e.Row.Cells("StdLohn").Activate()
 
     End Sub
@@ -135,7 +135,7 @@ Partial Public Class formadmin
     Private Sub ugrLohnTarif_AfterRowInsert(ByVal sender As Object, _
             ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles ugrLohnTarif.AfterRowInsert
         '' GetLast Procedure in Lib_global Module
-        e.Row.Cells("ID").Value = GetLast("ID", "Def1LohnTarif") + 1
+        e.Row.Cells("ID").Value = GetLast("IDEHLohn", "Def1LohnTarif") + 1
         e.Row.Cells("EHLohnID").Activate()
     End Sub
     ''' <summary>

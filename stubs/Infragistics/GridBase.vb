@@ -108,6 +108,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 AddHandler Cm.PositionChanged, AddressOf CmPositionChanged
                 AddHandler Cm.ListChanged, AddressOf CmListChanged
                 Dim band = DisplayLayout.Bands(0)
+                Dim tl = TryCast(Cm.List, ITypedList)
+                If tl IsNot Nothing Then band.KeyFromList(tl.GetListName(Nothing))
                 For Each p As PropertyDescriptor In Cm.GetItemProperties()
                     If GetType(IList).IsAssignableFrom(p.PropertyType) OrElse GetType(IListSource).IsAssignableFrom(p.PropertyType) Then Continue For
                     band.Columns(p.Name).Band = band
@@ -279,6 +281,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend ReadOnly Owner As UltraGridBase
         Friend Item As Object
         Private ReadOnly _cells As CellsCollection
+        ' A row of a child band: its band and the row it belongs to.
+        Friend ChildBand As UltraGridBand
+        Friend Parent As UltraGridRow
 
         Friend Sub New(owner As UltraGridBase, item As Object)
             Me.Owner = owner
@@ -294,6 +299,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public ReadOnly Property Band As UltraGridBand
             Get
+                If ChildBand IsNot Nothing Then Return ChildBand
                 Return Owner.DisplayLayout.Bands(0)
             End Get
         End Property
@@ -313,12 +319,12 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public ReadOnly Property ParentRow As UltraGridRow
             Get
-                Return Nothing
+                Return Parent
             End Get
         End Property
 
         Public Function HasParent() As Boolean
-            Return False
+            Return Parent IsNot Nothing
         End Function
 
         Public Function HasPrevSibling() As Boolean

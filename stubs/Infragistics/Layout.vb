@@ -218,6 +218,17 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
 
         Public ReadOnly Property Key As String
+
+        ' The code tells bands apart by their text: the band's key.
+        Public Overrides Function ToString() As String
+            Return Key
+        End Function
+
+        ' A band the designer left without a key takes the name of the list bound to it.
+        Friend Sub KeyFromList(name As String)
+            If String.IsNullOrEmpty(_Key) Then _Key = name
+        End Sub
+
         Private ReadOnly _columns As ColumnsCollection
         Public ReadOnly Property Columns As ColumnsCollection
             Get

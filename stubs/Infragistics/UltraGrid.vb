@@ -15,6 +15,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _allowDelete As Boolean = True
         Private _allowAdd As Boolean
         Private _inserted As DataRowView
+        Private ReadOnly _unhookChildren As New List(Of Action)
+        Private _childrenBound As Boolean
 
         Public Event InitializeLayout As EventHandler(Of InitializeLayoutEventArgs)
         Public Event InitializePrintPreview As EventHandler(Of CancelablePrintPreviewEventArgs)
@@ -64,6 +66,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 _syncing = False
             End Try
             SyncAll()
+            BindChildBands()
             If Cm IsNot Nothing Then RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout))
         End Sub
 
@@ -219,6 +222,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Protected Overrides Sub CmListChanged(sender As Object, e As ListChangedEventArgs)
+            If Not _childrenBound AndAlso Cm.Count > 0 Then BindChildBands()
             If e.ListChangedType = ListChangedType.Reset OrElse e.ListChangedType = ListChangedType.ItemAdded Then ApplyFilters()
             If e.ListChangedType = ListChangedType.ItemAdded AndAlso e.NewIndex >= 0 AndAlso e.NewIndex < Cm.Count Then
                 RowAdded(TryCast(Cm.List(e.NewIndex), DataRowView))
@@ -226,11 +230,42 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         ' A new row was started (add row of the shown grid or AddNew on the currency manager).
-        Private Sub RowAdded(drv As DataRowView)
+        Private Sub RowAdded(drv As DataRowView, Optional childBand As UltraGridBand = Nothing)
             If drv Is Nothing OrElse Not drv.IsNew OrElse drv Is _inserted Then Return
             _inserted = drv
+            Dim row = RowOf(drv)
+            If childBand IsNot Nothing Then
+                row.ChildBand = childBand
+                row.Parent = ActiveRow
+            End If
             _pending = drv
-            RaiseEvent AfterRowInsert(Me, New RowEventArgs(RowOf(drv)))
+            RaiseEvent AfterRowInsert(Me, New RowEventArgs(row))
+        End Sub
+
+        ' Child bands (the relations of the bound rows): a row added to a relation's list under the
+        ' active row (AddNew on its currency manager) is a new row of that band, named after the
+        ' relation; it is committed like a row of band 0.
+        Private Sub BindChildBands()
+            For Each unhook In _unhookChildren
+                unhook()
+            Next
+            _unhookChildren.Clear()
+            ' Mono makes a child list only under a current row.
+            _childrenBound = Cm IsNot Nothing AndAlso Cm.Count > 0
+            If Not _childrenBound Then Return
+            Dim n = 1
+            For Each p As PropertyDescriptor In Cm.GetItemProperties()
+                If Not GetType(IList).IsAssignableFrom(p.PropertyType) Then Continue For
+                Dim ccm = DirectCast(Context()(DataSource, If(DataMemberPath = "", p.Name, DataMemberPath & "." & p.Name)), CurrencyManager)
+                Dim band = DisplayLayout.Bands(n)
+                band.KeyFromList(p.Name)
+                n += 1
+                Dim h As ListChangedEventHandler = Sub(s, e)
+                                                       If e.ListChangedType = ListChangedType.ItemAdded AndAlso e.NewIndex >= 0 AndAlso e.NewIndex < ccm.Count Then RowAdded(TryCast(ccm.List(e.NewIndex), DataRowView), band)
+                                                   End Sub
+                AddHandler ccm.ListChanged, h
+                _unhookChildren.Add(Sub() RemoveHandler ccm.ListChanged, h)
+            Next
         End Sub
 
         Public Property ActiveCell As UltraGridCell
