@@ -17,6 +17,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _inserted As DataRowView
         Private ReadOnly _unhookChildren As New List(Of Action)
         Private _childrenBound As Boolean
+        ' While BeforeCellUpdate runs, the cell's text is the text being entered.
+        Private _editCell As UltraGridCell
+        Private _editText As String
 
         Public Event InitializeLayout As EventHandler(Of InitializeLayoutEventArgs)
         Public Event InitializePrintPreview As EventHandler(Of CancelablePrintPreviewEventArgs)
@@ -137,6 +140,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Function
 
         Friend Overrides Function CellText(cell As UltraGridCell) As String
+            If cell Is _editCell Then Return _editText
             Dim dd = ValueList(cell.Key)
             If dd IsNot Nothing Then Return dd.DisplayOf(cell.Value)
             Return TextOf(cell.Value)
@@ -144,7 +148,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Friend Overrides Sub SetCellValue(cell As UltraGridCell, value As Object)
             Dim b As New BeforeCellUpdateEventArgs(cell)
-            RaiseEvent BeforeCellUpdate(Me, b)
+            BeforeUpdate(b, TextOf(value))
             If b.Cancel Then Return
             Dim drv = TryCast(cell.Row.Item, DataRowView)
             If drv IsNot Nothing AndAlso _pending IsNot Nothing AndAlso _pending.Row IsNot drv.Row Then CommitRow()
@@ -379,8 +383,18 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim cell = CellAt(e.RowIndex, e.ColumnIndex)
             If cell Is Nothing Then Return
             Dim b As New BeforeCellUpdateEventArgs(cell)
-            RaiseEvent BeforeCellUpdate(Me, b)
+            BeforeUpdate(b, Convert.ToString(e.FormattedValue))
             If b.Cancel Then Dgv.CancelEdit()
+        End Sub
+
+        Private Sub BeforeUpdate(b As BeforeCellUpdateEventArgs, text As String)
+            _editCell = b.Cell
+            _editText = text
+            Try
+                RaiseEvent BeforeCellUpdate(Me, b)
+            Finally
+                _editCell = Nothing
+            End Try
         End Sub
 
         Private Sub Dgv_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles Dgv.CellValueChanged

@@ -43,8 +43,12 @@ Public Class AdministrationTests
 
     ''' <summary>Starts a new row in the grid's list (AfterRowInsert) and returns it.</summary>
     Private Function Neu(ByVal ugr As UltraGrid, Optional ByVal strListe As String = "") As UltraGridRow
+        Dim row As UltraGridRow = Nothing
+        Dim h As EventHandler(Of RowEventArgs) = Sub(s, e) row = e.Row
+        AddHandler ugr.AfterRowInsert, h
         frm.BindingContext(ugr.DataSource, strListe).AddNew()
-        Return ugr.ActiveRow
+        RemoveHandler ugr.AfterRowInsert, h
+        Return row
     End Function
 
     ''' <summary>The Delete key on the row in the shown grid.</summary>
@@ -175,12 +179,13 @@ Public Class AdministrationTests
 
             For Each intBis In {20, 40}
                 Dim wert = Neu(ugr, "Def1TarifZeit.TarifZeitZeitWert")
+                wert.Cells("SortimentID").Value = 0
                 wert.Cells("BezugVon").Value = intBis - 20
                 wert.Cells("BezugBis").Value = intBis
                 wert.Cells("WertArbeiter").Value = intBis / 10
                 ugr.UpdateData()
             Next
-            Assert.Equal("0|20|2.0" & vbLf & "20|40|4.0", Wert("SELECT BezugVon, BezugBis, WertArbeiter FROM Def1TarifZeitWert WHERE IDTarifNr = " & strNr & " ORDER BY BezugVon"))
+            Assert.Equal("0|20|2" & vbLf & "20|40|4", Wert("SELECT BezugVon, BezugBis, WertArbeiter FROM Def1TarifZeitWert WHERE IDTarifNr = " & strNr & " ORDER BY BezugVon"))
 
             Loesche(ugr, Zeile(ugr, "IDTarifNr", strNr))
             Assert.Empty(m.Texte)
@@ -198,7 +203,8 @@ Public Class AdministrationTests
             dgv.CurrentCell = dgv.Rows(17).Cells("BiomasseKorrFaktor")
             dgv.CurrentCell.Value = 1.5F
             dgv.CurrentCell = dgv.Rows(0).Cells("BiomasseKorrFaktor")
-            Application.DoEvents()
+            ' Leaving the edited row validates it; Mono's DataGridView never raises RowValidated.
+            GetType(DataGridView).GetMethod("OnRowValidated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New DataGridViewCellEventArgs(2, 17)})
             Assert.Empty(m.Texte)
         End Using
         Assert.Equal("1.5", Wert("SELECT BiomasseKorrFaktor FROM zDef_BioKompBA WHERE IDBAHolzernte = 18"))
