@@ -88,6 +88,22 @@ Public Class AdministrationTests
         End Using
     End Sub
 
+    <Theory>
+    <InlineData("ugrAbschlag", "Abschlagsbezeichnung", "Def1ZuAbschlagEH", "IDZuAb")>
+    <InlineData("ugrLohnStunde", "Bezeichnung", "Def1LohnStunde", "IDStdLohn")>
+    <InlineData("ugrLohnTarif", "LohnTarif", "Def1LohnTarif", "IDEHLohn")>
+    Public Sub NeueZeilenBekommenDenNaechstenSchluessel(ByVal strGrid As String, ByVal strSpalte As String, ByVal strTabelle As String, ByVal strID As String)
+        Dim ugr = Grid(strGrid)
+        Using m As New Meldungen
+            For Each strText In {"erste", "zweite"}
+                Neu(ugr).Cells(strSpalte).Value = strText
+                ugr.UpdateData()
+            Next
+            Assert.Empty(m.Texte)
+        End Using
+        Assert.Equal("1|erste" & vbLf & "2|zweite", Wert("SELECT " & strID & ", Germ FROM " & strTabelle & " ORDER BY " & strID))
+    End Sub
+
     <Fact>
     Public Sub ZweiterStandardWirdAbgewiesen()
         Dim ugr = Grid("ugrMWSTSatz")
@@ -221,6 +237,15 @@ Public Class AdministrationTests
         End Using
         Dim Zeilen = File.ReadAllLines(strDatei)
         Assert.Equal(1 + CInt(Wert("SELECT Count(*) FROM Def1Zahlbed")), Zeilen.Length)
+    End Sub
+
+    <Fact>
+    Public Sub ZurueckSchliesstDieAdministration()
+        Dim mnu As ToolStripMenuItem = Teil(haupt, "AdministrationToolStripMenuItem")
+        Assert.False(mnu.Enabled)
+        CType(Teil(frm, "btnZurtbctrladmin"), Button).PerformClick()
+        Assert.Empty(haupt.MdiChildren)
+        Assert.True(mnu.Enabled)
     End Sub
 
 End Class
