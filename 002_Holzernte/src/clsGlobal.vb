@@ -26,6 +26,11 @@ Public Class clsGlobal
 		SerieErgebnis = 2
 		HiebParameter = 3
         Sortentafel = 4
+        ' The names formReport reads the same values by.
+        enuReportTyp1Sortenbericht = VorkalkulationErgebnis
+        enuReportTyp2Sorten_Klasse = SerieErgebnis
+        enuReportTyp3Kurzholzbericht = HiebParameter
+        enuReportTyp4Sortentafel = Sortentafel
     End Enum
     Public Shared flagErrorMsgBox As Boolean
     ''' <summary>

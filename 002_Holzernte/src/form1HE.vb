@@ -26,6 +26,10 @@ Public Class form1HE
         ZeigeForm(New formAddIn, AddInsToolStripMenuItem)
     End Sub
 
+    Private Sub ReportingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportingToolStripMenuItem.Click
+        ZeigeForm(New formReportParameter, ReportingToolStripMenuItem)
+    End Sub
+
     Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
         Me.Close()
     End Sub

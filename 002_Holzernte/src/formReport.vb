@@ -57,16 +57,16 @@ Partial Public Class formReport
     End Set
   End Property
 
-  Private Sub formReport_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub formReport_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
     form1HE.ReportingToolStripMenuItem.Enabled = True
   End Sub
 
-  Private Sub formReport_FormClosed(sender As Object, e As FormClosedEventArgs)
+  Private Sub formReport_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
     ' The lists are emptied on close so the next report starts without old errors and hints.
     serieErrorListen.LoescheFehlerliste()
     serieErrorListen.LoescheHinweisliste()
   End Sub
-  Private Sub formReport_Load(sender As Object, e As EventArgs)
+  Private Sub formReport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
     Try
       Me.WindowState = FormWindowState.Maximized
       ' HiebId and FlagSerie must be set before the form loads, since SetRadioButton reads both to
