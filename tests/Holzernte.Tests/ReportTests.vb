@@ -1,8 +1,9 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Reports through the program's forms: formReportParameter picks a harvest or a series and opens
-''' formReport as a child of the main window; the report's tables are read from the viewer.
+''' Reports through the program's forms: the main window's Reporting item opens formReportParameter,
+''' which picks a harvest or a series and opens formReport as a child of the main window; the
+''' report's tables are read from the viewer.
 ''' The harvests carry the results a calculation leaves in HIEB (harvest 9001 with results, 9002
 ''' without, 9003 the harvest of series 901).
 ''' </summary>
@@ -57,14 +58,18 @@ Public Class ReportTests
         Return CType(frm.Controls.Find(strName, True).Single(), T)
     End Function
 
-    ''' <summary>Picks in formReportParameter and clicks "Bericht aufrufen"; returns the report form it opens.</summary>
-    Private Shared Function BerichtAufrufen(ByVal typ As clsGlobal.enuReportTyp, ByVal strCombo As String, ByVal intID As Integer) As formReport
+    ''' <summary>
+    ''' Opens formReportParameter from the Reporting item, picks in one combo and clicks "Bericht
+    ''' aufrufen"; returns the report form it opens.
+    ''' </summary>
+    Private Shared Function BerichtAufrufen(ByVal strCombo As String, ByVal intID As Integer) As formReport
         Dim main As Form = Hauptfenster()
-        Dim prm As New formReportParameter With {.ReportTyp = typ, .MdiParent = main}
-        prm.Show()
+        main.MainMenuStrip.Items.Find("ReportingToolStripMenuItem", True).Single().PerformClick()
         Application.DoEvents()
+        Dim prm As formReportParameter = main.MdiChildren.OfType(Of formReportParameter)().Single()
         Dim combo As Object = Ctl(Of Control)(prm, strCombo)
         Assert.True(CBool(combo.Enabled))
+        CType(combo, Control).Select()
         combo.Value = intID
         Assert.Equal(CStr(intID), CStr(combo.Text))
         Dim vorher As Form() = main.MdiChildren
@@ -109,7 +114,7 @@ Public Class ReportTests
     <Fact>
     Public Sub HiebberichtZeigtJedeOptionMitIhrenDaten()
         Using m As New Meldungen
-            Dim frm As formReport = BerichtAufrufen(clsGlobal.enuReportTyp.VorkalkulationErgebnis, "ucbEinzelHieb", 9001)
+            Dim frm As formReport = BerichtAufrufen("ucbEinzelHieb", 9001)
             ' Assortments, on opening.
             Dim tblSorten As DataTable = Tabellen(frm)("dsSorten_tblSorten")
             Assert.Equal(3, tblSorten.Rows.Count)
@@ -152,7 +157,7 @@ Public Class ReportTests
     <Fact>
     Public Sub SerienberichtZeigtDieHiebeDerSerie()
         Using m As New Meldungen
-            Dim frm As formReport = BerichtAufrufen(clsGlobal.enuReportTyp.SerieErgebnis, "ucbSerienNr", 901)
+            Dim frm As formReport = BerichtAufrufen("ucbSerienNr", 901)
             Dim tbl As DataTable = Tabellen(frm)("dsSortenSerie_tblSortenSerie")
             Assert.Equal(1, tbl.Rows.Count)
             Assert.Equal(9003, CInt(tbl.Rows(0)("IdHieb")))
@@ -167,7 +172,7 @@ Public Class ReportTests
     <Fact>
     Public Sub HiebOhneErgebnisseZeigtDieMeldung()
         Using m As New Meldungen
-            Dim frm As formReport = BerichtAufrufen(clsGlobal.enuReportTyp.VorkalkulationErgebnis, "ucbEinzelHieb", 9002)
+            Dim frm As formReport = BerichtAufrufen("ucbEinzelHieb", 9002)
             Assert.Contains(m.Texte, Function(t) t.Contains(formReport.strKeineErgebnisse))
             Assert.False(Tabellen(frm).ContainsKey("dsSorten_tblSorten"))
             frm.Close()
