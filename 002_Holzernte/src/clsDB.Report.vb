@@ -4,10 +4,12 @@ Partial Public Class clsDB
 
     ''' <summary>
     ''' Fills a table of a report DataSet with the rows of strSQL (one ? = intID): the columns the
-    ''' table has are filled by name, the others are left out. Returns the number of rows read.
+    ''' table has are filled by name, the others are left out; the DataSet's constraints are not
+    ''' enforced (a result column left empty is shown empty). Returns the number of rows read.
     ''' </summary>
     Public Shared Function ReadReport(ByVal cnnDb As OleDbConnection, ByVal strSQL As String, ByVal intID As Integer, ByVal tblReport As DataTable) As Integer
         If cnnDb.State = ConnectionState.Closed Then cnnDb.Open()
+        If tblReport.DataSet IsNot Nothing Then tblReport.DataSet.EnforceConstraints = False
         Dim cmdReport As New OleDbCommand(strSQL, cnnDb)
         cmdReport.Parameters.Add("@ID", OleDbType.Integer).Value = intID
         Dim adptReport As New OleDbDataAdapter(cmdReport)

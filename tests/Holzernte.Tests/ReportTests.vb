@@ -54,6 +54,16 @@ Public Class ReportTests
         Return frm
     End Function
 
+    ''' <summary>The Reporting item among the menu's items (Mono's Find does not search drop-downs).</summary>
+    Private Shared Function Reporting(ByVal items As ToolStripItemCollection) As ToolStripMenuItem
+        For Each mnu As ToolStripMenuItem In items.OfType(Of ToolStripMenuItem)()
+            If mnu.Name = "ReportingToolStripMenuItem" Then Return mnu
+            Dim mnuUnter As ToolStripMenuItem = Reporting(mnu.DropDownItems)
+            If mnuUnter IsNot Nothing Then Return mnuUnter
+        Next
+        Return Nothing
+    End Function
+
     Private Shared Function Ctl(Of T As Control)(ByVal frm As Control, ByVal strName As String) As T
         Return CType(frm.Controls.Find(strName, True).Single(), T)
     End Function
@@ -64,7 +74,7 @@ Public Class ReportTests
     ''' </summary>
     Private Shared Function BerichtAufrufen(ByVal strCombo As String, ByVal intID As Integer) As formReport
         Dim main As Form = Hauptfenster()
-        main.MainMenuStrip.Items.Find("ReportingToolStripMenuItem", True).Single().PerformClick()
+        Reporting(main.MainMenuStrip.Items).PerformClick()
         Application.DoEvents()
         Dim prm As formReportParameter = main.MdiChildren.OfType(Of formReportParameter)().Single()
         Dim combo As Object = Ctl(Of Control)(prm, strCombo)
@@ -101,7 +111,7 @@ Public Class ReportTests
     <Fact>
     Public Sub ReportingOeffnetBerichtParameter()
         Dim main As Form = Hauptfenster()
-        Dim mnu As ToolStripItem = main.MainMenuStrip.Items.Find("ReportingToolStripMenuItem", True).Single()
+        Dim mnu As ToolStripItem = Reporting(main.MainMenuStrip.Items)
         mnu.PerformClick()
         Application.DoEvents()
         Dim prm As formReportParameter = main.MdiChildren.OfType(Of formReportParameter)().Single()
