@@ -5,7 +5,7 @@ Imports System.Reflection
 ''' which picks a harvest or a series and opens formReport as a child of the main window; the
 ''' report's tables are read from the viewer.
 ''' The harvests carry the results a calculation leaves in HIEB (harvest 9001 with results, 9002
-''' without, 9003 the harvest of series 901).
+''' without, 9003 the harvest of series 901, assortment table 801 of series 902).
 ''' </summary>
 Public Class ReportTests
 
@@ -15,6 +15,7 @@ Public Class ReportTests
         "DELETE FROM ResKostzeit WHERE IDHieb = 9001; DELETE FROM ResBhdVolumen WHERE IDHieb = 9001;" &
         "DELETE FROM ResKostenSorteKl WHERE IDHieb = 9001; DELETE FROM ResPZZopf WHERE IDHieb = 9001; DELETE FROM M4Los WHERE IDHieb = 9001;" &
         "DELETE FROM M0Serien WHERE IDSerie = 901; DELETE FROM M0SerienZuordnung WHERE IDSerie = 901;" &
+        "DELETE FROM M0Sortentafeln WHERE IDSortentafel = 801; DELETE FROM ResSortentafeln WHERE IDSortentafel = 801; DELETE FROM ResDeckungsbeitrag WHERE IDSortentafel = 801;" &
         "INSERT INTO M1HiebID(IDHieb,IDFBNummer,IDHerkunft,IDKalkulationsart,Jahr,Hieb,Variante,FaName,FbName,Revier,Hiebsflaeche_ha,M2_ErhebungsArtID,M4_OptimierungsartID,M4_EnergieHolzFlag,VarInfo) VALUES " &
         "(9001,1,1,1,2026,1,1,'Forstamt 1','Forstbetrieb 1','Revier A',2.5,1,2,-1,'mit Ergebnis'),(9002,1,1,1,2026,2,1,'Forstamt 1','Forstbetrieb 1','Revier A',1.0,1,1,0,'ohne Ergebnis'),(9003,1,1,3,2026,3,1,'Forstamt 1','Forstbetrieb 1','Revier B',1.0,1,1,0,'Serie');" &
         "INSERT INTO ResBaHieb(IDHieb,IDBa,Gesamt_Stck,mBHDArith_cmmR,mBHDGrundfl_cmmR,mHoehe_m,mVolVorrat_Vfm,VolDerb_EfmoR,VolSorte_EfmoR,BruttoErloes,Kosten,KostenFreierErloes,EHolzVol_EfmmR,EHolzVol_SrmmR,EHolzBruttoErloes,EHolzKosten,Biomasse_kg,BiomasseKomp_kg,BiomasseNichtDerbMitRinde_kg,BiomasseNadeln_kg,BiomasseStockMitRinde_kg,HStufeID,FStufeID) VALUES " &
@@ -27,7 +28,10 @@ Public Class ReportTests
         "INSERT INTO ResKostenSorteKl(IDHieb,IDBa,IDKollektiv,IDLosNr,HKSSorteID,HKSKlasseID,Anzahl,Vol_EfmoR,Vol_EfmmR,GesErloes,GesKosten,EfmErloes,EfmKosten) VALUES (9001,1,1,1,1,5,100,60,66,4800,1400,80,23.3);" &
         "INSERT INTO ResPZZopf(IDHieb,IDBa,IDKollektiv,IDLosNr,HKSGueteID,HKSSorteID,Anzahl,Vol_EfmoR,NettoErloes,MwSt_pz,Skonto_pz) VALUES (9001,1,1,1,2,1,100,60,4800,7,2);" &
         "INSERT INTO M0Serien(IDSerie,IDHerkunft,Beschreibung,Datum,ErhebungsArtID) VALUES (901,1,'Serie Bericht','2026-12-01 00:00:00',1);" &
-        "INSERT INTO M0SerienZuordnung(IDSerie,IDBestand,HiebIDNeu,Kennung,ModellHiebID,FlagMitGueten) VALUES (901,1,9003,'B1',9001,0);"
+        "INSERT INTO M0SerienZuordnung(IDSerie,IDBestand,HiebIDNeu,Kennung,ModellHiebID,FlagMitGueten) VALUES (901,1,9003,'B1',9001,0);" &
+        "INSERT INTO M0Sortentafeln(IDSortentafel,IDSerie,BaID,Beschreibung,BHDVerteilID,FStufeID,HStufeID,HerkunftID,mBHDvon,mBHDbis,Datum) VALUES (801,902,1,'Tafel Fichte',3,1,2,1,20,40,'2026-12-01 00:00:00');" &
+        "INSERT INTO ResSortentafeln(IDSortentafel,IDSerie,IDHieb,IDBa,BHDVerteilID,HStufeID,FStufeID,mBHD,mHoehe,L2a,L2b,STH,IL) VALUES (801,902,9004,1,3,2,1,20,18.0,40.0,10.0,50.0,30.0),(801,902,9005,1,3,2,1,30,24.0,20.0,35.0,60.0,20.0);" &
+        "INSERT INTO ResDeckungsbeitrag(IDSortentafel,IDSerie,IDHieb,IDBa,BHDVerteilID,HStufeID,FStufeID,mBHD,mHoehe,VolGesamt,ErloesGesamt,KostenGesamt,NettoGesamt) VALUES (801,902,9004,1,3,2,1,20,18.0,100,5000,2000,3000),(801,902,9005,1,3,2,1,30,24.0,100,6500,1800,4700);"
 
     Shared Sub New()
         ' The test folder is the program folder: its databases from the program's SQL, then the results.
@@ -72,7 +76,7 @@ Public Class ReportTests
     ''' Opens formReportParameter from the Reporting item, picks in one combo and clicks "Bericht
     ''' aufrufen"; returns the report form it opens.
     ''' </summary>
-    Private Shared Function BerichtAufrufen(ByVal strCombo As String, ByVal intID As Integer) As formReport
+    Private Shared Function BerichtAufrufen(ByVal strCombo As String, ByVal intID As Integer, Optional ByVal strText As String = Nothing) As formReport
         Dim main As Form = Hauptfenster()
         Reporting(main.MainMenuStrip.Items).PerformClick()
         Application.DoEvents()
@@ -81,7 +85,7 @@ Public Class ReportTests
         Assert.True(CBool(combo.Enabled))
         CType(combo, Control).Select()
         combo.Value = intID
-        Assert.Equal(CStr(intID), CStr(combo.Text))
+        Assert.Equal(If(strText, CStr(intID)), CStr(combo.Text))
         Dim vorher As Form() = main.MdiChildren
         Ctl(Of Button)(prm, "btnReport").PerformClick()
         Application.DoEvents()
@@ -174,6 +178,23 @@ Public Class ReportTests
             Assert.Equal("Revier B", tbl.Rows(0)("Revier"))
             Assert.Equal(2274.0F, CSng(tbl.Rows(0)("BruttoErloes")))
             Assert.False(Ctl(Of RadioButton)(frm, "optOptimierung").Enabled)
+            Assert.Empty(m.Texte)
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SortentafelberichtZeigtTafelUndDeckungsbeitrag()
+        Using m As New Meldungen
+            ' The combo shows the table's number and holds its series.
+            Dim frm As formReport = BerichtAufrufen("ucbSoTa", 902, "801")
+            Dim tbl As DataTable = Tabellen(frm)("dsSortentafel_tblSortentafel")
+            Assert.Equal(2, tbl.Rows.Count)
+            Assert.Equal("Tafel Fichte", tbl.Rows(0)("Beschreibung"))
+            Assert.Equal("Breite 3", tbl.Rows(0)("Verteilungsbreite"))
+            Assert.Equal("Fichte", tbl.Rows(0)("Baumart"))
+            Assert.Equal(7700.0F, Option_(frm, "optDeckungsbeitrag", "dsDeckungsbeitrag_tblDeckungsbeitrag").AsEnumerable().Sum(Function(r) CSng(r("NettoGesamt"))))
+            Assert.False(Ctl(Of RadioButton)(frm, "optSorten").Enabled)
             Assert.Empty(m.Texte)
             frm.Close()
         End Using
