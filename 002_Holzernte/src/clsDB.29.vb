@@ -99,4 +99,13 @@ Partial Public Class clsDB
         Return CShort(New OleDbCommand("SELECT Max(IDBa) FROM Def1BaZuordnung", clsGlobal.cnnDbHieb).ExecuteScalar())
     End Function
 
+    ''' <summary>
+    ''' The highest series number in M0Serien, 0 without a series.
+    ''' </summary>
+    Public Shared Function GetM0SerienIDSerieMax() As Integer
+        If clsGlobal.cnnDbHieb.State = ConnectionState.Closed Then clsGlobal.cnnDbHieb.Open()
+        Dim objMax As Object = New OleDbCommand("SELECT Max(IDSerie) FROM M0Serien", clsGlobal.cnnDbHieb).ExecuteScalar()
+        Return If(IsDBNull(objMax), 0, CInt(objMax))
+    End Function
+
 End Class

@@ -2,7 +2,7 @@ Option Explicit On
 Option Compare Binary
 
 Imports libHESchaft
-Imports libHESchaft.clsHESchnittstellen
+Imports Holzernte.clsHESchnittstellen
 
 ''' <summary>
 ''' Form for assortment tables. It creates estimate records for a model hieb, species, height stage
