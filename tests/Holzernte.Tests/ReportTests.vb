@@ -10,12 +10,6 @@ Imports System.Reflection
 Public Class ReportTests
 
     Private Const strErgebnisse As String =
-        "DELETE FROM M1HiebID WHERE IDHieb IN (9001,9002,9003);" &
-        "DELETE FROM ResBaHieb WHERE IDHieb IN (9001,9003); DELETE FROM ResSorterloes WHERE IDHieb IN (9001,9003);" &
-        "DELETE FROM ResKostzeit WHERE IDHieb = 9001; DELETE FROM ResBhdVolumen WHERE IDHieb = 9001;" &
-        "DELETE FROM ResKostenSorteKl WHERE IDHieb = 9001; DELETE FROM ResPZZopf WHERE IDHieb = 9001; DELETE FROM M4Los WHERE IDHieb = 9001;" &
-        "DELETE FROM M0Serien WHERE IDSerie = 901; DELETE FROM M0SerienZuordnung WHERE IDSerie = 901;" &
-        "DELETE FROM M0Sortentafeln WHERE IDSortentafel = 801; DELETE FROM ResSortentafeln WHERE IDSortentafel = 801; DELETE FROM ResDeckungsbeitrag WHERE IDSortentafel = 801;" &
         "INSERT INTO M1HiebID(IDHieb,IDFBNummer,IDHerkunft,IDKalkulationsart,Jahr,Hieb,Variante,FaName,FbName,Revier,Hiebsflaeche_ha,M2_ErhebungsArtID,M4_OptimierungsartID,M4_EnergieHolzFlag,VarInfo) VALUES " &
         "(9001,1,1,1,2026,1,1,'Forstamt 1','Forstbetrieb 1','Revier A',2.5,1,2,-1,'mit Ergebnis'),(9002,1,1,1,2026,2,1,'Forstamt 1','Forstbetrieb 1','Revier A',1.0,1,1,0,'ohne Ergebnis'),(9003,1,1,3,2026,3,1,'Forstamt 1','Forstbetrieb 1','Revier B',1.0,1,1,0,'Serie');" &
         "INSERT INTO ResBaHieb(IDHieb,IDBa,Gesamt_Stck,mBHDArith_cmmR,mBHDGrundfl_cmmR,mHoehe_m,mVolVorrat_Vfm,VolDerb_EfmoR,VolSorte_EfmoR,BruttoErloes,Kosten,KostenFreierErloes,EHolzVol_EfmmR,EHolzVol_SrmmR,EHolzBruttoErloes,EHolzKosten,Biomasse_kg,BiomasseKomp_kg,BiomasseNichtDerbMitRinde_kg,BiomasseNadeln_kg,BiomasseStockMitRinde_kg,HStufeID,FStufeID) VALUES " &
@@ -34,15 +28,10 @@ Public Class ReportTests
         "INSERT INTO ResDeckungsbeitrag(IDSortentafel,IDSerie,IDHieb,IDBa,BHDVerteilID,HStufeID,FStufeID,mBHD,mHoehe,VolGesamt,ErloesGesamt,KostenGesamt,NettoGesamt) VALUES (801,902,9004,1,3,2,1,20,18.0,100,5000,2000,3000),(801,902,9005,1,3,2,1,30,24.0,100,6500,1800,4700);"
 
     Shared Sub New()
-        ' The test folder is the program folder: its databases from the program's SQL, then the results.
-        Sh("sh", "db/makedb.sh .", Nothing)
-        Sh("sqlite3", "netHIEB.accdb", strErgebnisse)
-    End Sub
-
-    Private Shared Sub Sh(ByVal strExe As String, ByVal strArgs As String, ByVal strEingabe As String)
-        Dim psi As New ProcessStartInfo(strExe, strArgs) With {.UseShellExecute = False, .RedirectStandardInput = True, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory}
-        Using p As Process = Process.Start(psi)
-            If strEingabe IsNot Nothing Then p.StandardInput.Write(strEingabe)
+        ' The program folder's databases anew, then the results.
+        Programm.DatenbankenNeu()
+        Using p As Process = Process.Start(New ProcessStartInfo("sqlite3", "netHIEB.accdb") With {.UseShellExecute = False, .RedirectStandardInput = True, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory})
+            p.StandardInput.Write(strErgebnisse)
             p.StandardInput.Close()
             p.WaitForExit()
             Assert.Equal(0, p.ExitCode)
