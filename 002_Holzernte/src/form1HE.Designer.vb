@@ -31,6 +31,9 @@ Partial Class form1HE
         Me.SortentafelnDeckungsbeitragToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ReportingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BeendenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BerichtVorkalkulationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BerichtSerieToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BerichtSortentafelToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DatenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ÜbertragenVGeklupptenDateienToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FormigkeitErmittelnToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -85,8 +88,24 @@ Partial Class form1HE
         '
         'ReportingToolStripMenuItem
         '
+        Me.ReportingToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BerichtVorkalkulationToolStripMenuItem, Me.BerichtSerieToolStripMenuItem, Me.BerichtSortentafelToolStripMenuItem})
         Me.ReportingToolStripMenuItem.Name = "ReportingToolStripMenuItem"
         Me.ReportingToolStripMenuItem.Text = "&Reporting"
+        '
+        'BerichtVorkalkulationToolStripMenuItem
+        '
+        Me.BerichtVorkalkulationToolStripMenuItem.Name = "BerichtVorkalkulationToolStripMenuItem"
+        Me.BerichtVorkalkulationToolStripMenuItem.Text = "Vorkalkulation"
+        '
+        'BerichtSerieToolStripMenuItem
+        '
+        Me.BerichtSerieToolStripMenuItem.Name = "BerichtSerieToolStripMenuItem"
+        Me.BerichtSerieToolStripMenuItem.Text = "Serie"
+        '
+        'BerichtSortentafelToolStripMenuItem
+        '
+        Me.BerichtSortentafelToolStripMenuItem.Name = "BerichtSortentafelToolStripMenuItem"
+        Me.BerichtSortentafelToolStripMenuItem.Text = "Sortentafel"
         '
         'BeendenToolStripMenuItem
         '
@@ -171,6 +190,9 @@ Partial Class form1HE
     Friend WithEvents SortentafelnDeckungsbeitragToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ReportingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BeendenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BerichtVorkalkulationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BerichtSerieToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BerichtSortentafelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DatenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ÜbertragenVGeklupptenDateienToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FormigkeitErmittelnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

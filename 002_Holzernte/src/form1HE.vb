@@ -30,8 +30,20 @@ Public Class form1HE
         ZeigeForm(New frmImportAltdaten, AltdatenImportierenToolStripMenuItem)
     End Sub
 
-    Private Sub ReportingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportingToolStripMenuItem.Click
-        ZeigeForm(New formReportParameter, ReportingToolStripMenuItem)
+    ''' <summary>
+    ''' Each report item opens the parameter form for its report type; the Reporting item stays
+    ''' disabled until the report form closes.
+    ''' </summary>
+    Private Sub BerichtToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BerichtVorkalkulationToolStripMenuItem.Click, BerichtSerieToolStripMenuItem.Click, BerichtSortentafelToolStripMenuItem.Click
+        Dim frm As New formReportParameter
+        If sender Is BerichtSerieToolStripMenuItem Then
+            frm.ReportTyp = clsGlobal.enuReportTyp.SerieErgebnis
+        ElseIf sender Is BerichtSortentafelToolStripMenuItem Then
+            frm.ReportTyp = clsGlobal.enuReportTyp.Sortentafel
+        Else
+            frm.ReportTyp = clsGlobal.enuReportTyp.VorkalkulationErgebnis
+        End If
+        ZeigeForm(frm, ReportingToolStripMenuItem)
     End Sub
 
     Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem.Click

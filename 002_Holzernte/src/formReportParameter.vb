@@ -11,7 +11,6 @@ Public Class formReportParameter
     Private daEinzelHieb As System.Data.OleDb.OleDbDataAdapter
     Private dsReport As System.Data.DataSet
     Private myenumReportTyp As clsGlobal.enuReportTyp
-    Private blnTypFrei As Boolean
 
     ''' <summary>
     ''' Set this before the form is shown, because OnLoad reads it to enable the one combo for the
@@ -97,13 +96,10 @@ Public Class formReportParameter
             ' of btnReport_Click reads both.
             .ValueMember = "IDSerie"
         End With
-        ' The combo matching ReportTyp is enabled; btnReport_Click reads only that one. Opened without
-        ' a report type (form1HE's Reporting item), all three are, and the one entered or set last
-        ' sets it.
-        blnTypFrei = (ReportTyp = 0)
-        ucbSoTa.Enabled = blnTypFrei OrElse (ReportTyp = clsGlobal.enuReportTyp.Sortentafel)
-        ucbEinzelHieb.Enabled = blnTypFrei OrElse (ReportTyp = clsGlobal.enuReportTyp.VorkalkulationErgebnis)
-        ucbSerienNr.Enabled = blnTypFrei OrElse (ReportTyp = clsGlobal.enuReportTyp.SerieErgebnis)
+        ' Exactly one combo is enabled, matching ReportTyp; btnReport_Click reads only that one.
+        ucbSoTa.Enabled = (ReportTyp = clsGlobal.enuReportTyp.Sortentafel)
+        ucbEinzelHieb.Enabled = (ReportTyp = clsGlobal.enuReportTyp.VorkalkulationErgebnis)
+        ucbSerienNr.Enabled = (ReportTyp = clsGlobal.enuReportTyp.SerieErgebnis)
         ' Called last, so the Load event and formReportParameter_Load run only after all three
         ' lists are filled and the combos are enabled.
         MyBase.OnLoad(e)
@@ -163,17 +159,6 @@ Public Class formReportParameter
         ' override.
         clsGlobal.cnnDbHieb = clsDB.DBConnection1
         clsGlobal.cnnDbWork = clsDB.UserDBConnection1
-    End Sub
-
-    Private Sub ucb_Gewaehlt(sender As System.Object, e As System.EventArgs) Handles ucbSerienNr.Enter, ucbEinzelHieb.Enter, ucbSoTa.Enter, ucbSerienNr.ValueChanged, ucbEinzelHieb.ValueChanged, ucbSoTa.ValueChanged
-        If Not blnTypFrei Then Exit Sub
-        If sender Is ucbSerienNr Then
-            ReportTyp = clsGlobal.enuReportTyp.SerieErgebnis
-        ElseIf sender Is ucbEinzelHieb Then
-            ReportTyp = clsGlobal.enuReportTyp.VorkalkulationErgebnis
-        Else
-            ReportTyp = clsGlobal.enuReportTyp.Sortentafel
-        End If
     End Sub
 
     Private Sub pbtReportAbbrechen_Click(sender As System.Object, e As System.EventArgs) Handles pbtReportAbbrechen.Click

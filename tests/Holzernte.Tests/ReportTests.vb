@@ -47,11 +47,11 @@ Public Class ReportTests
         Return frm
     End Function
 
-    ''' <summary>The Reporting item among the menu's items (Mono's Find does not search drop-downs).</summary>
-    Private Shared Function Reporting(ByVal items As ToolStripItemCollection) As ToolStripMenuItem
+    ''' <summary>A menu item by name among the menu's items (Mono's Find does not search drop-downs).</summary>
+    Private Shared Function Reporting(ByVal items As ToolStripItemCollection, Optional ByVal strName As String = "ReportingToolStripMenuItem") As ToolStripMenuItem
         For Each mnu As ToolStripMenuItem In items.OfType(Of ToolStripMenuItem)()
-            If mnu.Name = "ReportingToolStripMenuItem" Then Return mnu
-            Dim mnuUnter As ToolStripMenuItem = Reporting(mnu.DropDownItems)
+            If mnu.Name = strName Then Return mnu
+            Dim mnuUnter As ToolStripMenuItem = Reporting(mnu.DropDownItems, strName)
             If mnuUnter IsNot Nothing Then Return mnuUnter
         Next
         Return Nothing
@@ -67,7 +67,9 @@ Public Class ReportTests
     ''' </summary>
     Private Shared Function BerichtAufrufen(ByVal strCombo As String, ByVal intID As Integer, Optional ByVal strText As String = Nothing) As formReport
         Dim main As Form = Hauptfenster()
-        Reporting(main.MainMenuStrip.Items).PerformClick()
+        ' Each combo has its report item.
+        Dim strItem As String = If(strCombo = "ucbSerienNr", "BerichtSerie", If(strCombo = "ucbSoTa", "BerichtSortentafel", "BerichtVorkalkulation"))
+        Reporting(main.MainMenuStrip.Items, strItem & "ToolStripMenuItem").PerformClick()
         Application.DoEvents()
         Dim prm As formReportParameter = main.MdiChildren.OfType(Of formReportParameter)().Single()
         Dim combo As Object = Ctl(Of Control)(prm, strCombo)
@@ -105,7 +107,7 @@ Public Class ReportTests
     Public Sub ReportingOeffnetBerichtParameter()
         Dim main As Form = Hauptfenster()
         Dim mnu As ToolStripItem = Reporting(main.MainMenuStrip.Items)
-        mnu.PerformClick()
+        Reporting(main.MainMenuStrip.Items, "BerichtVorkalkulationToolStripMenuItem").PerformClick()
         Application.DoEvents()
         Dim prm As formReportParameter = main.MdiChildren.OfType(Of formReportParameter)().Single()
         Assert.False(mnu.Enabled)
