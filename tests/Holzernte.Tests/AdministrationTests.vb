@@ -27,6 +27,9 @@ Public Class AdministrationTests
     Public Sub Dispose() Implements IDisposable.Dispose
         haupt.Close()
         haupt.Dispose()
+        ' The form's own connection stays open for the program's run: closed here, so that the
+        ' next test's new database file gets no stale journal.
+        CType(Teil(frm, "DbConnection1"), IDbConnection).Close()
     End Sub
 
     Private Function Wert(ByVal strSQL As String) As String
