@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports Infragistics.Win.UltraWinTree
 Imports System.Data.OleDb
 Imports Infragistics.Win.UltraWinGrid

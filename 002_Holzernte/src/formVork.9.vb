@@ -1,6 +1,5 @@
 Option Explicit On
 Imports System.Data.OleDb
-Imports System.Data.SqlClient
 Partial Public Class formVork
     Inherits System.Windows.Forms.Form
 

@@ -94,6 +94,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Event AfterCloseUp As EventHandler(Of DropDownEventArgs)
         Public Event BeforeDropDown As EventHandler(Of CancelEventArgs)
         Public Event RowSelected As EventHandler(Of RowSelectedEventArgs)
+        Public Event InitializeLayout As EventHandler(Of InitializeLayoutEventArgs)
 
         Protected Overrides ReadOnly Property UsesFormContext As Boolean
             Get
@@ -109,6 +110,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Protected Overrides Sub OnDataBound()
             _active = Nothing
+            If Cm IsNot Nothing Then RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout))
         End Sub
 
         ' The grid chose a value in a column that uses this list: a changed choice raises
