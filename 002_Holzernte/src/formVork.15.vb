@@ -286,8 +286,6 @@ Partial Public Class formVork
             If blnnewGut Then
                 dsvork.Tables("M3GueteBHD").Rows.Add(dr)
                 blnnewGut = False
-            Else
-                dsvork.Tables("M3GueteBHD").AcceptChanges()
             End If
             If DBConnection1.State = ConnectionState.Closed Then DBConnection1.Open()
             daM3GueteBHD.Update(dsvork, "M3GueteBHD")

@@ -469,7 +469,7 @@ Partial Public Class formVork
         Catch ex As Exception
             MsgBox(ex.Message)
             dsvork.Tables("M3GueteBHD").RejectChanges()
-            dsvork.Tables("M2GueteStamm").RejectChanges()
+            dsvork.Tables("M3GueteStamm").RejectChanges()
         Finally
             cleargut()
             blnsavegut = True

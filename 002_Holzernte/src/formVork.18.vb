@@ -171,11 +171,11 @@ Partial Public Class formVork
                 writestr = writestr & "FEHLER : Fehlende Folge-Güte-Angabe im GüteKollektiv 4 Abschnitt 2" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut42.Text) And CInt(ucbelang22.Value) > 0 Then
+            If IsNothing(ucbgut42.Text) And CInt(ucbelang42.Value) > 0 Then
                 writestr = writestr & "FEHLER : Länge ohne Güte im GüteKollektiv 4 Abschnitt 2" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut43.Text) And CInt(ucbelang22.Value) > 0 Then
+            If IsNothing(ucbgut43.Text) And CInt(ucbelang42.Value) > 0 Then
                 writestr = writestr & "FEHLER : Fehlende Folge-Güte-Angabe im GüteKollektiv 4 Abschnitt 3" & vbCrLf
                 proofGutSingle = False
             End If

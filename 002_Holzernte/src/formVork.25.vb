@@ -232,7 +232,7 @@ Partial Public Class formVork
                                         'Close reader
                                         reader2.Close()
                                         'Close connection
-                                        DBConnection4.Close()
+                                        DBConnection3.Close()
                                     End If
 
                                     ' The small threshold treats a total of zero, a negative total

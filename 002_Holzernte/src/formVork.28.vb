@@ -269,8 +269,8 @@ Partial Public Class formVork
 
             'M5LosWert
             strsql = "INSERT INTO M5LosWert" &
-                     " ( IDHieb, IDBa, IDKollektiv, IDGuete, Laenge_cm, Dmin_mm, Dmax_mm, WertOptimierung ) SELECT " & inthieb & "," &
-                     " M5LosWert.IDBa, M5LosWert.IDKollektiv, M5LosWert.IDGuete, M5LosWert.Laenge_cm," &
+                     " ( IDHieb, IDBa, IDKollektiv, IDLosNr, IDGuete, Laenge_cm, Dmin_mm, Dmax_mm, WertOptimierung ) SELECT " & inthieb & "," &
+                     " M5LosWert.IDBa, M5LosWert.IDKollektiv, M5LosWert.IDLosNr, M5LosWert.IDGuete, M5LosWert.Laenge_cm," &
                      " M5LosWert.Dmin_mm, M5LosWert.Dmax_mm, M5LosWert.WertOptimierung" &
                      " FROM M5LosWert" &
                      " WHERE ((M5LosWert.IDHieb) = " &

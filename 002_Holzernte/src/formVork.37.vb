@@ -269,8 +269,8 @@ Partial Public Class formVork
                     sqlcmd.CommandText = strsql
                     sqlcmd.ExecuteNonQuery()
 
-                    strsql = "INSERT INTO M5LosWert ( IDHieb, IDBa, IDKollektiv, IDGuete, Laenge_cm, Dmin_mm, Dmax_mm, WertOptimierung )" &
-                    " SELECT " & CStr(inthieb) & ", M5LosWert.IDBa, M5LosWert.IDKollektiv, M5LosWert.IDGuete, M5LosWert.Laenge_cm, M5LosWert.Dmin_mm, M5LosWert.Dmax_mm, M5LosWert.WertOptimierung" &
+                    strsql = "INSERT INTO M5LosWert ( IDHieb, IDBa, IDKollektiv, IDLosNr, IDGuete, Laenge_cm, Dmin_mm, Dmax_mm, WertOptimierung )" &
+                    " SELECT " & CStr(inthieb) & ", M5LosWert.IDBa, M5LosWert.IDKollektiv, M5LosWert.IDLosNr, M5LosWert.IDGuete, M5LosWert.Laenge_cm, M5LosWert.Dmin_mm, M5LosWert.Dmax_mm, M5LosWert.WertOptimierung" &
                    " FROM M5LosWert" &
                     " WHERE ((M5LosWert.IDHieb = " & CStr(intquelle) & ") AND (M5LosWert.IDBa= " & CStr(intBA) & ") AND (M5LosWert.IDKollektiv = " & CStr(intKoll) & ")) ;"
                     sqlcmd.CommandText = strsql
@@ -340,8 +340,9 @@ Partial Public Class formVork
             ' through DBConnection2 and DBConnection3 were never part of it.
             oletrans.Rollback()         ' Kein Commit, wenn Fehler aufgetreten ist! 
         Finally
-            ' Finally also runs on every Exit Sub above, so the pair reader is closed on those
-            ' paths as well.
+            ' Finally also runs on every Exit Sub above, so the pair reader is closed and a
+            ' transaction left open on those paths is rolled back.
+            If oletrans.Connection IsNot Nothing Then oletrans.Rollback()
             If Not reader.IsClosed Then
                 reader.Close()                                              ' Schließen, wenn ! 
             End If

@@ -795,7 +795,7 @@ Partial Public Class formVork
                 strsql = "SELECT " & strSprache & " As Optimierung, IDOptimierung, Standard F" _
                 & "ROM DefM4Optimierung " & strStandardSort
                 daDefOpt = New OleDbDataAdapter(strsql, DBConnection1)
-                dcbDefOpt = New OleDbCommandBuilder(daDefSort)
+                dcbDefOpt = New OleDbCommandBuilder(daDefOpt)
                 'für Preise
                 daDefOpt.Fill(dsvork, "DefM4Optimierung")
                 ucbDefOpt.DataSource = dsvork.Tables("DefM4Optimierung")
@@ -815,7 +815,7 @@ Partial Public Class formVork
                 strsql = " SELECT IDDMArt, " & strSprache & " AS Durchmesser, Standard " & _
                 " FROM DefM5DurchmesserArt " & strStandardSort
                 daDArt = New OleDbDataAdapter(strsql, DBConnection1)
-                dcbDArt = New OleDbCommandBuilder(daucbGut)
+                dcbDArt = New OleDbCommandBuilder(daDArt)
                 daDArt.Fill(dsvork, "DefM5DurchmesserArt")
                 uddDArt.DataSource = dsvork.Tables("DefM5DurchmesserArt")
                 uddDArt.ValueMember = "IDDMArt"

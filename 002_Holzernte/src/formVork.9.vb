@@ -333,7 +333,9 @@ Partial Public Class formVork
 
             End If
             '**********************************************************
-            If Not dsvork.Relations.Contains("M3GueteBHDM3GueteStamm") Then
+            ' Mono builds the manager of a relation path from the current parent row, so the block
+            ' waits until the harvest has a collective (the grade tab reloads through here).
+            If Not dsvork.Relations.Contains("M3GueteBHDM3GueteStamm") AndAlso dsvork.Tables("M2BaKoll").Rows.Count > 0 Then
                 parentCol3(0) = dsvork.Tables("M3GueteBHD").Columns("IDHieb")
                 parentCol3(1) = dsvork.Tables("M3GueteBHD").Columns("IDBa")
                 parentCol3(2) = dsvork.Tables("M3GueteBHD").Columns("IDKollektiv")

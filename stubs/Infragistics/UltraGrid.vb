@@ -391,8 +391,10 @@ Namespace Infragistics.Win.UltraWinGrid
             RaiseEvent AfterRowsDeleted(Me, EventArgs.Empty)
         End Sub
 
+        ' A disabled grid takes no selection: the DataGridView's own reselection after a data
+        ' change is not reported.
         Private Sub Dgv_SelectionChanged(sender As Object, e As EventArgs) Handles Dgv.SelectionChanged
-            If _syncing Then Return
+            If _syncing OrElse Not Enabled Then Return
             RaiseEvent AfterSelectChange(Me, New AfterSelectChangeEventArgs())
         End Sub
 
