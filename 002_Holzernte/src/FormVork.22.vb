@@ -122,12 +122,14 @@ Partial Public Class formVork
 
             ' Check boxes are stored as intTrue/intFalse, not as Boolean. intchecked is reused for
             ' every flag below.
-            If cbxEnergieholzLos.Checked = True Then
-                intchecked = intTrue
-            Else
-                intchecked = intFalse
+            If clsGlobal.flagDBVersion82andHigher Then
+                If cbxEnergieholzLos.Checked = True Then
+                    intchecked = intTrue
+                Else
+                    intchecked = intFalse
+                End If
+                rowsorti.Item("EnergieholzLos") = intchecked
             End If
-            rowsorti.Item("EnergieholzLos") = intchecked
             If cbKlamm.Checked = True Then
                 intchecked = intTrue
             Else

@@ -89,10 +89,12 @@ Partial Public Class formVork
                 cbKlamm.Checked = ugrLose.ActiveRow.Cells("Klammerstamm").Value
             End If
 
-            If ugrLose.ActiveRow.Cells("Energieholzlos").Value Is DBNull.Value Then
-                cbxEnergieholzLos.Checked = False
-            Else
-                cbxEnergieholzLos.Checked = ugrLose.ActiveRow.Cells("Energieholzlos").Value
+            If clsGlobal.flagDBVersion82andHigher Then
+                If ugrLose.ActiveRow.Cells("Energieholzlos").Value Is DBNull.Value Then
+                    cbxEnergieholzLos.Checked = False
+                Else
+                    cbxEnergieholzLos.Checked = ugrLose.ActiveRow.Cells("Energieholzlos").Value
+                End If
             End If
 
 

@@ -72,10 +72,12 @@ Partial Public Class formVork
                 ' or it throws.
                 cbKlamm.Checked = CBool(ucbVorSort.ActiveRow.Cells("Klammerstamm").Value)
             End If
-            If ucbVorSort.ActiveRow.Cells("Energieholzlos").Value Is DBNull.Value Then
-                cbxEnergieholzLos.Checked = False
-            Else
-                cbxEnergieholzLos.Checked = CBool(ucbVorSort.ActiveRow.Cells("Energieholzlos").Value)
+            If clsGlobal.flagDBVersion82andHigher Then
+                If ucbVorSort.ActiveRow.Cells("Energieholzlos").Value Is DBNull.Value Then
+                    cbxEnergieholzLos.Checked = False
+                Else
+                    cbxEnergieholzLos.Checked = CBool(ucbVorSort.ActiveRow.Cells("Energieholzlos").Value)
+                End If
             End If
 
             If ucbVorSort.ActiveRow.Cells("Baumfallende").Value Is DBNull.Value Then
