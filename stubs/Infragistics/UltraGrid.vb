@@ -215,7 +215,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Protected Overrides Sub CmPositionChanged(sender As Object, e As EventArgs)
             If _syncing Then Return
             If _pending IsNot Nothing AndAlso Cm.Position >= 0 AndAlso Cm.Position < Cm.Count AndAlso Cm.Current IsNot _pending Then CommitRow()
-            RaiseEvent AfterRowActivate(Me, EventArgs.Empty)
+            ' A list left empty (cleared, refilled) activates no row.
+            If Cm.Position >= 0 AndAlso Cm.Position < Cm.Count Then RaiseEvent AfterRowActivate(Me, EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub CmListChanged(sender As Object, e As ListChangedEventArgs)
