@@ -71,7 +71,7 @@ Partial Public Class formVork
 
                     If ucbStLK.Visible Then 'nur bei der Einstellung "im Los nur 1 Zeitlohn je Teilarbeit" sichtbar, wird beim laden der Stammdaten verborgen
                         If Not IsDBNull(sngAufarbeitungWV) Then ucbStLK.Value = sngAufarbeitungWV
-                        If IsDBNull(sngAufarbeitungEST) Then uneStSachkost.Value = sngAufarbeitungEST
+                        If Not IsDBNull(sngAufarbeitungEST) Then uneStSachkost.Value = sngAufarbeitungEST
                     Else
                         If Not IsDBNull(Seilmehrentschaedigung) Then
                         End If

@@ -176,7 +176,7 @@ Partial Public Class formVork
                     DBConnection1.Open()
                 End If
                 'DB-Update
-                daM6ZuschlagBaumESTuKSV.Update(dsvork, "ZuschlagBaumEST")
+                daZuschlagB.Update(dsvork, "ZuschlagBaumEST")
                 dsvork.Tables("ZuschlagBaumEST").AcceptChanges()
                 ' Durchlaufe die Datatable ZuschlagB und setze die Höhenstufe
                 i = 0
@@ -189,7 +189,7 @@ Partial Public Class formVork
                     If reader.HasRows Then
                         reader.Read()
                         rowZuschlagB("Hoehenstufe") = reader.GetValue(0)
-                        daM6ZuschlagBaumESTuKSV.Update(dsvork, "ZuschlagBaumEST")
+                        daZuschlagB.Update(dsvork, "ZuschlagBaumEST")
                         dsvork.Tables("ZuschlagBaumEST").AcceptChanges()
                     End If
                     i += 1
@@ -300,7 +300,7 @@ Partial Public Class formVork
                     DBConnection1.Open()
                 End If
                 'DB-Update
-                daM6ZuschlagBaumESTuKSV.Update(dsvork, "ZuschlagBaumEST")
+                daZuschlagB.Update(dsvork, "ZuschlagBaumEST")
                 dsvork.Tables("ZuschlagBaumEST").AcceptChanges()
                 ' Durchlaufe die Datatable ZuschlagB und setze die Höhenstufe
                 i = 0
@@ -313,7 +313,7 @@ Partial Public Class formVork
                     If reader.HasRows Then
                         reader.Read()
                         rowZuschlagB("Hoehenstufe") = reader.GetValue(0)
-                        daM6ZuschlagBaumESTuKSV.Update(dsvork, "ZuschlagBaumEST")
+                        daZuschlagB.Update(dsvork, "ZuschlagBaumEST")
                         dsvork.Tables("ZuschlagBaumEST").AcceptChanges()
                     End If
                     i += 1

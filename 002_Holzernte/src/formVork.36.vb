@@ -187,7 +187,7 @@ Partial Public Class formVork
                         'Kalkulation
                         If ucbStLK.Visible = True Then
                             If Not IsDBNull(singLohnkost) Then ucbStLK.Value = singLohnkost
-                            If IsDBNull(singMktatz) Then uneStSachkost.Value = singMktatz
+                            If Not IsDBNull(singMktatz) Then uneStSachkost.Value = singMktatz
 
                         Else
                             If Not IsDBNull(singSachkost) Then
