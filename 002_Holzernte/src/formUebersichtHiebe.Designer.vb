@@ -63,14 +63,12 @@ Partial Class formUebersichtHiebe
         '
         'btnUebernahme
         '
-        Me.btnUebernahme.Enabled = False
         Me.btnUebernahme.Location = New System.Drawing.Point(150, 473)
         Me.btnUebernahme.Name = "btnUebernahme"
         Me.btnUebernahme.Size = New System.Drawing.Size(148, 26)
         Me.btnUebernahme.TabIndex = 57
         Me.btnUebernahme.Text = "&zur Vorkalkulation..."
         Me.btnUebernahme.UseVisualStyleBackColor = True
-        Me.btnUebernahme.Visible = False
         '
         'formUebersichtHiebe
         '

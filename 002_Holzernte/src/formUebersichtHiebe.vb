@@ -148,12 +148,14 @@ Public Class formUebersichtHiebe
     End Sub
 
     ''' <summary>
-    ''' The designer creates this button hidden and disabled.
+    ''' Opens the pre-calculation with the harvest of the current row.
     ''' </summary>
     Private Sub btnUebernahme_Click(sender As System.Object, e As System.EventArgs) Handles btnUebernahme.Click
         Dim intMarkiert As Integer
 
         intMarkiert = dgvHiebeVork.Rows.GetRowCount(DataGridViewElementStates.Selected)
+        ' The harvest handed over is the grid's current row; with an empty list there is none.
+        If bsHiebeVork.Current Is Nothing Then Exit Sub
         ' The wait cursor covers creating the pre-calculation form. Windows Forms resets
         ' Cursor.Current once messages are processed again.
         Cursor.Current = Cursors.WaitCursor     'Mauszeiger als Sanduhr
@@ -165,6 +167,10 @@ Public Class formUebersichtHiebe
         form1HE.VorkalkulationToolStripMenuItem.Enabled = False
 
         frmVorkalk.Show()
+        ' Load has filled the harvest lists; the chosen harvest is selected in both, as
+        ' btnSelVorK reselects one, so "bearbeiten" opens it.
+        frmVorkalk.ucbHiebID.Value = bsHiebeVork.Current("IDHieb")
+        frmVorkalk.ucbHieb.Value = bsHiebeVork.Current("Hieb")
         ' Closing the overview here also runs FormClosed, which re-enables its menu entry.
         Me.Close()
     End Sub
