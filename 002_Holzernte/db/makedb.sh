@@ -5,7 +5,7 @@ set -e
 [ -n "$1" ] || { echo "usage: $0 DIR" >&2; exit 2; }
 here=$(cd "$(dirname "$0")" && pwd)
 mk() { [ -f "$2" ] || { rm -f "$2.tmp"; sqlite3 "$2.tmp" < "$1" && mv "$2.tmp" "$2"; }; }
-mkdir -p "$1/Default" "$1/REPORTS/REPORTS" "$1/REPORTS/EXCEL" "$1/KLUPP/IMPORT" "$1/KLUPP/ALLREADYIMPORTED" "$1/Lib"
+mkdir -p "$1/Default" "$1/REPORTS/REPORTS" "$1/REPORTS/EXCEL" "$1/KLUPP/IMPORT" "$1/KLUPP/ALLREADYIMPORTED" "$1/Lib" "$1/AddIn"
 mk "$here/hieb.sql" "$1/netHIEB.accdb"
 mk "$here/work.sql" "$1/Default/netWORK.accdb"
 mk "$here/work.sql" "$1/netWORK.accdb"

@@ -21,7 +21,9 @@ Public Class formAddIn
         ' Only files whose full path equals one of the three paths above are listed, and all other
         ' files in the folder are skipped. If the AddIn folder is missing, GetFiles throws.
         For Each astrFile As String In System.IO.Directory.GetFiles(System.IO.Path.Combine(Application.StartupPath, "AddIn"))
-            Select Case astrFile
+            ' GetFiles joins with the system's separator; the found file is compared in the
+            ' form the paths above are built in.
+            Select Case System.IO.Path.Combine(Application.StartupPath, "AddIn\" & System.IO.Path.GetFileName(astrFile))
                 Case strFile1
                     Dim strFileFinal As String = System.IO.Path.Combine(Application.StartupPath, "AddIn\ZBaum.dll")
                     ' Must be the namespace-qualified type name inside the DLL, since FormLadenI
@@ -86,7 +88,8 @@ Public Class formAddIn
 
         Dim strDLLPath As String = System.IO.Path.Combine(Application.StartupPath, "MASKEN.dll")
         Dim oFormular As Form = oAssemblyLaden.AssemblyCreateFormInstance(strDLLPath, "Maskenprojekt1.Form1")
-        oFormular.MdiParent = Me
+        ' The add-in form joins the main window this form is a child of.
+        oFormular.MdiParent = Me.MdiParent
         oFormular.Show()
     End Sub
 
