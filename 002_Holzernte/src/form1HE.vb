@@ -26,6 +26,18 @@ Public Class form1HE
         ZeigeForm(New formAddIn, AddInsToolStripMenuItem)
     End Sub
 
+    Private Sub HiebübersichtToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HiebübersichtToolStripMenuItem.Click
+        ZeigeForm(New formUebersichtHiebe, HiebübersichtToolStripMenuItem)
+    End Sub
+
+    Private Sub FormigkeitErmittelnToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FormigkeitErmittelnToolStripMenuItem.Click
+        ZeigeForm(New formFormzahl, FormigkeitErmittelnToolStripMenuItem)
+    End Sub
+
+    Private Sub AufraeumenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AufraeumenToolStripMenuItem.Click
+        ZeigeForm(New frmAufraeumen, AufraeumenToolStripMenuItem)
+    End Sub
+
     Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
         Me.Close()
     End Sub
