@@ -90,4 +90,13 @@ Partial Public Class clsDB
         strUGRUPPE = CStr(sqlCommand.ExecuteScalar())
     End Sub
 
+    ''' <summary>
+    ''' The highest species code of the program (Def1BaZuordnung); codes of an interface above it
+    ''' are refused.
+    ''' </summary>
+    Public Shared Function GetBACodeHolzernteMax() As Short
+        If clsGlobal.cnnDbHieb.State = ConnectionState.Closed Then clsGlobal.cnnDbHieb.Open()
+        Return CShort(New OleDbCommand("SELECT Max(IDBa) FROM Def1BaZuordnung", clsGlobal.cnnDbHieb).ExecuteScalar())
+    End Function
+
 End Class
