@@ -3,22 +3,16 @@ Imports System.Reflection
 ''' <summary>
 ''' The small forms as the main window joins them: harvest overview, form numbers, cleanup,
 ''' settings, add-ins and the error list. Each runs in the program's main window (the default
-''' instance My.Forms.form1HE) on the shipped databases, made in the test folder.
+''' instance My.Forms.form1HE) on the shipped databases, made anew in the test folder.
 ''' </summary>
 Public Class KleineFormenTests
 
-    ''' <summary>The program's main window, shown once: its Load opens the databases.</summary>
+    Shared Sub New()
+        Programm.DatenbankenNeu()
+    End Sub
+
+    ''' <summary>The program's main window (the default instance the forms use), shown.</summary>
     Private Shared Function Hauptfenster() As form1HE
-        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
-        If Not File.Exists("netHIEB.accdb") Then Process.Start("sh", "db/makedb.sh .").WaitForExit()
-        ' Mono's settings provider reads the runner's config, not the test folder's: the program's
-        ' settings are taken over from the test folder's config.
-        Dim settings As Object = GetType(form1HE).Assembly.GetType("Holzernte.My.MySettings").GetProperty("Default").GetValue(Nothing)
-        Dim xml As New Xml.XmlDocument
-        xml.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
-        For Each s As Xml.XmlElement In xml.SelectNodes("//setting")
-            If TypeOf settings(s.GetAttribute("name")) Is String Then settings(s.GetAttribute("name")) = s.InnerText
-        Next
         Dim forms As Object = GetType(form1HE).Assembly.GetType("Holzernte.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         Dim frm As form1HE = Teil(forms, "form1HE")
         If Not frm.Visible Then frm.Show()
@@ -52,7 +46,6 @@ Public Class KleineFormenTests
     <Fact>
     Public Sub UebersichtListetHiebeUndOeffnetDenGewaehlten()
         Dim hf = Hauptfenster()
-        Sql("DELETE FROM M1HiebID WHERE IDHieb BETWEEN 9101 AND 9103")
         NeuerHieb(9101, Now.Year, 1)
         NeuerHieb(9102, Now.Year, 2)
         NeuerHieb(9103, Now.Year, 3, 3)
@@ -89,8 +82,6 @@ Public Class KleineFormenTests
     <Fact>
     Public Sub ZweiProbebaeumeGebenFormzahlenUndDieFormstufeDerBaumart()
         Dim hf = Hauptfenster()
-        Sql("DELETE FROM IniM0FormigkeitBaum")
-        Sql("DELETE FROM IniM0FormigkeitStufe")
         ' Two spruce trees, and a fir whose height does not reach above the BHD: the stem model
         ' rejects it, so it gets no form number and its species no form class.
         Sql("INSERT INTO IniM0FormigkeitBaum (IDBa, BHD, D7, H, Gewicht) VALUES (1, 30, 26, 25, 1), (1, 40, 34, 30, 1), (2, 30, 0, 1, 1)")
@@ -138,7 +129,6 @@ Public Class KleineFormenTests
     <Fact>
     Public Sub AufraeumenLoeschtAlteErgebnisseUndBehaeltDieDiesesJahres()
         Dim hf = Hauptfenster()
-        Sql("DELETE FROM M1HiebID WHERE IDHieb IN (9201, 9202)")
         NeuerHieb(9201, Now.Year - 2, 1)
         NeuerHieb(9202, Now.Year, 2)
         Try
