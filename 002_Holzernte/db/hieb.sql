@@ -212,6 +212,7 @@ INSERT INTO DefM5EinheitErloes(IDEHErloes,Germ,Standard) VALUES (1,'EUR/Efm',-1)
 INSERT INTO DefM5EinheitAbschlag(IDEHAbschlag,Germ) VALUES (1,'%');
 INSERT INTO DefM5DurchmesserArt(IDDMArt,Germ,Standard) VALUES (1,'Mittendurchmesser',-1);
 INSERT INTO Def1MWSTSatz(IDMWST,Prozentsatz,Standard) VALUES (1,0.0,-1);
+INSERT INTO Def1UmrechnungEinheit(IDBaGew,IDBaGr,IDEHMeng,IDzuEHMeng,Faktor,Germ) VALUES (0,1,6,7,2.43,'Efm > Srm'),(0,2,6,7,2.43,'Efm > Srm');
 INSERT INTO DefBaGruppe(IDBaGr,Germ,Kurzgerm) VALUES (1,'Nadelholz','Ndh'),(2,'Laubholz','Lbh');
 INSERT INTO Def1KlasseHKS(IDHKSKl,HKSKlName,vonDM_cm,BisDm_cm,DmmRinde) VALUES (1,'L0',0,9,0),(2,'L1a',10,14,0),(3,'L1b1',15,16,0),(4,'L1b2',17,19,0),(5,'L2a',20,24,0),(6,'L2b',25,29,0),(7,'L3a',30,34,0),(8,'L3b',35,39,0),(9,'L4',40,49,0),(10,'L5',50,59,0),(11,'L6',60,999,0);
 INSERT INTO DefM6KlasseEST(IDESTKl,ESTKlName,VonDm_cmoR,BisDm_cmoR) VALUES (1,'L0',0,9),(2,'L1a',10,14),(3,'L1b1',15,16),(4,'L1b2',17,19),(5,'L2a',20,24),(6,'L2b',25,29),(7,'L3a',30,34),(8,'L3b',35,39),(9,'L4',40,49),(10,'L5',50,59),(11,'L6',60,999);

@@ -41,6 +41,9 @@ Namespace Global.System.Data.OleDb
                 s = Regex.Replace(s, "\b(YESNO|BIT)\b(?!\s+(NOT\s+NULL\s+)?DEFAULT)", "$1 DEFAULT 0", Opt)
             End If
             If Regex.IsMatch(s, "^UPDATE\b", Opt) Then s = RewriteUpdate(s)
+            ' Jet takes a HAVING without GROUP BY as a row filter, like WHERE.
+            Dim hv = Regex.Match(s, "^(SELECT\b(?:(?!\bGROUP\s+BY\b).)*?)(\s+WHERE\s+(.*?))?\s+HAVING\s+(.*)$", Opt)
+            If hv.Success AndAlso Not Regex.IsMatch(s, "\bGROUP\s+BY\b", Opt) Then s = hv.Groups(1).Value & " WHERE " & If(hv.Groups(2).Success, "(" & hv.Groups(3).Value & ") AND ", "") & "(" & hv.Groups(4).Value & ")"
             Dim into = Regex.Match(s, "^(SELECT\b.*?)\s+INTO\s+([^\s(]+)(\s+IN\s+" & Mk & "(\d+)" & MkEnd & ")?\s+(FROM\b.*)$", Opt)
             If into.Success Then
                 plan.IntoTable = Unmask(into.Groups(2).Value, lits)
