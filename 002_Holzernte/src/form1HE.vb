@@ -58,6 +58,14 @@ Public Class form1HE
         ZeigeForm(frm, ReportingToolStripMenuItem)
     End Sub
 
+    Private Sub VorkalkulationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VorkalkulationToolStripMenuItem.Click
+        ZeigeForm(New formVork With {.Text = "Vorkalkulation"}, VorkalkulationToolStripMenuItem)
+    End Sub
+
+    Private Sub ModelldefinitionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModelldefinitionToolStripMenuItem.Click
+        ZeigeForm(New formVork With {.Text = "Modelldefinition"}, ModelldefinitionToolStripMenuItem)
+    End Sub
+
     Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
         Me.Close()
     End Sub

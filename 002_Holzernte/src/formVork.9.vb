@@ -349,24 +349,25 @@ Partial Public Class formVork
                 ' The bindings sit inside this once-only block because adding a second binding to
                 ' the same control property throws. On later reloads they stay attached to the
                 ' same, now refilled, tables.
-                ugrGute.SetDataBinding(dsvork, "M2BAKoll")
-                ucbGutBA.DataBindings.Add("Value", ugrGute.DataSource, "M2BAKoll.IDBa")
-                uneKollG.DataBindings.Add("Value", ugrGute.DataSource, "M2BAKoll.IDKollektiv")
+                ' Members in the DataSet's spelling: Mono's BindingContext tells their case apart.
+                ugrGute.SetDataBinding(dsvork, "M2BaKoll")
+                ucbGutBA.DataBindings.Add("Value", ugrGute.DataSource, "M2BaKoll.IDBa")
+                uneKollG.DataBindings.Add("Value", ugrGute.DataSource, "M2BaKoll.IDKollektiv")
                 ' Paths through the relation name show the values of the current M3GueteBHD child
                 ' of the current collective.
                 ucbgutQual.DataBindings.Add("Value", ugrGute.DataSource, "M2BaKoll.M2BaKollM3GueteBHD.IDGQual")
                 lblmHoeh.DataBindings.Add("Text", ugrGute.DataSource, "M2BaKoll.mHoehe_m")
-                ucbexlang.DataBindings.Add("Value", ugrGute.DataSource, "M2BAKoll.M3_XholzBHD_cmmR")
-                ucbeStpr.DataBindings.Add("Value", ugrGute.DataSource, "M2BAKoll.M3_XholzAnteil_pz")
-                ucbeStLang.DataBindings.Add("Value", ugrGute.DataSource, "M2BAKoll.M3_XholzLaenge_m")
-                ucbeKrBr.DataBindings.Add("Value", ugrGute.DataSource, "M2BAKoll.M3_KbruchAnt_pz")
-                lblBHDvG.DataBindings.Add("Text", ugrGute.DataSource, "M2BAKoll.M3_BHDMin_cmmR")
-                ucbeBHDv.DataBindings.Add("Value", ugrGute.DataSource, "M2BAKoll.M3_AZopfMin_cmmR")
-                lblBHDbG.DataBindings.Add("Text", ugrGute.DataSource, "M2BAKoll.M3_BHDMax_cmmR")
-                ucbeBHDb.DataBindings.Add("Value", ugrGute.DataSource, "M2BAKoll.M3_AZopfMax_cmmR")
-                ucbeTransl.DataBindings.Add("Value", ugrGute.DataSource, "M2BAKoll.M3_TLaenge_m")
-                ucbeKroneNz.DataBindings.Add("Value", ugrGute.DataSource, "M2BAKoll.M3_KroneNutz_pz")
-                ucbGutLang.DataBindings.Add("Value", ugrGute.DataSource, "M2BAKoll.M3_GueteLaengeID")
+                ucbexlang.DataBindings.Add("Value", ugrGute.DataSource, "M2BaKoll.M3_XholzBHD_cmmR")
+                ucbeStpr.DataBindings.Add("Value", ugrGute.DataSource, "M2BaKoll.M3_XholzAnteil_pz")
+                ucbeStLang.DataBindings.Add("Value", ugrGute.DataSource, "M2BaKoll.M3_XholzLaenge_m")
+                ucbeKrBr.DataBindings.Add("Value", ugrGute.DataSource, "M2BaKoll.M3_KbruchAnt_pz")
+                lblBHDvG.DataBindings.Add("Text", ugrGute.DataSource, "M2BaKoll.M3_BHDMin_cmmR")
+                ucbeBHDv.DataBindings.Add("Value", ugrGute.DataSource, "M2BaKoll.M3_AZopfMin_cmmR")
+                lblBHDbG.DataBindings.Add("Text", ugrGute.DataSource, "M2BaKoll.M3_BHDMax_cmmR")
+                ucbeBHDb.DataBindings.Add("Value", ugrGute.DataSource, "M2BaKoll.M3_AZopfMax_cmmR")
+                ucbeTransl.DataBindings.Add("Value", ugrGute.DataSource, "M2BaKoll.M3_TLaenge_m")
+                ucbeKroneNz.DataBindings.Add("Value", ugrGute.DataSource, "M2BaKoll.M3_KroneNutz_pz")
+                ucbGutLang.DataBindings.Add("Value", ugrGute.DataSource, "M2BaKoll.M3_GueteLaengeID")
                 lblGBHDshow.DataBindings.Add("Text", ugrGute.DataSource, "M2BaKoll.M2BaKollM3GueteBHD.IDBHD")
                 ugrGutIL.DataSource = dsvork.Tables("M3GueteIL")
                 ' Binding through the relation path limits this grid to the M3GueteIL rows of the

@@ -1,0 +1,291 @@
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' Vorkalkulation and Modelldefinition (formVork), part 1: harvests, stand data, grades and lots,
+''' driven through form1HE's menu items.
+''' </summary>
+<Collection("Datenbank")>
+Public Class VorkalkulationTests
+    Implements IDisposable
+
+    Private ReadOnly Ordner As String = AppDomain.CurrentDomain.BaseDirectory
+    Private ReadOnly haupt As form1HE
+    Private frm As formVork
+
+    Public Sub New()
+        DatenbankenNeu()
+        haupt = New form1HE
+        haupt.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        haupt.Close()
+        haupt.Dispose()
+    End Sub
+
+    Private Function Wert(ByVal strSQL As String) As String
+        Return Sqlite(Path.Combine(Ordner, "netHIEB.accdb"), strSQL)
+    End Function
+
+    Private Function Oeffne(Optional ByVal strMenue As String = "VorkalkulationToolStripMenuItem") As List(Of String)
+        Using m As New Meldungen
+            DirectCast(Teil(haupt, strMenue), ToolStripMenuItem).PerformClick()
+            Application.DoEvents()
+            frm = haupt.MdiChildren.OfType(Of formVork).Single()
+            Return m.Texte
+        End Using
+    End Function
+
+    Private Function Klicke(ByVal strKnopf As String) As List(Of String)
+        Using m As New Meldungen
+            DirectCast(Teil(frm, strKnopf), Button).PerformClick()
+            Application.DoEvents()
+            Return m.Texte
+        End Using
+    End Function
+
+    ''' <summary>Clicks a button whose question the user answers with Yes; other boxes are closed and kept.</summary>
+    Private Function KlickeJa(ByVal strKnopf As String) As List(Of String)
+        Dim Texte As New List(Of String)
+        Using tmr As New Timer With {.Interval = 50}
+            AddHandler tmr.Tick, Sub()
+                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                         If f.Modal Then
+                                             Texte.Add(f.Text)
+                                             f.DialogResult = DialogResult.Yes
+                                             f.Close()
+                                         End If
+                                     Next
+                                 End Sub
+            tmr.Start()
+            DirectCast(Teil(frm, strKnopf), Button).PerformClick()
+            Application.DoEvents()
+        End Using
+        Return Texte
+    End Function
+
+    Private Function Combo(ByVal strName As String) As UltraCombo
+        Return DirectCast(Teil(frm, strName), UltraCombo)
+    End Function
+
+    Private Function Grid(ByVal strName As String) As UltraGrid
+        Return DirectCast(Teil(frm, strName), UltraGrid)
+    End Function
+
+    ''' <summary>Chooses a value in a combo as the user does: set, then drop down and close.</summary>
+    Private Function Waehle(ByVal strName As String, ByVal objWert As Object) As List(Of String)
+        Using m As New Meldungen
+            Combo(strName).Value = objWert
+            Combo(strName).ToggleDropdown()
+            Combo(strName).ToggleDropdown()
+            Application.DoEvents()
+            Return m.Texte
+        End Using
+    End Function
+
+    Private Function Reiter(ByVal intSeite As Integer) As List(Of String)
+        Using m As New Meldungen
+            DirectCast(Teil(frm, "tbctrlVork"), TabControl).SelectedIndex = intSeite
+            Application.DoEvents()
+            Return m.Texte
+        End Using
+    End Function
+
+    ''' <summary>Adds a grid row through the grid's binding, sets its cells and commits it.</summary>
+    Private Function Zeile(ByVal ugr As UltraGrid, ByVal ParamArray Werte() As Object) As List(Of String)
+        Using m As New Meldungen
+            frm.BindingContext(ugr.DataSource).AddNew()
+            For i As Integer = 0 To Werte.Length - 1 Step 2
+                ugr.ActiveRow.Cells(CStr(Werte(i))).Value = Werte(i + 1)
+            Next
+            ugr.UpdateData()
+            Application.DoEvents()
+            Return m.Texte
+        End Using
+    End Function
+
+    ''' <summary>Creates harvest number intNr of office 1 / enterprise 1 and saves its Info tab; returns its IDHieb.</summary>
+    Private Function NeuerHieb(ByVal intNr As Integer) As Integer
+        Assert.Empty(Klicke("btnNewVork"))
+        Combo("ucbFB").Value = 1
+        DirectCast(Teil(frm, "tbUceHiebErsatz"), TextBox).Text = CStr(intNr)
+        Assert.Empty(Klicke("btnworkVork"))
+        DirectCast(Teil(frm, "txtRevier"), TextBox).Text = "Revier " & intNr
+        Assert.Empty(Klicke("btnSavetbpgVorkInfo"))
+        Return CInt(Combo("ucbHiebID").Value)
+    End Function
+
+    ''' <summary>Adds species intBa, collective 1, with measured heights, and its diameter classes and heights.</summary>
+    Private Sub Baumart(ByVal intBa As Integer, ByVal BHD As Integer(), ByVal Anzahl As Integer(), ByVal Hoehe As Single())
+        Klicke("btnNewtbpgBHD")
+        Assert.Empty(Waehle("ucbBA", intBa))
+        Combo("ucbKoll").Value = 1
+        DirectCast(Teil(frm, "lblKollv"), Label).Text = "1"
+        Combo("ucbHoeheart").Value = 1
+        Assert.Empty(Klicke("btnSavetbpgBHD"))
+        For i As Integer = 0 To BHD.Length - 1
+            Assert.Empty(Zeile(Grid("ugrBHDVert"), "BHD_cmmR", CStr(BHD(i)), "Anzahl", Anzahl(i)))
+            Assert.Empty(Zeile(Grid("ugrHoehe"), "BHD_cmmR", BHD(i), "Hoehe_m", Hoehe(i)))
+        Next
+    End Sub
+
+    ''' <summary>A harvest with spruce and fir, each with three diameter classes and heights.</summary>
+    Private Function HiebMitBestand(ByVal intNr As Integer) As Integer
+        Dim intHieb As Integer = NeuerHieb(intNr)
+        Assert.Empty(Reiter(1))
+        Baumart(1, {30, 40, 50}, {10, 20, 5}, {25, 29, 32})
+        Baumart(2, {24, 36}, {8, 12}, {22, 27})
+        Return intHieb
+    End Function
+
+    <Fact>
+    Public Sub HiebAnlegenBestandSpeichernUndWiederOeffnen()
+        Assert.Empty(Oeffne())
+        Dim intHieb As Integer = HiebMitBestand(7)
+        Assert.Equal("7|Revier 7|1", Wert("SELECT Hieb, Revier, EinKZ FROM M1HiebID WHERE IDHieb = " & intHieb))
+        Assert.Equal("1|1|1" & vbLf & "2|1|1", Wert("SELECT IDBa, IDKollektiv, HoehenArtID FROM M2BaKollInfo WHERE IDHieb = " & intHieb & " ORDER BY IDBa"))
+        Assert.Equal("1|30|10" & vbLf & "1|40|20" & vbLf & "1|50|5" & vbLf & "2|24|8" & vbLf & "2|36|12",
+                     Wert("SELECT IDBa, BHD_cmmR, Anzahl FROM M2BHD WHERE IDHieb = " & intHieb & " ORDER BY IDBa, BHD_cmmR"))
+        Assert.Equal("1|1|30|25" & vbLf & "1|2|40|29" & vbLf & "1|3|50|32" & vbLf & "2|4|24|22" & vbLf & "2|5|36|27",
+                     Wert("SELECT IDBa, IDBHD, BHD_cmmR, Hoehe_m FROM M2Hoehe WHERE IDHieb = " & intHieb & " ORDER BY IDBa, IDBHD"))
+
+        ' Closed and opened again: choosing the harvest loads its Info tab, the stand data come back.
+        Assert.Empty(Klicke("btnZurVork"))
+        Assert.Empty(Oeffne())
+        Assert.Empty(Waehle("ucbHiebID", intHieb))
+        Assert.Equal("Revier 7", DirectCast(Teil(frm, "txtRevier"), TextBox).Text)
+        Assert.Equal(7, CInt(Combo("ucbHieb").Value))
+        Assert.Empty(Klicke("btnworkVork"))
+        Assert.Empty(Reiter(1))
+        Assert.Equal(2, Grid("ugrBHDuH").Rows.Count)
+        Assert.Equal(3, Grid("ugrBHDVert").Rows.FilteredInRowCount)
+        Assert.Equal(3, Grid("ugrHoehe").Rows.FilteredInRowCount)
+        ' Saving the Info tab of the reopened harvest keeps what it loaded.
+        Assert.Empty(Reiter(0))
+        Assert.Empty(Klicke("btnSavetbpgVorkInfo"))
+        Assert.Equal("7|Revier 7", Wert("SELECT Hieb, Revier FROM M1HiebID WHERE IDHieb = " & intHieb))
+    End Sub
+
+    <Fact>
+    Public Sub HiebKopieren()
+        Assert.Empty(Oeffne())
+        Dim intHieb As Integer = HiebMitBestand(7)
+        Assert.Empty(Klicke("btnSelVorK"))
+        Assert.Empty(Waehle("ucbHiebID", intHieb))
+        Assert.Empty(Klicke("btncopyVork"))
+        Combo("ucbAdr").Value = 1
+        Combo("ucbFB").Value = 1
+        DirectCast(Teil(frm, "tbUceHiebErsatz"), TextBox).Text = "8"
+        Assert.Empty(Klicke("btnworkVork"))
+        Dim intKopie As Integer = CInt(Combo("ucbHiebID").Value)
+        Assert.Equal(intHieb + 1, intKopie)
+        Assert.Equal("8|Revier 7", Wert("SELECT Hieb, Revier FROM M1HiebID WHERE IDHieb = " & intKopie))
+        For Each strSQL In {"SELECT IDBa, IDKollektiv, HoehenArtID FROM M2BaKollInfo WHERE IDHieb = {0} ORDER BY IDBa",
+                            "SELECT IDBa, BHD_cmmR, Anzahl FROM M2BHD WHERE IDHieb = {0} ORDER BY IDBa, BHD_cmmR",
+                            "SELECT IDBa, IDBHD, BHD_cmmR, Hoehe_m FROM M2Hoehe WHERE IDHieb = {0} ORDER BY IDBa, IDBHD"}
+            Assert.Equal(Wert(String.Format(strSQL, intHieb)), Wert(String.Format(strSQL, intKopie)))
+        Next
+        Assert.Equal(2, Grid("ugrBHDuH").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub HiebLoeschen()
+        Assert.Empty(Oeffne())
+        Dim intHieb As Integer = HiebMitBestand(7)
+        Assert.Empty(Reiter(0))
+        Assert.Single(KlickeJa("btnDeltbpgVorkInfo"))
+        For Each strTabelle In {"M1HiebID", "M2BaInfo", "M2BaKollInfo", "M2BHD", "M2Hoehe"}
+            Assert.Equal("0", Wert("SELECT Count(*) FROM " & strTabelle & " WHERE IDHieb = " & intHieb))
+        Next
+        Assert.Equal(0, DirectCast(Combo("ucbHiebID").DataSource, DataTable).Rows.Count)
+    End Sub
+
+    ''' <summary>Grades collective i of the grade grid: quality 3, all stems grade B, all industrial wood grade IL; returns the messages.</summary>
+    Private Function Gueten(ByVal i As Integer, Optional ByVal intQual As Integer = 3) As List(Of String)
+        Dim Texte As New List(Of String)
+        Grid("ugrGute").ActiveRow = Grid("ugrGute").Rows(i)
+        Texte.AddRange(Klicke("btnworktbpgVorkGut"))
+        Combo("ucbgutQual").Value = intQual
+        If Grid("ugrGutIL").Rows.Count = 0 Then
+            frm.BindingContext(Teil(frm, "dsvork"), "M2BaKoll.M2BaKollM3GueteIL").AddNew()
+            Grid("ugrGutIL").ActiveRow.Cells("IDGuete").Value = 5
+            Grid("ugrGutIL").ActiveRow.Cells("StammAnt_pz").Value = 100
+            Grid("ugrGutIL").UpdateData()
+        End If
+        Teil(frm, "ucbePr1").Value = 100
+        Teil(frm, "ucbgut11").Value = 2
+        Texte.AddRange(Klicke("btnSavetbpgvorkgut"))
+        Return Texte
+    End Function
+
+    Private Function Fehlerliste() As String
+        Return DirectCast(Teil(frm, "rtbError"), RichTextBox).Text
+    End Function
+
+    Private Function Seite() As Integer
+        Return DirectCast(Teil(frm, "tbctrlVork"), TabControl).SelectedIndex
+    End Function
+
+    Private Const KeineVorgaben As String = "Für die gewählte Baumart, sind keine Vorgabe-Qualitäten erfaßt!"
+
+    <Fact>
+    Public Sub GuetenSpeichern()
+        Assert.Empty(Oeffne())
+        Dim intHieb As Integer = HiebMitBestand(7)
+        Assert.Empty(Reiter(2))
+        Assert.Equal("2", Wert("SELECT EinKZ FROM M1HiebID WHERE IDHieb = " & intHieb))
+        Assert.StartsWith(KeineVorgaben, Assert.Single(Gueten(0)))
+        Assert.Equal("", Fehlerliste())
+        Assert.Equal("1|1|999|3", Wert("SELECT IDBa, IDKollektiv, IDBHD, IDGQual FROM M3GueteBHD WHERE IDHieb = " & intHieb))
+        Assert.Equal("1|999|1|2|100.0", Wert("SELECT IDBa, IDBHD, IDGueteKoll, GueteID1, StammAnt_pz FROM M3GueteStamm WHERE IDHieb = " & intHieb))
+        Assert.Equal("1|5|100.0", Wert("SELECT IDBa, IDGuete, StammAnt_pz FROM M3GueteIL WHERE IDHieb = " & intHieb))
+        ' A second save of the same class writes its changed quality.
+        Assert.Empty(Gueten(0, 2))
+        Assert.Equal("1|1|999|2", Wert("SELECT IDBa, IDKollektiv, IDBHD, IDGQual FROM M3GueteBHD WHERE IDHieb = " & intHieb))
+    End Sub
+
+    <Fact>
+    Public Sub LoseSpeichern()
+        Assert.Empty(Oeffne())
+        Dim intHieb As Integer = HiebMitBestand(7)
+        Assert.Empty(Reiter(2))
+        Gueten(0)
+        Gueten(1)
+        ' The chain runs the grade stage (M3) and reaches the lot tab.
+        Assert.Empty(Reiter(3))
+        Assert.Equal(3, Seite())
+        Assert.Equal("", Fehlerliste())
+        Assert.Equal("3", Wert("SELECT EinKZ FROM M1HiebID WHERE IDHieb = " & intHieb))
+        Assert.Empty(Waehle("ucbBaLos", 1))
+        DirectCast(Teil(frm, "lbllosNr"), Label).Text = "1"
+        DirectCast(Teil(frm, "txtSorti"), TextBox).Text = "Fi L"
+        Teil(frm, "ucbePrio").Value = 1
+        Combo("ucbHKSSort").Value = 1
+        Teil(frm, "ucbgutvSTH").Value = 2
+        Teil(frm, "ucbgutbSTH").Value = 3
+        Teil(frm, "ucbeMittmin").Value = 10
+        Teil(frm, "ucbeLMin").Value = 4
+        Teil(frm, "ucbeLMax").Value = 20
+        Assert.Empty(Klicke("btnSavetbpgvorLos"))
+        Assert.Equal("", Fehlerliste())
+        Assert.Equal("1|1|1|Fi L|1|2|3|4|20", Wert("SELECT IDBa, IDKollektiv, IDLosNr, Sortiment, HKSSorteID, GuetevonID, GueteBisID, LaengeMin_m, LaengeMax_m FROM M4Los WHERE IDHieb = " & intHieb))
+        Assert.Equal(1, Grid("ugrLose").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub KetteOhneBHDVerteilung()
+        Assert.Empty(Oeffne())
+        Dim intHieb As Integer = NeuerHieb(7)
+        Assert.Empty(Reiter(1))
+        Klicke("btnNewtbpgBHD")
+        Assert.Empty(Waehle("ucbBA", 1))
+        DirectCast(Teil(frm, "lblKollv"), Label).Text = "1"
+        Combo("ucbHoeheart").Value = 1
+        Assert.Empty(Klicke("btnSavetbpgBHD"))
+        Assert.Empty(Reiter(2))
+        Assert.Equal(1, Seite())
+        Assert.Contains("Keine BHD-Verteilung", Fehlerliste())
+        Assert.Equal("1", Wert("SELECT EinKZ FROM M1HiebID WHERE IDHieb = " & intHieb))
+    End Sub
+
+End Class
