@@ -207,6 +207,17 @@ Partial Public Class formVork
     End Sub
 #End Region
 
+#Region "Bericht"
+    ''' <summary>
+    ''' Zeigt den Bericht zum Ergebnis der Vorkalkulation des Hiebes (Sortenbericht).
+    ''' </summary>
+    Private Sub btnBericht_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBericht.Click
+        Dim frmReport As New formReport With {.MdiParent = MdiParent, .Text = "Berichte", .HiebId = CInt(ucbHiebID.Value),
+                                              .FlagSerie = False, .ReportTyp = clsGlobal.enuReportTyp.VorkalkulationErgebnis}
+        frmReport.Show()
+    End Sub
+#End Region
+
 #Region "Modellübernahme"
     ''' <summary>
     ''' True, wenn der Hieb außer Baumarten und Kollektiven noch keine Daten (Güten, Lose, Preise,

@@ -10,8 +10,11 @@ Public Module Programm
         For Each cnn In {clsDB.DBConnection1, clsDB.DBConnection2, clsDB.DBConnection3, clsDB.DBConnection4, clsDB.UserDBConnection1}
             If cnn IsNot Nothing Then cnn.Close()
         Next
+        ' With the write-ahead log of a connection still open, a new file would take up the old log.
         For Each strDatei In {"netHIEB.accdb", "netWORK.accdb", Path.Combine("Default", "netWORK.accdb")}
-            File.Delete(Path.Combine(strOrdner, strDatei))
+            For Each strEndung In {"", "-wal", "-shm"}
+                File.Delete(Path.Combine(strOrdner, strDatei & strEndung))
+            Next
         Next
         Dim p As Process = Process.Start(New ProcessStartInfo("sh", "db/makedb.sh .") With {.UseShellExecute = False, .WorkingDirectory = strOrdner})
         p.WaitForExit()

@@ -170,6 +170,7 @@ Public Class VorkalkulationTests
     Public Sub HiebKopieren()
         Assert.Empty(Oeffne())
         Dim intHieb As Integer = HiebMitBestand(7)
+        Sqlite(Path.Combine(Ordner, "netHIEB.accdb"), "INSERT INTO M5LosWert(IDHieb,IDBa,IDKollektiv,IDLosNr,IDGuete,Laenge_cm,Dmin_mm,Dmax_mm,WertOptimierung) VALUES (" & intHieb & ",1,1,2,2,400,200,300,5)")
         Assert.Empty(Klicke("btnSelVorK"))
         Assert.Empty(Waehle("ucbHiebID", intHieb))
         Assert.Empty(Klicke("btncopyVork"))
@@ -185,6 +186,7 @@ Public Class VorkalkulationTests
                             "SELECT IDBa, IDBHD, BHD_cmmR, Hoehe_m FROM M2Hoehe WHERE IDHieb = {0} ORDER BY IDBa, IDBHD"}
             Assert.Equal(Wert(String.Format(strSQL, intHieb)), Wert(String.Format(strSQL, intKopie)))
         Next
+        Assert.Equal("1|2|2|400", Wert("SELECT IDBa, IDLosNr, IDGuete, Laenge_cm FROM M5LosWert WHERE IDHieb = " & intKopie))
         Assert.Equal(2, Grid("ugrBHDuH").Rows.Count)
     End Sub
 
@@ -216,6 +218,21 @@ Public Class VorkalkulationTests
         Teil(frm, "ucbgut11").Value = 2
         Texte.AddRange(Klicke("btnSavetbpgvorkgut"))
         Return Texte
+    End Function
+
+    ''' <summary>Saves lot 1 "Fi L" of spruce collective 1: stem wood of grades B to C, 4 to 20 m, mid diameter from 10 cm.</summary>
+    Private Function Los() As List(Of String)
+        Assert.Empty(Waehle("ucbBaLos", 1))
+        DirectCast(Teil(frm, "lbllosNr"), Label).Text = "1"
+        DirectCast(Teil(frm, "txtSorti"), TextBox).Text = "Fi L"
+        Teil(frm, "ucbePrio").Value = 1
+        Combo("ucbHKSSort").Value = 1
+        Teil(frm, "ucbgutvSTH").Value = 2
+        Teil(frm, "ucbgutbSTH").Value = 3
+        Teil(frm, "ucbeMittmin").Value = 10
+        Teil(frm, "ucbeLMin").Value = 4
+        Teil(frm, "ucbeLMax").Value = 20
+        Return Klicke("btnSavetbpgvorLos")
     End Function
 
     Private Function Fehlerliste() As String
@@ -256,17 +273,7 @@ Public Class VorkalkulationTests
         Assert.Equal(3, Seite())
         Assert.Equal("", Fehlerliste())
         Assert.Equal("3", Wert("SELECT EinKZ FROM M1HiebID WHERE IDHieb = " & intHieb))
-        Assert.Empty(Waehle("ucbBaLos", 1))
-        DirectCast(Teil(frm, "lbllosNr"), Label).Text = "1"
-        DirectCast(Teil(frm, "txtSorti"), TextBox).Text = "Fi L"
-        Teil(frm, "ucbePrio").Value = 1
-        Combo("ucbHKSSort").Value = 1
-        Teil(frm, "ucbgutvSTH").Value = 2
-        Teil(frm, "ucbgutbSTH").Value = 3
-        Teil(frm, "ucbeMittmin").Value = 10
-        Teil(frm, "ucbeLMin").Value = 4
-        Teil(frm, "ucbeLMax").Value = 20
-        Assert.Empty(Klicke("btnSavetbpgvorLos"))
+        Assert.Empty(Los())
         Assert.Equal("", Fehlerliste())
         Assert.Equal("1|1|1|Fi L|1|2|3|4|20", Wert("SELECT IDBa, IDKollektiv, IDLosNr, Sortiment, HKSSorteID, GuetevonID, GueteBisID, LaengeMin_m, LaengeMax_m FROM M4Los WHERE IDHieb = " & intHieb))
         Assert.Equal(1, Grid("ugrLose").Rows.Count)
@@ -286,6 +293,70 @@ Public Class VorkalkulationTests
         Assert.Equal(1, Seite())
         Assert.Contains("Keine BHD-Verteilung", Fehlerliste())
         Assert.Equal("1", Wert("SELECT EinKZ FROM M1HiebID WHERE IDHieb = " & intHieb))
+    End Sub
+
+    ''' <summary>Model harvest 50 with collective 1 of species intBa and its grading (quality 3, grade B, IL).</summary>
+    Private Sub Modell(ByVal intBa As Integer)
+        Sqlite(Path.Combine(Ordner, "netHIEB.accdb"),
+            "INSERT INTO M1HiebID(IDHieb,Jahr,IDHerkunft,IDFBNummer,Hieb,Variante,IDKalkulationsart,Modell,ModellKennung) VALUES (50,2020,1,1,50,1,1,-1,'M');" &
+            "INSERT INTO M2BaInfo(IDHieb,IDBa) VALUES (50," & intBa & ");" &
+            "INSERT INTO M2BaKollInfo(IDHieb,IDBa,IDKollektiv,HoehenArtID) VALUES (50," & intBa & ",1,1);" &
+            "INSERT INTO M3GueteBHD(IDHieb,IDBa,IDKollektiv,IDBHD,IDGQual,IDHerkunft) VALUES (50," & intBa & ",1,999,3,0);" &
+            "INSERT INTO M3GueteStamm(IDHieb,IDBa,IDKollektiv,IDBHD,IDGueteKoll,GueteID1,StammAnt_pz,Laenge1_m,Laenge2_m) VALUES (50," & intBa & ",1,999,1,2,100,0,0);" &
+            "INSERT INTO M3GueteIL(IDHieb,IDBa,IDKollektiv,IDGuete,IDGQual,IDHerkunft,StammAnt_pz) VALUES (50," & intBa & ",1,5,3,0,100);")
+    End Sub
+
+    <Fact>
+    Public Sub ModellUebernehmen()
+        Modell(1)
+        Assert.Empty(Oeffne())
+        Dim intHieb As Integer = HiebMitBestand(7)
+        Combo("ucbModell").Value = 50
+        Assert.Empty(Klicke("btncopyModell"))
+        Assert.Equal("1|1|999|3", Wert("SELECT IDBa, IDKollektiv, IDBHD, IDGQual FROM M3GueteBHD WHERE IDHieb = " & intHieb))
+        Assert.Equal("1|999|1|2|100.0", Wert("SELECT IDBa, IDBHD, IDGueteKoll, GueteID1, StammAnt_pz FROM M3GueteStamm WHERE IDHieb = " & intHieb))
+        Assert.Equal("1|5|100.0", Wert("SELECT IDBa, IDGuete, StammAnt_pz FROM M3GueteIL WHERE IDHieb = " & intHieb))
+        Assert.Equal("2", Wert("SELECT EinKZ FROM M1HiebID WHERE IDHieb = " & intHieb))
+    End Sub
+
+    <Fact>
+    Public Sub ModellOhnePassendeBaumartLaesstNachfolgendeSpeicherungenWirken()
+        Modell(6)
+        Assert.Empty(Oeffne())
+        Dim intHieb As Integer = HiebMitBestand(7)
+        Combo("ucbModell").Value = 50
+        Assert.Contains("Keine passenden Baumarten", Assert.Single(Klicke("btncopyModell")))
+        Assert.Empty(Reiter(0))
+        DirectCast(Teil(frm, "txtRevier"), TextBox).Text = "Revier neu"
+        Assert.Empty(Klicke("btnSavetbpgVorkInfo"))
+        Assert.Equal("Revier neu", Wert("SELECT Revier FROM M1HiebID WHERE IDHieb = " & intHieb))
+    End Sub
+
+    <Fact>
+    Public Sub ModelldefinitionBisZumPreisReiter()
+        Assert.Empty(Oeffne("ModelldefinitionToolStripMenuItem"))
+        Assert.Equal("Modelldefinition", frm.Text)
+        Dim intHieb As Integer = NeuerHieb(9)
+        Assert.Equal("-1", Wert("SELECT Modell FROM M1HiebID WHERE IDHieb = " & intHieb))
+        Assert.Empty(Reiter(1))
+        Klicke("btnNewtbpgBHD")
+        Assert.Empty(Waehle("ucbBA", 1))
+        DirectCast(Teil(frm, "lblKollv"), Label).Text = "1"
+        Combo("ucbHoeheart").Value = 1
+        Assert.Empty(Klicke("btnSavetbpgBHD"))
+        ' Without the calculation engines each tab only checks its input.
+        Assert.Empty(Reiter(2))
+        Gueten(0)
+        Assert.Empty(Reiter(3))
+        Assert.Empty(Los())
+        ' The price tab adds the rest lots of the model and a price row for each grade of a lot: all
+        ' grades for a lot without a grade range, grades B to C for lot 1.
+        Assert.Empty(Reiter(4))
+        Assert.Equal(4, Seite())
+        Assert.Equal("4", Wert("SELECT EinKZ FROM M1HiebID WHERE IDHieb = " & intHieb))
+        Assert.Equal("-3|X-Holz" & vbLf & "-2|Zopfholz" & vbLf & "-1|Restholz" & vbLf & "1|Fi L", Wert("SELECT IDLosNr, Sortiment FROM M4Los WHERE IDHieb = " & intHieb & " ORDER BY IDLosNr"))
+        Assert.Equal("-3|12345" & vbLf & "-2|12345" & vbLf & "-1|12345" & vbLf & "1|23",
+                     Wert("SELECT IDLosNr, group_concat(IDGuete, '') FROM (SELECT IDLosNr, IDGuete FROM M5Holzpreise WHERE IDHieb = " & intHieb & " ORDER BY IDLosNr, IDGuete) GROUP BY IDLosNr"))
     End Sub
 
 End Class
