@@ -108,9 +108,8 @@ Partial Public Class clsDB
                         If CInt(objDataRow("AnzKoll")) = 1 Then
                             drNew("FStufeID") = objDataRow("IdFStufe")
                         Else
-                            Dim objFormZahlKomp As Object = New Object
+                            Dim objFormZahlKomp As Object = GetFormQ03Komponente()
                             If Not objFormZahlKomp Is Nothing Then
-                                objFormZahlKomp = GetFormQ03Komponente()
                                 If cntGesamt_Stck > 0 Then
                                     drNew("FStufeID") = objFormZahlKomp.GetFormstufe(CType(objDataRow("SumFormigkeitsZahl"), Single) / cntGesamt_Stck)
                                 End If

@@ -183,9 +183,8 @@ Partial Public Class clsDB
                             If CInt(drResKoll.Item("AnzKoll")) = 1 Then
                                 drNeu("FStufeID") = drResKoll.Item("IdFStufe")
                             Else
-                                Dim objFKKomp As Object = New Object
+                                Dim objFKKomp As Object = GetFormQ03Komponente()
                                 If Not objFKKomp Is Nothing Then
-                                    objFKKomp = GetFormQ03Komponente()
                                     ' The form class is recomputed from the mean form factor,
                                     ' which is the form-factor sum divided by the tree count. The
                                     ' count guard prevents a division by zero.

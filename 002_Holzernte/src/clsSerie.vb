@@ -1204,7 +1204,7 @@ Public Class clsSerie
                 Dim HoeheKompnente As New Object
                 HoeheKompnente = clsGlobal.GetHoehenkurvenKomponente
                 Dim intHStufeID As Integer = clsDB.FnGetBaumartHoehenstufe(myBaKoll.Ba)
-                Dim intHoehenStufe As Integer = HoeheKompnente.GetHoehenStufe(intHStufeID, CSng(mittlBHD), myBaKoll.MittHoehe)
+                myBaKoll.HoehenStufeID = HoeheKompnente.GetHoehenStufe(intHStufeID, CSng(mittlBHD), myBaKoll.MittHoehe)
             End If
 
             ' ID-Azopfzuordnung abholen

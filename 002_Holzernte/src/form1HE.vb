@@ -46,6 +46,14 @@ Public Class form1HE
         ZeigeForm(frm, ReportingToolStripMenuItem)
     End Sub
 
+    Private Sub SeriendefinitionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeriendefinitionToolStripMenuItem.Click
+        ZeigeForm(New formSerien, SeriendefinitionToolStripMenuItem)
+    End Sub
+
+    Private Sub SortentafelnDeckungsbeitragToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SortentafelnDeckungsbeitragToolStripMenuItem.Click
+        ZeigeForm(New frmSoTafel, SortentafelnDeckungsbeitragToolStripMenuItem)
+    End Sub
+
     Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
         Me.Close()
     End Sub

@@ -1606,6 +1606,10 @@ Public Class formSerien
 
         If Not serie Is Nothing Then
             GetSerienHiebIdListe(serie.ID)
+            B1Q4Charten.IdSerie = serie.ID
+            B1Q4Charten.FlagSerie = True
+            B1Q4Charten.ReportTyp = clsGlobal.enuReportTyp.SerieErgebnis
+            B1Q4Charten.Show()
         End If
     End Sub
 
