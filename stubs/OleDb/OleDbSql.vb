@@ -41,6 +41,12 @@ Namespace Global.System.Data.OleDb
                 s = Regex.Replace(s, "\b(YESNO|BIT)\b(?!\s+(NOT\s+NULL\s+)?DEFAULT)", "$1 DEFAULT 0", Opt)
             End If
             If Regex.IsMatch(s, "^UPDATE\b", Opt) Then s = RewriteUpdate(s)
+            ' A HAVING without GROUP BY filters the rows for Jet; SQLite would test one arbitrary row.
+            Dim hv = Regex.Match(s, "^(SELECT\b.*?)\s+HAVING\s+(.+)$", Opt)
+            If hv.Success AndAlso Not Regex.IsMatch(s, "\bGROUP\s+BY\b", Opt) Then
+                Dim w = Regex.Match(hv.Groups(1).Value, "^(.*)\s+WHERE\s+(.+)$", Opt)
+                s = If(w.Success, w.Groups(1).Value & " WHERE (" & w.Groups(2).Value & ") AND ", hv.Groups(1).Value & " WHERE ") & hv.Groups(2).Value
+            End If
             Dim into = Regex.Match(s, "^(SELECT\b.*?)\s+INTO\s+([^\s(]+)(\s+IN\s+" & Mk & "(\d+)" & MkEnd & ")?\s+(FROM\b.*)$", Opt)
             If into.Success Then
                 plan.IntoTable = Unmask(into.Groups(2).Value, lits)
