@@ -199,7 +199,7 @@ INSERT INTO DefM2Schaetzart(IDSA,Germ,Standard) VALUES (1,'Schätzart 1',0),(2,'
 INSERT INTO DefM2EinheitAushieb(IDEHAus,Germ,Standard,ha) VALUES (1,'Stück/ha',0,-1),(2,'Stück',-1,0),(3,'Vfm/ha',0,-1),(4,'Vfm',0,0),(5,'Efm/ha',0,-1),(6,'Efm',0,0);
 INSERT INTO DefM2VerteilungsBreite(IDVB,Germ,Standard) VALUES (1,'Breite 1',0),(2,'Breite 2',0),(3,'Breite 3',-1),(4,'Breite 4',0),(5,'Breite 5',0);
 INSERT INTO DefM2BHDRund(IDBHDRund,Germ,Standard,Korrektur) VALUES (1,'abrunden',-1,0),(2,'runden',0,-1);
-INSERT INTO DefM2Formigkeit(IDForm,Germ,Marker,OberGrenze,StufenMitte) VALUES (1,'Formstufe 1',NULL,1.0,0.5);
+INSERT INTO DefM2Formigkeit(IDForm,Germ,Marker,OberGrenze,StufenMitte) VALUES (1,'Formstufe 1',NULL,1.0,0.5),(2,'Formstufe 2',NULL,0.46,0.445),(3,'Formstufe 3',NULL,0.49,0.475),(4,'Formstufe 4',NULL,0.52,0.505),(5,'Formstufe 5',NULL,1.0,0.535);
 INSERT INTO Def1BaKollektiv(IDKollektiv,Germ,Standard,ZBaumKoll) VALUES (1,'Kollektiv 1',-1,0);
 INSERT INTO DefM3GueteQual(IDGQual,Germ,Standard) VALUES (3,'Normal',-1),(1,'SehrGut',0),(2,'Gut',0),(4,'Schlecht',0),(5,'SehrSchlecht',0);
 INSERT INTO DefM3GueteLaenge(IDGLang,Germ,Standard,Proz) VALUES (1,'m',-1,0),(2,'%',0,-1);
