@@ -10,8 +10,12 @@ Public Module Programm
         For Each cnn In {clsDB.DBConnection1, clsDB.DBConnection2, clsDB.DBConnection3, clsDB.DBConnection4, clsDB.UserDBConnection1}
             If cnn IsNot Nothing Then cnn.Close()
         Next
+        ' A connection that a left-open reader keeps alive keeps its write-ahead log too; the new
+        ' file must not take over that log.
         For Each strDatei In {"netHIEB.accdb", "netWORK.accdb", Path.Combine("Default", "netWORK.accdb")}
-            File.Delete(Path.Combine(strOrdner, strDatei))
+            For Each strEnde In {"", "-wal", "-shm"}
+                File.Delete(Path.Combine(strOrdner, strDatei & strEnde))
+            Next
         Next
         Dim p As Process = Process.Start(New ProcessStartInfo("sh", "db/makedb.sh .") With {.UseShellExecute = False, .WorkingDirectory = strOrdner})
         p.WaitForExit()
