@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Imports System.IO
 
-Imports libHESchaft.clsDB
+Imports Holzernte.clsDB
 
 ''' <summary>
 ''' Shared state for the harvest module. dsIROM holds every table by name and is reused across

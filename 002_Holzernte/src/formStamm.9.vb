@@ -220,7 +220,7 @@ SchlussTeilKoll:
                         rowteil("GueteID1") = DBNull.Value
                         Me.ucbgut31.Focus()
                         blnsave = False
-                        dsStamm.Tables("Vor3GueteQualBA").RejectChanges()
+                        dsStamm.Tables("Vor3GueteStamm").RejectChanges()
                         GoTo Schlussteilkoll1
                     Else
                         rowteil("GueteID1") = Me.ucbgut31.Value
@@ -295,7 +295,7 @@ Schlussteilkoll1:
                         rowteil("GueteID1") = DBNull.Value
                         Me.ucbgut41.Focus()
                         blnsave = False
-                        dsStamm.Tables("Vor3GueteQualBA").RejectChanges()
+                        dsStamm.Tables("Vor3GueteStamm").RejectChanges()
                         GoTo Schlussteilkoll2
                     Else
                         rowteil("GueteID1") = Me.ucbgut41.Value

@@ -419,7 +419,7 @@ Partial Public Class formstamm
             e.Row.Cells("IDHerkunft").Value = intlast
             intlast = 0
 
-        ElseIf e.Row.Band.ToString = "Def1Forstbetrieb" Then
+        ElseIf e.Row.Band.ToString = "ForstamtBetrieb" Then
             ' An operation row takes IDHerkunft from its parent office, so it always belongs to
             ' the office it was inserted under.
             e.Row.Cells("IDHerkunft").Value = e.Row.ParentRow.Cells("IDHerkunft").Value

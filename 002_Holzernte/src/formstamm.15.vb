@@ -80,7 +80,9 @@ Partial Public Class formstamm
             If clsDB.DBConnection1.State = ConnectionState.Closed Then
                 clsDB.DBConnection1.Open()
             End If
-            ' Deleted grid rows are written to the database at once.
+            ' Deleted grid rows are written to the database at once, the sub-tasks that the
+            ' relation deleted with them first.
+            daVor6Teilarbeit.Update(dsStamm, "Vor6Teilarbeit")
             daVor6Verfahren.Update(dsStamm, "Vor6Verfahren")
         Catch a As Exception
             MsgBox(a.Message, MsgBoxStyle.OkOnly)

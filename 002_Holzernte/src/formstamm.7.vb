@@ -194,7 +194,7 @@ Partial Public Class formstamm
 
             'Stammdaten oberer Bereich 
             daGutQual.Fill(dsStamm, "DefM3GueteQual2")
-            ucbgutQualn.DataSource = dsStamm.Tables("DefM3GueteQual")
+            ucbgutQualn.DataSource = dsStamm.Tables("DefM3GueteQual2")
             ucbgutQualn.SyncWithCurrencyManager = True
             ucbgutQualn.ValueMember = "IDGQual"
             ucbgutQualn.DisplayMember = "Qualität"
@@ -662,7 +662,7 @@ Partial Public Class formstamm
             daEHZuAbschlag.Fill(dsStamm, "Def1ZuAbschlagEH")
 
             uddEHZuAb.DataSource = dsStamm.Tables("Def1ZuAbschlagEH")
-            uddEHZuAb.ValueMember = "Def1ZuAbschlagEH.IDZuAb"
+            uddEHZuAb.ValueMember = "IDZuAb"
             uddEHZuAb.DisplayMember = "Abschlagstyp"
 
             'HKSKlasse Grid

@@ -218,6 +218,12 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
 
         Public ReadOnly Property Key As String
+
+        ' The code tells bands apart by their text: the band's key.
+        Public Overrides Function ToString() As String
+            Return Key
+        End Function
+
         Private ReadOnly _columns As ColumnsCollection
         Public ReadOnly Property Columns As ColumnsCollection
             Get
