@@ -102,9 +102,20 @@ Namespace Infragistics.Win.UltraWinGrid
                 RemoveHandler Cm.ListChanged, AddressOf CmListChanged
             End If
             Cm = Nothing
+            If _parentCm IsNot Nothing Then RemoveHandler _parentCm.ListChanged, AddressOf ParentListChanged
+            _parentCm = Nothing
             _cache.Clear()
             If _dataSource IsNot Nothing Then
-                Cm = DirectCast(Context()(_dataSource, _dataMember), CurrencyManager)
+                Try
+                    Cm = DirectCast(Context()(_dataSource, _dataMember), CurrencyManager)
+                Catch ex As IndexOutOfRangeException When _dataMember.Contains(".")
+                    ' Mono's related currency manager reads the parent's current row and throws
+                    ' while the parent list is empty: bind once the parent has a row.
+                    _parentCm = DirectCast(Context()(_dataSource, _dataMember.Substring(0, _dataMember.LastIndexOf("."c))), CurrencyManager)
+                    AddHandler _parentCm.ListChanged, AddressOf ParentListChanged
+                    OnDataBound()
+                    Return
+                End Try
                 AddHandler Cm.PositionChanged, AddressOf CmPositionChanged
                 AddHandler Cm.ListChanged, AddressOf CmListChanged
                 Dim band = DisplayLayout.Bands(0)
@@ -114,6 +125,15 @@ Namespace Infragistics.Win.UltraWinGrid
                 Next
             End If
             OnDataBound()
+        End Sub
+
+        Private _parentCm As CurrencyManager
+
+        Private Sub ParentListChanged(sender As Object, e As ListChangedEventArgs)
+            If _parentCm.Count = 0 Then Return
+            RemoveHandler _parentCm.ListChanged, AddressOf ParentListChanged
+            _parentCm = Nothing
+            Rebind()
         End Sub
 
         Protected Overridable Sub OnDataBound()
