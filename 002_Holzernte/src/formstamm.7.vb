@@ -448,8 +448,8 @@ Partial Public Class formstamm
 
             'Binding direkt
 
-            ucbGutBA.DataBindings.Add("Value", ugrGute.DataSource, "Vor3GueteQualBa.IDBa")
-            ucbGutQual.DataBindings.Add("Value", ugrGute.DataSource, "Vor3GueteQualBa.IDGQual")
+            ucbGutBA.DataBindings.Add("Value", ugrGute.DataSource, "Vor3GueteQualBA.IDBa")
+            ucbGutQual.DataBindings.Add("Value", ugrGute.DataSource, "Vor3GueteQualBA.IDGQual")
 
 
             ' Through the relation path, ucbGutBHD offers only the BHD rows of the active

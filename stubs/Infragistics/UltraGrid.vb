@@ -64,6 +64,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 _syncing = False
             End Try
             SyncAll()
+            _lastActive = Nothing
+            If Cm IsNot Nothing AndAlso Cm.Position >= 0 AndAlso Cm.Position < Cm.Count AndAlso TypeOf Cm.Current Is DataRowView Then _lastActive = DirectCast(Cm.Current, DataRowView).Row
             If Cm IsNot Nothing Then RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout))
         End Sub
 
@@ -215,8 +217,16 @@ Namespace Infragistics.Win.UltraWinGrid
         Protected Overrides Sub CmPositionChanged(sender As Object, e As EventArgs)
             If _syncing Then Return
             If _pending IsNot Nothing AndAlso Cm.Position >= 0 AndAlso Cm.Position < Cm.Count AndAlso Cm.Current IsNot _pending Then CommitRow()
+            ' A row added or removed before the active one moves the position, not the active row.
+            Dim cur As DataRowView = Nothing
+            If Cm.Position >= 0 AndAlso Cm.Position < Cm.Count Then cur = TryCast(Cm.Current, DataRowView)
+            Dim same = cur IsNot Nothing AndAlso _lastActive IsNot Nothing AndAlso cur.Row Is _lastActive
+            _lastActive = If(cur Is Nothing, Nothing, cur.Row)
+            If same Then Return
             RaiseEvent AfterRowActivate(Me, EventArgs.Empty)
         End Sub
+
+        Private _lastActive As DataRow
 
         Protected Overrides Sub CmListChanged(sender As Object, e As ListChangedEventArgs)
             If e.ListChangedType = ListChangedType.Reset OrElse e.ListChangedType = ListChangedType.ItemAdded Then ApplyFilters()

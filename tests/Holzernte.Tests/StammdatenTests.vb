@@ -1,4 +1,5 @@
 Imports Infragistics.Win.UltraWinGrid
+Imports Infragistics.Win.UltraWinEditors
 
 ''' <summary>
 ''' Master data: formstamm opened from form1HE's Stammdaten item on new databases (forestry
@@ -14,9 +15,15 @@ Public Class StammdatenTests
     Private ReadOnly LadeTexte As List(Of String)
 
     Public Sub New()
+        ' The write-ahead logs of the last test's databases would be replayed into the new ones.
+        For Each strDatei In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "net*.accdb-*")
+            File.Delete(strDatei)
+        Next
         Programm.DatenbankenNeu()
         ' The initial office, as the program's start reads it (Lib_IROM is Friend).
         IROM("readFAHerkunft", 1)
+        ' The grade table already holds species 2 in quality 3.
+        Sqlite(strHieb, "INSERT INTO Vor3GueteQualBA VALUES (0, 2, 3)")
         Using m As New Meldungen
             haupt = New form1HE
             haupt.Show()
@@ -54,12 +61,27 @@ Public Class StammdatenTests
         Return grid.ActiveRow
     End Function
 
+    ' Delete key on the shown grid with only this row selected.
     Private Sub Loesche(ByVal grid As UltraGrid, ByVal row As UltraGridRow)
         grid.ActiveRow = row
         Dim dgv = CType(grid.Controls(0), DataGridView)
-        dgv.Focus()
+        dgv.ClearSelection()
         dgv.Rows(row.Index).Selected = True
-        SendKeys.SendWait("{DEL}")
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New KeyEventArgs(Keys.Delete)})
+        Application.DoEvents()
+    End Sub
+
+    ' Picks a value in a combo's list as the user does: open, choose, close (AfterCloseUp).
+    Private Sub Waehle(ByVal strName As String, ByVal wert As Object)
+        Dim ucb = C(Of UltraCombo)(strName)
+        ucb.ToggleDropdown()
+        ucb.Value = wert
+        ucb.ToggleDropdown()
+        Application.DoEvents()
+    End Sub
+
+    Private Sub Tab(ByVal intIndex As Integer)
+        C(Of TabControl)("tbctrlstamm").SelectedIndex = intIndex
         Application.DoEvents()
     End Sub
 
@@ -82,6 +104,108 @@ Public Class StammdatenTests
         ugrForst.UpdateData()
         Assert.Equal("2|2|Forstamt Sued", Wert("SELECT IDHerkunft, IDForstamt, ForstamtName FROM Def1Forstamt WHERE IDHerkunft = 2"))
         Assert.Equal("7|2|Betrieb Süd", Wert("SELECT IDFBNummer, IDHerkunft, FB_Name FROM Def1ForstBetrieb WHERE IDFBNummer = 7"))
+
+        frm.BindingContext(Teil(frm, "dsStamm"), "Def1Forstamt.ForstamtBetrieb").RemoveAt(0)
+        Loesche(ugrForst, amt)
+        Assert.Equal("0|0", Wert("SELECT (SELECT Count(*) FROM Def1Forstamt WHERE IDHerkunft = 2), (SELECT Count(*) FROM Def1ForstBetrieb WHERE IDHerkunft = 2)"))
+    End Sub
+
+    <Fact>
+    Public Sub InitialesForstamtBleibt()
+        Dim ugrForst = C(Of UltraGrid)("ugrForst")
+        Using m As New Meldungen
+            Loesche(ugrForst, ugrForst.Rows(0))
+            Assert.Contains(m.Texte, Function(t) t.Contains("Initialisierungs-Forstamt"))
+        End Using
+        Assert.Equal(1, ugrForst.Rows.Count)
+        Assert.Equal("1", Wert("SELECT Count(*) FROM Def1Forstamt"))
+    End Sub
+
+    ' A new grade entry: species 1, quality 3, BHD class 30 with one split of 60 % grade A, 5 m.
+    Private Sub GueteNeu()
+        Tab(1)
+        Klicke("btnNewtbpgbasgut")
+        C(Of UltraCombo)("ucbgutban").Value = 1
+        C(Of UltraCombo)("ucbgutQualn").Value = 3
+        C(Of UltraNumericEditor)("uneBHD").Value = 30
+        C(Of UltraComboEditor)("ucbePr1").Value = 60
+        C(Of UltraCombo)("ucbgut11").Value = 1
+        C(Of UltraComboEditor)("ucbelang11").Value = 5
+        Using m As New Meldungen
+            Klicke("btnSavetbpgbasgut")
+            Assert.Empty(m.Texte)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GueteAnlegenAendernLoeschen()
+        GueteNeu()
+        Assert.Equal("0|1|3", Wert("SELECT IDHerkunft, IDBa, IDGQual FROM Vor3GueteQualBA WHERE IDBa = 1"))
+        Assert.Equal("30", Wert("SELECT IDBHD FROM Vor3GueteBHD"))
+        Assert.Equal("1|60|1|5", Wert("SELECT IDGueteKoll, StammAnt_pz, GueteID1, Laenge1_m FROM Vor3GueteStamm WHERE IDBHD = 30"))
+
+        Klicke("btnworktbpgBasGtu")
+        Waehle("ucbGutBHD", 30)
+        C(Of UltraComboEditor)("ucbePr1").Value = 70
+        Using m As New Meldungen
+            Klicke("btnSavetbpgbasgut")
+            Assert.Empty(m.Texte)
+        End Using
+        Assert.Equal("70", Wert("SELECT StammAnt_pz FROM Vor3GueteStamm WHERE IDBHD = 30"))
+
+        Using m As New Meldungen
+            Klicke("btnDeltbpgbasgut")
+            Assert.Empty(m.Texte)
+        End Using
+        Assert.Equal("2|0|0", Wert("SELECT (SELECT group_concat(IDBa) FROM Vor3GueteQualBA), (SELECT Count(*) FROM Vor3GueteBHD), (SELECT Count(*) FROM Vor3GueteStamm)"))
+    End Sub
+
+    ' A procedure (IDHerkunft 1, number 1) with work part 1: harvester, own crew, time wage.
+    Private Sub VerfahrenMitTeilarbeit()
+        Tab(4)
+        Dim ugrVerf = C(Of UltraGrid)("ugrVerf")
+        Dim verf = Neu(ugrVerf, "Vor6Verfahren")
+        verf.Cells("Verfahrensname").Value = "Harvester"
+        verf.Cells("Datum").Value = #1/1/2020#
+        ugrVerf.UpdateData()
+        CType(ugrVerf.Controls(0), DataGridView).Rows(0).Selected = True
+        Application.DoEvents()
+        Klicke("btnNewtbpgArbeit")
+        C(Of UltraCombo)("ucbTA").Value = 40
+        C(Of UltraCombo)("ucbEinsatz").Value = 1
+        C(Of NumericUpDown)("nudFLAnt").Value = 80
+        C(Of NumericUpDown)("nudLNKPZ").Value = 25
+        Klicke("btnSavetbpgArbeit")
+    End Sub
+
+    <Fact>
+    Public Sub VerfahrenUndTeilarbeitAnlegenZeigenLoeschen()
+        VerfahrenMitTeilarbeit()
+        Assert.Equal("1|1|Harvester", Wert("SELECT IDHerkunft, IDVerfahren, Verfahrensname FROM Vor6Verfahren"))
+        Assert.Equal("1|40|1|80|25", Wert("SELECT IDTeilarbeit, TeilarbeitArtID, EinsatzID, Flaechenanteil_pz, LNK_pz FROM Vor6Teilarbeit WHERE IDHerkunft = 1 AND IDVerfahren = 1"))
+
+        C(Of NumericUpDown)("nudFLAnt").Value = 100
+        C(Of NumericUpDown)("nudLNKPZ").Value = 0
+        Tab(0)
+        Tab(4)
+        Assert.Equal(80D, C(Of NumericUpDown)("nudFLAnt").Value)
+        Assert.Equal(25D, C(Of NumericUpDown)("nudLNKPZ").Value)
+        Assert.Equal(40, CInt(C(Of UltraCombo)("ucbTA").Value))
+        Assert.Equal("1", C(Of Label)("lblArbID").Text)
+
+        Klicke("btnDeltbpgArbeit")
+        Assert.Equal("0", Wert("SELECT Count(*) FROM Vor6Teilarbeit"))
+        Dim ugrVerf = C(Of UltraGrid)("ugrVerf")
+        Loesche(ugrVerf, ugrVerf.Rows(0))
+        Assert.Equal("0", Wert("SELECT Count(*) FROM Vor6Verfahren"))
+    End Sub
+
+    <Fact>
+    Public Sub VerfahrenLoeschenNimmtSeineTeilarbeitenMit()
+        VerfahrenMitTeilarbeit()
+        Dim ugrVerf = C(Of UltraGrid)("ugrVerf")
+        Loesche(ugrVerf, ugrVerf.Rows(0))
+        Assert.Equal("0|0", Wert("SELECT (SELECT Count(*) FROM Vor6Verfahren), (SELECT Count(*) FROM Vor6Teilarbeit)"))
     End Sub
 
 End Class
