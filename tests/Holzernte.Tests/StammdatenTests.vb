@@ -208,4 +208,87 @@ Public Class StammdatenTests
         Assert.Equal("0|0", Wert("SELECT (SELECT Count(*) FROM Vor6Verfahren), (SELECT Count(*) FROM Vor6Teilarbeit)"))
     End Sub
 
+    <Fact>
+    Public Sub GuetenUeber100ProzentWerdenAbgewiesen()
+        Tab(1)
+        Klicke("btnNewtbpgbasgut")
+        C(Of UltraCombo)("ucbgutban").Value = 1
+        C(Of UltraCombo)("ucbgutQualn").Value = 3
+        C(Of UltraNumericEditor)("uneBHD").Value = 30
+        C(Of UltraComboEditor)("ucbePr1").Value = 60
+        C(Of UltraCombo)("ucbgut11").Value = 1
+        C(Of UltraComboEditor)("ucbePr2").Value = 50
+        C(Of UltraCombo)("ucbgut21").Value = 2
+        Using m As New Meldungen
+            Klicke("btnSavetbpgbasgut")
+            Assert.Contains(m.Texte, Function(t) t.Contains("100 % nicht"))
+        End Using
+        Assert.Equal("0|0", Wert("SELECT (SELECT Count(*) FROM Vor3GueteQualBA WHERE IDBa = 1), (SELECT Count(*) FROM Vor3GueteStamm)"))
+    End Sub
+
+    ' Assortment "Fi L" of species 1, HKS sort 1 (stem wood), grades 1 to 2.
+    Private Function SortimentNeu() As Integer
+        Tab(2)
+        Klicke("btnnewtbpgbassort")
+        Dim intID As Integer = CInt(C(Of Label)("txtsortiid").Text)
+        C(Of TextBox)("txtSorti").Text = "Fi L"
+        C(Of UltraCombo)("ucbBASort").Value = 1
+        C(Of UltraCombo)("ucbHKSSort").Value = 1
+        C(Of UltraCombo)("ucbgutvSTH").Value = 1
+        C(Of UltraCombo)("ucbgutbSTH").Value = 2
+        Using m As New Meldungen
+            Klicke("btnsavetbpgbassort")
+            Assert.Empty(m.Texte)
+        End Using
+        Return intID
+    End Function
+
+    <Fact>
+    Public Sub SortimentMitPreisAnlegenUndLoeschen()
+        Dim intID = SortimentNeu()
+        Assert.Equal("Fi L|1|1|1|2", Wert("SELECT Sortiment, BaID, HKSSorteID, GueteVonID, GueteBisID FROM Vor4Sortimente WHERE IDSortiment = " & intID))
+
+        Tab(3)
+        Dim ugrPreise = C(Of UltraGrid)("ugrPreise")
+        Dim preis = Neu(ugrPreise, "Vor5Holzpreise")
+        preis.Cells("Baumart").Value = 1
+        preis.Cells("HKSSorte").Value = 1
+        preis.Cells("IDGuete").Value = 1
+        preis.Cells("EinheitMengeID").Value = 1
+        preis.Cells("FlagDPreis").Value = False
+        preis.Cells("Dpreis").Value = 80
+        preis.Cells("IDSortiment").Value = intID
+        preis.Cells("WZPreisKZ").Value = 0
+        preis.Cells("INAKT").Value = False
+        ugrPreise.UpdateData()
+        Assert.Equal("1|80", Wert("SELECT IDPreis, Dpreis FROM Vor5Holzpreise WHERE IDSortiment = " & intID))
+
+        Tab(2)
+        Waehle("ucbSorti", intID)
+        Using m As New Meldungen
+            Klicke("btndeltbpgbassort")
+            Assert.Contains(m.Texte, Function(t) t.Contains("bereits Preise"))
+        End Using
+        Assert.Equal("1", Wert("SELECT Count(*) FROM Vor4Sortimente WHERE IDSortiment = " & intID))
+
+        Tab(3)
+        Loesche(ugrPreise, ugrPreise.Rows(0))
+        Assert.Equal("0", Wert("SELECT Count(*) FROM Vor5Holzpreise"))
+        Tab(2)
+        Waehle("ucbSorti", intID)
+        Klicke("btndeltbpgbassort")
+        Assert.Equal("0", Wert("SELECT Count(*) FROM Vor4Sortimente WHERE IDSortiment = " & intID))
+    End Sub
+
+    <Fact>
+    Public Sub SchliessenMeldetWZSortimentOhnePartner()
+        Sqlite(strHieb, "INSERT INTO Vor4Sortimente(IDSortiment, Sortiment, INAKT, WZSortKZ, WZKombiSatzID, WZUsed) VALUES (90, 'WZ Fi', 0, 1, 0, 0)")
+        Using m As New Meldungen
+            Klicke("btnZurtbctrlStamm")
+            Assert.Contains(m.Texte, Function(t) t.Contains("kein Partner-Sortiment"))
+        End Using
+        Assert.True(frm.IsDisposed)
+        Assert.True(CType(Teil(haupt, "StammdatenToolStripMenuItem"), ToolStripMenuItem).Enabled)
+    End Sub
+
 End Class
