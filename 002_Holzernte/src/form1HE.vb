@@ -26,12 +26,48 @@ Public Class form1HE
         ZeigeForm(New formAddIn, AddInsToolStripMenuItem)
     End Sub
 
+    Private Sub HiebübersichtToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HiebübersichtToolStripMenuItem.Click
+        ZeigeForm(New formUebersichtHiebe, HiebübersichtToolStripMenuItem)
+    End Sub
+
+    Private Sub FormigkeitErmittelnToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FormigkeitErmittelnToolStripMenuItem.Click
+        ZeigeForm(New formFormzahl, FormigkeitErmittelnToolStripMenuItem)
+    End Sub
+
+    Private Sub AufraeumenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AufraeumenToolStripMenuItem.Click
+        ZeigeForm(New frmAufraeumen, AufraeumenToolStripMenuItem)
+    End Sub
+
     Private Sub AltdatenImportierenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AltdatenImportierenToolStripMenuItem.Click
         ZeigeForm(New frmImportAltdaten, AltdatenImportierenToolStripMenuItem)
     End Sub
 
     Private Sub StammdatenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StammdatenToolStripMenuItem.Click
         ZeigeForm(New formstamm, StammdatenToolStripMenuItem)
+    End Sub
+
+    ''' <summary>
+    ''' Each report item opens the parameter form for its report type; the Reporting item stays
+    ''' disabled until the report form closes.
+    ''' </summary>
+    Private Sub BerichtToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BerichtVorkalkulationToolStripMenuItem.Click, BerichtSerieToolStripMenuItem.Click, BerichtSortentafelToolStripMenuItem.Click
+        Dim frm As New formReportParameter
+        If sender Is BerichtSerieToolStripMenuItem Then
+            frm.ReportTyp = clsGlobal.enuReportTyp.SerieErgebnis
+        ElseIf sender Is BerichtSortentafelToolStripMenuItem Then
+            frm.ReportTyp = clsGlobal.enuReportTyp.Sortentafel
+        Else
+            frm.ReportTyp = clsGlobal.enuReportTyp.VorkalkulationErgebnis
+        End If
+        ZeigeForm(frm, ReportingToolStripMenuItem)
+    End Sub
+
+    Private Sub SeriendefinitionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeriendefinitionToolStripMenuItem.Click
+        ZeigeForm(New formSerien, SeriendefinitionToolStripMenuItem)
+    End Sub
+
+    Private Sub SortentafelnDeckungsbeitragToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SortentafelnDeckungsbeitragToolStripMenuItem.Click
+        ZeigeForm(New frmSoTafel, SortentafelnDeckungsbeitragToolStripMenuItem)
     End Sub
 
     Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
