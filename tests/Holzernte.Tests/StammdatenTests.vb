@@ -94,7 +94,8 @@ Public Class StammdatenTests
         amt.Cells("IDForstamt").Value = "2"
         amt.Cells("ForstamtName").Value = "Forstamt Süd"
         ugrForst.UpdateData()
-        ' The operation is added in the office's child band; the grid saves it with its office.
+        ' The stand-in grid shows one band: the operation goes into the office's relation, as the
+        ' child band adds it, and is saved with the office's next row update.
         frm.BindingContext(Teil(frm, "dsStamm"), "Def1Forstamt.ForstamtBetrieb").AddNew()
         Dim betrieb = CType(frm.BindingContext(Teil(frm, "dsStamm"), "Def1Forstamt.ForstamtBetrieb").Current, DataRowView)
         betrieb("IDFBNummer") = 7
