@@ -42,6 +42,10 @@ Public Class form1HE
         ZeigeForm(New frmImportAltdaten, AltdatenImportierenToolStripMenuItem)
     End Sub
 
+    Private Sub StammdatenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StammdatenToolStripMenuItem.Click
+        ZeigeForm(New formstamm, StammdatenToolStripMenuItem)
+    End Sub
+
     ''' <summary>
     ''' Each report item opens the parameter form for its report type; the Reporting item stays
     ''' disabled until the report form closes.
