@@ -278,11 +278,11 @@ Module modM4
         With Sortiment
             .IdHieb = Baum.Hieb : .IdBa = Baum.Ba : .IdKollektiv = Baum.Kollektiv
             .Id = intSortimentID
-            .BaumNr = Baum.BaumNr : .BaumNrAnzahl = Baum.Anzahl
+            .BaumNr = Baum.Id : .BaumNrAnzahl = Baum.Anzahl
             .LosNr = CShort(Los("IDLosNr"))
             .Laenge = LaengeTei_m
             .Guete = Guete
-            .AnzahlStueck = 1
+            .AnzahlStueck = 1 : .AnzahlStueckLang = 1
             .DmmR = modM2.FnDurchmesser(Baum, h + LaengeTei_m / 2, True)
             .DmoR = clsGlobal.FnWaldRundung(True, modM2.FnDurchmesser(Baum, h + LaengeTei_m / 2, False), shtSorte)
             .DzmR = modM2.FnDurchmesser(Baum, h + LaengeTei_m, True)
