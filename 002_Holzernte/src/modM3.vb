@@ -146,6 +146,8 @@ Module modM3
             Next
 
             Dim intRest As Integer = baum.Anzahl
+            ' Güte-Längen in m oder (DefM3GueteLaenge 2) in % der Baumhöhe
+            Dim sngLaenge As Single = If(BaKoll.M3_GueteLaengeID = 2, baum.Hoehe / 100, 1)
             If arlTeil.Count = 0 Then
                 Dim shtGuete As Short = FnGuete(arlGueten, 1, shtQual, baum.Bhd)
                 GueteTeilkollektiv(NVDaten, BaKoll, baum, intRest, shtGuete, 0, 0, 0, shtGuete, blnKrone, shtNV, arlNeu)
@@ -155,8 +157,8 @@ Module modM3
                     Dim intN As Integer = If(k = arlTeil.Count - 1, intRest, CInt(baum.Anzahl * FnWert(dr("StammAnt_pz")) / 100))
                     If intN > intRest Then intN = intRest
                     intRest -= intN
-                    GueteTeilkollektiv(NVDaten, BaKoll, baum, intN, CShort(FnWert(dr("GueteID1"))), FnWert(dr("Laenge1_m")),
-                                       CShort(FnWert(dr("GueteID2"))), FnWert(dr("Laenge2_m")), CShort(FnWert(dr("GueteID3"))), blnKrone, shtNV, arlNeu)
+                    GueteTeilkollektiv(NVDaten, BaKoll, baum, intN, CShort(FnWert(dr("GueteID1"))), FnWert(dr("Laenge1_m")) * sngLaenge,
+                                       CShort(FnWert(dr("GueteID2"))), FnWert(dr("Laenge2_m")) * sngLaenge, CShort(FnWert(dr("GueteID3"))), blnKrone, shtNV, arlNeu)
                 Next
             End If
         Next
