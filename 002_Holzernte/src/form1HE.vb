@@ -30,6 +30,10 @@ Public Class form1HE
         ZeigeForm(New frmImportAltdaten, AltdatenImportierenToolStripMenuItem)
     End Sub
 
+    Private Sub ÜbertragenVGeklupptenDateienToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ÜbertragenVGeklupptenDateienToolStripMenuItem.Click
+        ZeigeForm(New formKluppdat, ÜbertragenVGeklupptenDateienToolStripMenuItem)
+    End Sub
+
     Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
         Me.Close()
     End Sub

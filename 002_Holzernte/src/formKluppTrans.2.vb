@@ -179,7 +179,7 @@ Partial Public Class formKluppTrans
             intSchaetzart = 0
             intVertBreit = 0
             intBHDRund = 2
-            intmessh = "1,3"
+            intmessh = 1.3
             'Standard-Höhenart auslesen
             strsql = "SELECT IDHoeArt FROM DefM2HoehenArt WHERE Standard = " & intTrue
             intHoehArt = readstandard(strsql)

@@ -62,7 +62,7 @@ Partial Public Class formKluppTrans
     Dim intEHAushieb As Integer
     Dim intGTLang As Integer
     Dim intIDBHD As Integer
-    Dim intmessh As Integer
+    Dim intmessh As Single
 
     Dim blnuddHieb As Boolean
     Dim strKluppNr As String

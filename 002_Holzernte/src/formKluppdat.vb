@@ -269,7 +269,7 @@ Public Class formKluppdat
 
     Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
         strKluppDatei = txtfilename.Text.ToString
-        stropensavefile = clsDB.strKLUPPImportPath   'directory der geklupten Daten
+        stropensavefile = clsDB.strKLUPPImportPath & strKluppDatei   'die geklupte Datei
         grpImport.Enabled = False
         btnImport.Enabled = False
 
