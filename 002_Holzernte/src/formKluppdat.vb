@@ -185,6 +185,7 @@ Public Class formKluppdat
 
     Private Sub btnKluppexe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnKluppexe.Click
         btnImport.Hide()    'Button zur Datenübertragung
+        grpImport.Enabled = False
 
         Dim strCurrentlDir As String = CurDir().ToString
         Try
