@@ -9,5 +9,6 @@ mkdir -p "$1/Default" "$1/REPORTS/REPORTS" "$1/REPORTS/EXCEL" "$1/KLUPP/IMPORT" 
 mk "$here/hieb.sql" "$1/netHIEB.accdb"
 mk "$here/work.sql" "$1/Default/netWORK.accdb"
 mk "$here/work.sql" "$1/netWORK.accdb"
-# The seed calliper's transfer program (stubs/Kluppe) lies in the program folder; Shell starts it by full path.
-sqlite3 "$1/netHIEB.accdb" "UPDATE DefM0Kluppen SET KluppProgVerz='$(cd "$1" && pwd)' WHERE KluppProgVerz='.'"
+# The seed calliper's transfer program (stubs/Kluppe) lies in the program folder: its folders by full path.
+d=$(cd "$1" && pwd)
+sqlite3 "$1/netHIEB.accdb" "UPDATE DefM0Kluppen SET KluppProgVerz='$d', DateiVerz='$d'||substr(DateiVerz,2) WHERE KluppProgVerz='.'"

@@ -54,8 +54,8 @@ Partial Public Class clsDB
             strZBaum = .Workplace_ZBaum
             strEXCELExportPath = .ReportsPath_EXCELPath
             strELDATExportPath = .ReportsPath_EXCELPath
-            strKLUPPImportPath = .KluppPath_Import
-            strKLUPPAlreadyImpPath = .KluppPath_AlreadyImported
+            strKLUPPImportPath = System.IO.Path.Combine(Application.StartupPath, .KluppPath_Import)
+            strKLUPPAlreadyImpPath = System.IO.Path.Combine(Application.StartupPath, .KluppPath_AlreadyImported)
             strLibHESchaftDLL = .HolzernteAssemblys_Schaft
             strLibHEBhdVerteilDLL = .HolzernteAssemblys_BhdVerteilung
             strLibHEHoehenkurvenDLL = .HolzernteAssemblys_Hoehenkurven

@@ -51,6 +51,9 @@ Partial Public Class formKluppTrans
 
             ' SQL-Abfrage für Kluppdatei
 
+            'Standard-Kollektiv auslesen
+            strsql = "SELECT IDKollektiv FROM Def1BaKollektiv WHERE Standard = " & intTrue
+            intKoll = readstandard(strsql)
             If blnOffeneKlupp = False Then
                 txtfilename.Text = strKluppDatei
                 lstKlupp.Show()
@@ -172,9 +175,6 @@ Partial Public Class formKluppTrans
             'Standard-Sortierung auslesen
             strsql = "SELECT IDSort FROM DefM4Sortierung WHERE Standard = " & intTrue
             intSort = readstandard(strsql)
-            'Standard-Kollektiv auslesen
-            strsql = "SELECT IDKollektiv FROM Def1BaKollektiv WHERE Standard = " & intTrue
-            intKoll = readstandard(strsql)
             intStatus = 1
             intSchaetzart = 0
             intVertBreit = 0
@@ -505,7 +505,7 @@ Doitagain:
                     'BAIDT Daten
                     rowKluppHoehen("BAIDT") = Mid(objBuffer, 2, 2)
 
-                    rowKluppHoehen("Formart") = Nothing
+                    rowKluppHoehen("Formart") = DBNull.Value
 
 
                     'Suchen nach Vorhandenem H/M/F

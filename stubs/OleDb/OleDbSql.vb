@@ -38,6 +38,8 @@ Namespace Global.System.Data.OleDb
             s = Regex.Replace(s, "#(\d{1,2})/(\d{1,2})/(\d{4})#", Function(m) "'" & m.Groups(3).Value & "-" & m.Groups(1).Value.PadLeft(2, "0"c) & "-" & m.Groups(2).Value.PadLeft(2, "0"c) & " 00:00:00'")
             ' Access divides in floating point, also two whole numbers (345/10 is 34.5).
             s = s.Replace("/", "*1.0/")
+            ' Jet reads a number run into a keyword ("IDHieb = 5AND …") as two tokens.
+            s = Regex.Replace(s, "\b(\d+(?:\.\d+)?)(AND|OR)\b", "$1 $2", Opt)
             If Regex.IsMatch(s, "^(CREATE|ALTER)\s+TABLE\b", Opt) Then
                 s = Regex.Replace(s, "\b(COUNTER|AUTOINCREMENT)(\s*\(\s*\d+\s*,\s*\d+\s*\))?(\s+PRIMARY\s+KEY)?", "INTEGER PRIMARY KEY AUTOINCREMENT", Opt)
                 s = Regex.Replace(s, "\b(YESNO|BIT)\b(?!\s+(NOT\s+NULL\s+)?DEFAULT)", "$1 DEFAULT 0", Opt)

@@ -139,9 +139,9 @@ Public Class KluppeTests
                                End Sub)
         Assert.Empty(Texte)
         Assert.Equal({strName & ",0001,0001,0", strName & ",0001,0001,1", strName & ",0001,0002,0"}, Zeilen.OrderBy(Function(z) z))
-        Assert.Equal("0001|0001|1|1|352.0|0;0001|0001|1|1|354.0|0;0001|0001|1|1|412.0|1;0001|0001|1|1|1052.0|0;0001|0002|1|2|288.0|0;0001|0002|1|2|301.0|0",
+        Assert.Equal("0001|0001|1|1|352|0;0001|0001|1|1|354|0;0001|0001|1|1|412|1;0001|0001|1|1|1052|0;0001|0002|1|2|288|0;0001|0002|1|2|301|0",
                      Wert("SELECT group_concat(x, ';') FROM (SELECT KluppNr||'|'||Bestand||'|'||Aufnahme||'|'||BAIDT||'|'||BHD_mm||'|'||Qualitaet AS x FROM ResKluppeBHD ORDER BY Bestand, BHD_mm)"))
-        Assert.Equal("0001|H|1|352.0|28.0;0001|H|1|412.0|30.0;0002|M|2|0.0|26.0",
+        Assert.Equal("0001|H|1|352|28;0001|H|1|412|30;0002|M|2|0|26",
                      Wert("SELECT group_concat(x, ';') FROM (SELECT Bestand||'|'||Hoehenart||'|'||BAIDT||'|'||BHD_mm||'|'||Hoehe_mT AS x FROM ResKluppeHoehe ORDER BY Bestand, BHD_mm)"))
     End Sub
 
@@ -164,7 +164,7 @@ Public Class KluppeTests
         Assert.Equal(IDHieb & "|2026|1|Forstamt 1|1|Forstbetrieb 1|5|0|1|1", Wert("SELECT IDHieb||'|'||Jahr||'|'||IDHerkunft||'|'||FaName||'|'||IDFBNummer||'|'||FbName||'|'||Hieb||'|'||Variante||'|'||IDKalkulationsart||'|'||M2_ErhebungsArtID FROM M1HiebID"))
         ' The stand's trees of quality 0 in whole cm; the Z-tree stays for another assignment.
         Assert.Equal("105|1;35|2", Wert("SELECT group_concat(x, ';') FROM (SELECT BHD_cmmR||'|'||Anzahl AS x FROM M2BHD WHERE IDHieb = " & IDHieb & " AND IDBa = 1 AND IDKollektiv = 1 ORDER BY BHD_cmmR)"))
-        Assert.Equal("1|35.2|28.0;2|41.2|30.0", Wert("SELECT group_concat(x, ';') FROM (SELECT IDBHD||'|'||round(BHD_cmmR, 1)||'|'||Hoehe_m AS x FROM M2Hoehe WHERE IDHieb = " & IDHieb & " AND IDBa = 1 AND IDKollektiv = 1 ORDER BY IDBHD)"))
+        Assert.Equal("1|35.2|28;2|41.2|30", Wert("SELECT group_concat(x, ';') FROM (SELECT IDBHD||'|'||round(BHD_cmmR, 1)||'|'||Hoehe_m AS x FROM M2Hoehe WHERE IDHieb = " & IDHieb & " AND IDBa = 1 AND IDKollektiv = 1 ORDER BY IDBHD)"))
         Assert.Equal("1", Wert("SELECT IDBa FROM M2BaInfo WHERE IDHieb = " & IDHieb))
         Assert.Equal("1|1", Wert("SELECT IDBa||'|'||HoehenArtID FROM M2BaKollInfo WHERE IDHieb = " & IDHieb & " AND IDKollektiv = 1"))
         Assert.Equal("0001|0", Wert("SELECT Kennung||'|'||ZBaum FROM M2Kluppdatei WHERE IDHieb = " & IDHieb))
