@@ -58,10 +58,10 @@ Public Class KluppeTests
     End Function
 
     ''' <summary>
-    ''' Clicks the import button, which opens formKluppTrans modally; runs aktion on the shown dialog
-    ''' and closes it. Message boxes meanwhile are closed (OK) and their texts returned.
+    ''' Runs start, which opens formKluppTrans modally; runs aktion on the shown dialog and closes
+    ''' it. Message boxes meanwhile are closed (OK) and their texts returned.
     ''' </summary>
-    Private Function Importiere(ByVal aktion As Action(Of formKluppTrans)) As List(Of String)
+    Private Function Dialog(ByVal start As Action, ByVal aktion As Action(Of formKluppTrans)) As List(Of String)
         Dim Texte As New List(Of String)
         Dim dlg As formKluppTrans = Nothing
         Dim Fehler As Exception = Nothing
@@ -90,13 +90,36 @@ Public Class KluppeTests
                     Next
                 End Sub
             tmr.Start()
-            DirectCast(Teil(frm, "btnImport"), Button).PerformClick()
+            start()
             Application.DoEvents()
         End Using
-        Assert.NotNull(dlg)
         If Fehler IsNot Nothing Then Throw New Exception("im Dialog", Fehler)
         Return Texte
     End Function
+
+    ''' <summary>The import of the received file (button "Import").</summary>
+    Private Function Importiere(ByVal aktion As Action(Of formKluppTrans)) As List(Of String)
+        Return Dialog(Sub() DirectCast(Teil(frm, "btnImport"), Button).PerformClick(), aktion)
+    End Function
+
+    ''' <summary>The stands of the dialog's grid as "Dateiname,KluppNr,Kennung,ZBaum", sorted.</summary>
+    Private Shared Function Bestaende(ByVal dlg As formKluppTrans) As List(Of String)
+        Dim g = Grid(dlg)
+        Return Enumerable.Range(0, g.Rows.Count).Select(Function(i) g.Rows(i)).Select(Function(r) String.Join(",", r.Cells("Dateiname").Text, r.Cells("KLuppNr").Text, r.Cells("Kennung").Text, r.Cells("ZBaum").Text)).OrderBy(Function(z) z).ToList()
+    End Function
+
+    ''' <summary>Assigns stand 0001 (quality 0) to the new harvest 2026/Forstamt 1/Forstbetrieb 1/5/0 and saves.</summary>
+    Private Shared Sub Zuordnen(ByVal dlg As formKluppTrans)
+        Dim g = Grid(dlg)
+        Dim r = Enumerable.Range(0, g.Rows.Count).Select(Function(i) g.Rows(i)).Single(Function(x) x.Cells("Kennung").Text = "0001" AndAlso x.Cells("ZBaum").Text = "0")
+        g.ActiveRow = r
+        r.Cells("Jahr").Value = 2026
+        r.Cells("IDHerkunft").Value = 1
+        r.Cells("IDFBNummer").Value = 1
+        r.Cells("Hieb").Value = 5
+        r.Cells("Variante").Value = 0
+        DirectCast(Teil(dlg, "btnSaveTrans"), Button).PerformClick()
+    End Sub
 
     Private Shared Function Grid(ByVal dlg As formKluppTrans) As Infragistics.Win.UltraWinGrid.UltraGrid
         Return DirectCast(Teil(dlg, "ugrKlupp"), Infragistics.Win.UltraWinGrid.UltraGrid)
@@ -129,16 +152,10 @@ Public Class KluppeTests
     <Fact>
     Public Sub ImportFuelltDieBestaendeUndBaeume()
         Dim strName As String = Empfange()
-        Dim Zeilen As New List(Of String)
-        Dim Texte = Importiere(Sub(dlg)
-                                   Dim g = Grid(dlg)
-                                   For i = 0 To g.Rows.Count - 1
-                                       Dim r = g.Rows(i)
-                                       Zeilen.Add(String.Join(",", r.Cells("Dateiname").Text, r.Cells("KLuppNr").Text, r.Cells("Kennung").Text, r.Cells("ZBaum").Text))
-                                   Next
-                               End Sub)
+        Dim Zeilen As List(Of String) = Nothing
+        Dim Texte = Importiere(Sub(dlg) Zeilen = Bestaende(dlg))
         Assert.Empty(Texte)
-        Assert.Equal({strName & ",0001,0001,0", strName & ",0001,0001,1", strName & ",0001,0002,0"}, Zeilen.OrderBy(Function(z) z))
+        Assert.Equal({strName & ",0001,0001,0", strName & ",0001,0001,1", strName & ",0001,0002,0"}, Zeilen)
         Assert.Equal("0001|0001|1|1|352|0;0001|0001|1|1|354|0;0001|0001|1|1|412|1;0001|0001|1|1|1052|0;0001|0002|1|2|288|0;0001|0002|1|2|301|0",
                      Wert("SELECT group_concat(x, ';') FROM (SELECT KluppNr||'|'||Bestand||'|'||Aufnahme||'|'||BAIDT||'|'||BHD_mm||'|'||Qualitaet AS x FROM ResKluppeBHD ORDER BY Bestand, BHD_mm)"))
         Assert.Equal("0001|H|1|352|28;0001|H|1|412|30;0002|M|2|0|26",
@@ -148,17 +165,7 @@ Public Class KluppeTests
     <Fact>
     Public Sub ZuordnungZuNeuemHiebSchreibtDurchmesserUndHoehen()
         Empfange()
-        Dim Texte = Importiere(Sub(dlg)
-                                   Dim g = Grid(dlg)
-                                   Dim r = Enumerable.Range(0, g.Rows.Count).Select(Function(i) g.Rows(i)).Single(Function(x) x.Cells("Kennung").Text = "0001" AndAlso x.Cells("ZBaum").Text = "0")
-                                   g.ActiveRow = r
-                                   r.Cells("Jahr").Value = 2026
-                                   r.Cells("IDHerkunft").Value = 1
-                                   r.Cells("IDFBNummer").Value = 1
-                                   r.Cells("Hieb").Value = 5
-                                   r.Cells("Variante").Value = 0
-                                   DirectCast(Teil(dlg, "btnSaveTrans"), Button).PerformClick()
-                               End Sub)
+        Dim Texte = Importiere(AddressOf Zuordnen)
         Assert.Contains(Texte, Function(t) t.Contains("erfolgreich übertragen"))
         Dim IDHieb As String = Wert("SELECT IDHieb FROM M1HiebID")
         Assert.Equal(IDHieb & "|2026|1|Forstamt 1|1|Forstbetrieb 1|5|0|1|1", Wert("SELECT IDHieb||'|'||Jahr||'|'||IDHerkunft||'|'||FaName||'|'||IDFBNummer||'|'||FbName||'|'||Hieb||'|'||Variante||'|'||IDKalkulationsart||'|'||M2_ErhebungsArtID FROM M1HiebID"))
@@ -169,6 +176,36 @@ Public Class KluppeTests
         Assert.Equal("1|1", Wert("SELECT IDBa||'|'||HoehenArtID FROM M2BaKollInfo WHERE IDHieb = " & IDHieb & " AND IDKollektiv = 1"))
         Assert.Equal("0001|0", Wert("SELECT Kennung||'|'||ZBaum FROM M2Kluppdatei WHERE IDHieb = " & IDHieb))
         Assert.Equal("2", Wert("SELECT Count(*) FROM M2Kluppdatei WHERE IDHieb IS NULL"))
+    End Sub
+
+    <Fact>
+    Public Sub BaumlisteZeigtDieGekluppenBaeume()
+        Empfange()
+        Dim Liste As String = Nothing
+        Importiere(Sub(dlg)
+                       Zuordnen(dlg)
+                       DirectCast(Teil(dlg, "btnBaum"), Button).PerformClick()
+                       Dim Vorschau As Form = Application.OpenForms.Cast(Of Form).Single(Function(f) f.Text = "Baumstämme")
+                       Liste = Vorschau.Controls(0).Text
+                       Vorschau.Close()
+                   End Sub)
+        ' The trees of the new harvest (IDHieb 1) in whole cm with their species.
+        Assert.Equal({"0001|0001|1|1|Fichte|105|1", "0001|0001|1|1|Fichte|35|1", "0001|0001|1|1|Fichte|35|1"},
+                     Liste.Split({vbCrLf}, StringSplitOptions.None).Where(Function(z) z.Contains("Fichte")).Select(Function(z) z.Replace(vbTab, "|")).OrderBy(Function(z) z))
+    End Sub
+
+    <Fact>
+    Public Sub OffeneZuordnungenWerdenWiederAngeboten()
+        Dim tbc As TabControl = Teil(frm, "tbctrlKlupp")
+        Dim Texte = Dialog(Sub() tbc.SelectedIndex = 2, Sub(dlg) Return)
+        Assert.Contains(Texte, Function(t) t.Contains("Es gibt keine offenen Übernahme-Daten"))
+
+        tbc.SelectedIndex = 0
+        Dim strName As String = Empfange()
+        Importiere(AddressOf Zuordnen)
+        Dim Zeilen As List(Of String) = Nothing
+        Dialog(Sub() tbc.SelectedIndex = 2, Sub(dlg) Zeilen = Bestaende(dlg))
+        Assert.Equal({strName & ",0001,0001,1", strName & ",0001,0002,0"}, Zeilen)
     End Sub
 
     <Fact>
