@@ -26,12 +26,29 @@ Public Class form1HE
         ZeigeForm(New formAddIn, AddInsToolStripMenuItem)
     End Sub
 
+    Private Sub HiebübersichtToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HiebübersichtToolStripMenuItem.Click
+        ZeigeForm(New formUebersichtHiebe, HiebübersichtToolStripMenuItem)
+    End Sub
+
+    Private Sub FormigkeitErmittelnToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FormigkeitErmittelnToolStripMenuItem.Click
+        ZeigeForm(New formFormzahl, FormigkeitErmittelnToolStripMenuItem)
+    End Sub
+
+    Private Sub AufraeumenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AufraeumenToolStripMenuItem.Click
+        ZeigeForm(New frmAufraeumen, AufraeumenToolStripMenuItem)
+    End Sub
+
     Private Sub AltdatenImportierenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AltdatenImportierenToolStripMenuItem.Click
         ZeigeForm(New frmImportAltdaten, AltdatenImportierenToolStripMenuItem)
     End Sub
 
+<<<<<<< HEAD
     Private Sub ÜbertragenVGeklupptenDateienToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ÜbertragenVGeklupptenDateienToolStripMenuItem.Click
         ZeigeForm(New formKluppdat, ÜbertragenVGeklupptenDateienToolStripMenuItem)
+=======
+    Private Sub StammdatenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StammdatenToolStripMenuItem.Click
+        ZeigeForm(New formstamm, StammdatenToolStripMenuItem)
+>>>>>>> main
     End Sub
 
     ''' <summary>
@@ -48,6 +65,22 @@ Public Class form1HE
             frm.ReportTyp = clsGlobal.enuReportTyp.VorkalkulationErgebnis
         End If
         ZeigeForm(frm, ReportingToolStripMenuItem)
+    End Sub
+
+    Private Sub VorkalkulationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VorkalkulationToolStripMenuItem.Click
+        ZeigeForm(New formVork With {.Text = "Vorkalkulation"}, VorkalkulationToolStripMenuItem)
+    End Sub
+
+    Private Sub ModelldefinitionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModelldefinitionToolStripMenuItem.Click
+        ZeigeForm(New formVork With {.Text = "Modelldefinition"}, ModelldefinitionToolStripMenuItem)
+    End Sub
+
+    Private Sub SeriendefinitionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeriendefinitionToolStripMenuItem.Click
+        ZeigeForm(New formSerien, SeriendefinitionToolStripMenuItem)
+    End Sub
+
+    Private Sub SortentafelnDeckungsbeitragToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SortentafelnDeckungsbeitragToolStripMenuItem.Click
+        ZeigeForm(New frmSoTafel, SortentafelnDeckungsbeitragToolStripMenuItem)
     End Sub
 
     Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
