@@ -190,13 +190,10 @@ INSERT INTO Def1ForstBetrieb(IDFBNummer,IDHerkunft,FB_Name) VALUES (1,1,'Forstbe
 INSERT INTO IniM1Forstamt(IDHerkunft,IDStaat,IDBL,WestOst,FwjBeginn,FAName,Forstamt,Forstbetrieb,Betriebsklasse,Revier,Distrikt,Abteilung,BehandEinheit,Unterflaeche,ForstamtAbk,ForstbetriebAbk,BetriebsklasseAbk,RevierAbk,DistriktAbk,AbteilungAbk,BehandEinheitAbk,UnterflaecheAbk) VALUES (1,'D',1,'West',1,'Forstamt 1','Forstamt','Forstbetrieb','Betriebsklasse','Revier','Distrikt','Abteilung','BehandEinheit','Unterflaeche','FA','FB','BKL','Rev','Distr','Abt','BE','UFL');
 INSERT INTO Def1LaenderSpez(IDStaat,IDBL,Intern,Forstamt,Forstbetrieb,Betriebsklasse,Revier,Distrikt,Abteilung,BehandEinheit,Unterflaeche,ForstamtAbk,ForstbetriebAbk,BetriebsklasseAbk,RevierAbk,DistriktAbk,AbteilungAbk,BehandEinheitAbk,UnterflaecheAbk) VALUES ('D',1,0,'Forstamt','Forstbetrieb','Betriebsklasse','Revier','Distrikt','Abteilung','BehandEinheit','Unterflaeche','FA','FB','BKL','Rev','Distr','Abt','BE','UFL');
 INSERT INTO DefM0Kalkulationsart(IDKalkArt,Standard) VALUES (1,-1),(3,0);
-<<<<<<< HEAD
 INSERT INTO DefM0Kluppen(KluppeNr,Kluppenname,Hersteller,KluppProgVerz,EXEName,ININame,DateiVerz,KluppDatei,KluppPort,Baudrate,INIWrite) VALUES (1,'Kluppe 1','Stand-in','.','KluppTransfer.sh','KluppTransfer.ini','.\KLUPP\IMPORT\','KLUPP.TXT','COM1','9600',0);
-=======
 INSERT INTO DefM0ImportDateiTyp(ID,Germ) VALUES (1,'Textdatei'),(2,'MS Access Datenbank'),(3,'XML-Datei'),(4,'MS SQL Server'),(5,'Datenverknüpfung (UDL)'),(6,'CSV-Datei');
 INSERT INTO DefM0ImportTrennzeichen(ID,Germ) VALUES (1,'Komma'),(2,'Semikolon'),(3,'Leerzeichen'),(4,'Tabulator'),(5,'Doppelpunkt');
 INSERT INTO Def1BACodeGruppe(IDBaCode,CodeGruppe) VALUES (1,'Holzernte');
->>>>>>> main
 INSERT INTO DefM1Dringlichkeit(IDDring,Germ,Standard) VALUES (1,'normal',-1);
 INSERT INTO DefM1Nutzart(IDNutz,Germ,Standard) VALUES (1,'Standard',-1);
 INSERT INTO DefM2ErhebungsArt(IDErhArt,Germ,Standard) VALUES (1,'Vollaufnahme',-1),(2,'Stichprobe',0),(3,'Schätzung',0);

@@ -42,13 +42,12 @@ Public Class form1HE
         ZeigeForm(New frmImportAltdaten, AltdatenImportierenToolStripMenuItem)
     End Sub
 
-<<<<<<< HEAD
     Private Sub ÜbertragenVGeklupptenDateienToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ÜbertragenVGeklupptenDateienToolStripMenuItem.Click
         ZeigeForm(New formKluppdat, ÜbertragenVGeklupptenDateienToolStripMenuItem)
-=======
+    End Sub
+
     Private Sub StammdatenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StammdatenToolStripMenuItem.Click
         ZeigeForm(New formstamm, StammdatenToolStripMenuItem)
->>>>>>> main
     End Sub
 
     ''' <summary>
