@@ -181,8 +181,8 @@ Partial Public Class formVork
                     strLbaub = "AND (IDBa = " & CStr(ucbBauB.Value) & ") "
                 End If
                 If clsDB.DBConnection1.State = 0 Then clsDB.DBConnection1.Open()
-                ' Lists lots of this harvest that are not yet assigned to any work part of the
-                ' harvest, because the subquery does not filter by IDTeilarbeit. Lot numbers from
+                ' Lists lots of this harvest that are not yet assigned to this work part (a lot can
+                ' be worked in several work parts). Lot numbers from
                 ' -8 through -4 are left out. The ownership group and BHD conditions apply to both
                 ' the outer query and the subquery.
                 strsql = "SELECT IDHieb, IDBa, IDKollektiv, IDLosNr, Sortiment, Entrindet, " _
@@ -192,7 +192,7 @@ Partial Public Class formVork
                           & " AND ((IDLosNr > -4) OR (IDLosNr < -8)) " _
                         & strLbaub & strLBHD _
                         & " AND (IDLosNr Not IN (SELECT IDLosNr FROM M6TeilarbeitLos " _
-                        & "WHERE (IDHIEB = " & inthieb.ToString & ") " _
+                        & "WHERE (IDHIEB = " & inthieb.ToString & ") AND (IDTeilarbeit = " & CInt(lblArbID.Text) & ") " _
                         & strLbaub & strLBHD _
                         & " ))  ORDER BY IDHieb, IDBa, IDKollektiv, IDLosNr ;"
 
