@@ -100,7 +100,7 @@ Public Class clsPlausiM6
 
     ''' <summary>
     ''' Stücklohn: Lohn- und Sachkosten je Einheit aus dem Stücktarif zur Stückmasse (Efm je
-    ''' Stück, auf 2 Stellen gerundet), mit dem Zu-/Abschlag. blnFehler: kein Tarifwert gefunden.
+    ''' Stück, auf 2 Stellen gerundet); den Zu-/Abschlag rechnet clsM6 dazu. blnFehler: kein Tarifwert gefunden.
     ''' </summary>
     Public Sub Leistung(ByVal oStueck As clsKosten.Stueck, ByRef sngLohnkosten As Single, ByRef sngSachkosten As Single, _
                         ByRef sngStueckmasse As Single, ByRef blnFehler As Boolean)
@@ -112,9 +112,8 @@ Public Class clsPlausiM6
                                                          oStueck.TarifID, Math.Min(Math.Max(sngStueckmasse, sngVon), sngBis))
         blnFehler = sngWerte Is Nothing
         If blnFehler Then Exit Sub
-        Dim sngZuschlag As Single = 1 + oStueck.Zuschlag_pz / 100
-        sngLohnkosten = sngWerte(0) * sngZuschlag
-        sngSachkosten = sngWerte(1) * sngZuschlag
+        sngLohnkosten = sngWerte(0)
+        sngSachkosten = sngWerte(1)
     End Sub
 
     Private Function GetStueckmasse(ByVal shtTeilarbeitID As Short) As clsM6.clsStueckmasse
