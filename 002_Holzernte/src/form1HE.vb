@@ -42,6 +42,10 @@ Public Class form1HE
         ZeigeForm(New frmImportAltdaten, AltdatenImportierenToolStripMenuItem)
     End Sub
 
+    Private Sub StammdatenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StammdatenToolStripMenuItem.Click
+        ZeigeForm(New formstamm, StammdatenToolStripMenuItem)
+    End Sub
+
     ''' <summary>
     ''' Each report item opens the parameter form for its report type; the Reporting item stays
     ''' disabled until the report form closes.
@@ -56,6 +60,14 @@ Public Class form1HE
             frm.ReportTyp = clsGlobal.enuReportTyp.VorkalkulationErgebnis
         End If
         ZeigeForm(frm, ReportingToolStripMenuItem)
+    End Sub
+
+    Private Sub VorkalkulationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VorkalkulationToolStripMenuItem.Click
+        ZeigeForm(New formVork With {.Text = "Vorkalkulation"}, VorkalkulationToolStripMenuItem)
+    End Sub
+
+    Private Sub ModelldefinitionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModelldefinitionToolStripMenuItem.Click
+        ZeigeForm(New formVork With {.Text = "Modelldefinition"}, ModelldefinitionToolStripMenuItem)
     End Sub
 
     Private Sub SeriendefinitionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeriendefinitionToolStripMenuItem.Click
