@@ -100,7 +100,7 @@ Public Class clsPlausiM6
 
     ''' <summary>
     ''' Stücklohn: Lohn- und Sachkosten je Einheit aus dem Stücktarif zur Stückmasse (Efm je
-    ''' Stück, auf 2 Stellen gerundet); den Zu-/Abschlag rechnet clsM6 auf die Kosten. blnFehler: kein Tarifwert gefunden.
+    ''' Stück, auf 2 Stellen gerundet); den Zu-/Abschlag rechnet clsM6 dazu. blnFehler: kein Tarifwert gefunden.
     ''' </summary>
     Public Sub Leistung(ByVal oStueck As clsKosten.Stueck, ByRef sngLohnkosten As Single, ByRef sngSachkosten As Single, _
                         ByRef sngStueckmasse As Single, ByRef blnFehler As Boolean)

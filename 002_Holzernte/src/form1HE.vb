@@ -42,6 +42,10 @@ Public Class form1HE
         ZeigeForm(New frmImportAltdaten, AltdatenImportierenToolStripMenuItem)
     End Sub
 
+    Private Sub ÜbertragenVGeklupptenDateienToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ÜbertragenVGeklupptenDateienToolStripMenuItem.Click
+        ZeigeForm(New formKluppdat, ÜbertragenVGeklupptenDateienToolStripMenuItem)
+    End Sub
+
     Private Sub StammdatenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StammdatenToolStripMenuItem.Click
         ZeigeForm(New formstamm, StammdatenToolStripMenuItem)
     End Sub

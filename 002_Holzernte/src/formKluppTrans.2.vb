@@ -51,6 +51,9 @@ Partial Public Class formKluppTrans
 
             ' SQL-Abfrage für Kluppdatei
 
+            'Standard-Kollektiv auslesen
+            strsql = "SELECT IDKollektiv FROM Def1BaKollektiv WHERE Standard = " & intTrue
+            intKoll = readstandard(strsql)
             If blnOffeneKlupp = False Then
                 txtfilename.Text = strKluppDatei
                 lstKlupp.Show()
@@ -172,14 +175,11 @@ Partial Public Class formKluppTrans
             'Standard-Sortierung auslesen
             strsql = "SELECT IDSort FROM DefM4Sortierung WHERE Standard = " & intTrue
             intSort = readstandard(strsql)
-            'Standard-Kollektiv auslesen
-            strsql = "SELECT IDKollektiv FROM Def1BaKollektiv WHERE Standard = " & intTrue
-            intKoll = readstandard(strsql)
             intStatus = 1
             intSchaetzart = 0
             intVertBreit = 0
             intBHDRund = 2
-            intmessh = "1,3"
+            intmessh = 1.3
             'Standard-Höhenart auslesen
             strsql = "SELECT IDHoeArt FROM DefM2HoehenArt WHERE Standard = " & intTrue
             intHoehArt = readstandard(strsql)
@@ -505,7 +505,7 @@ Doitagain:
                     'BAIDT Daten
                     rowKluppHoehen("BAIDT") = Mid(objBuffer, 2, 2)
 
-                    rowKluppHoehen("Formart") = Nothing
+                    rowKluppHoehen("Formart") = DBNull.Value
 
 
                     'Suchen nach Vorhandenem H/M/F

@@ -185,6 +185,7 @@ Public Class formKluppdat
 
     Private Sub btnKluppexe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnKluppexe.Click
         btnImport.Hide()    'Button zur Datenübertragung
+        grpImport.Enabled = False
 
         Dim strCurrentlDir As String = CurDir().ToString
         Try
@@ -269,7 +270,7 @@ Public Class formKluppdat
 
     Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
         strKluppDatei = txtfilename.Text.ToString
-        stropensavefile = clsDB.strKLUPPImportPath   'directory der geklupten Daten
+        stropensavefile = clsDB.strKLUPPImportPath & strKluppDatei   'die geklupte Datei
         grpImport.Enabled = False
         btnImport.Enabled = False
 
