@@ -36,11 +36,21 @@ Namespace Global.System.Data.OleDb
             s = Regex.Replace(s, "\bFALSE\b", "0", Opt)
             s = Regex.Replace(s, "\b(Last|First|Round)\s*\(", "acc_$1(", Opt)
             s = Regex.Replace(s, "#(\d{1,2})/(\d{1,2})/(\d{4})#", Function(m) "'" & m.Groups(3).Value & "-" & m.Groups(1).Value.PadLeft(2, "0"c) & "-" & m.Groups(2).Value.PadLeft(2, "0"c) & " 00:00:00'")
+            ' Access divides in floating point, also two whole numbers (345/10 is 34.5).
+            s = s.Replace("/", "*1.0/")
+            ' Jet reads a number run into a keyword ("IDHieb = 5AND …") as two tokens.
+            s = Regex.Replace(s, "\b(\d+(?:\.\d+)?)(AND|OR)\b", "$1 $2", Opt)
             If Regex.IsMatch(s, "^(CREATE|ALTER)\s+TABLE\b", Opt) Then
                 s = Regex.Replace(s, "\b(COUNTER|AUTOINCREMENT)(\s*\(\s*\d+\s*,\s*\d+\s*\))?(\s+PRIMARY\s+KEY)?", "INTEGER PRIMARY KEY AUTOINCREMENT", Opt)
                 s = Regex.Replace(s, "\b(YESNO|BIT)\b(?!\s+(NOT\s+NULL\s+)?DEFAULT)", "$1 DEFAULT 0", Opt)
             End If
             If Regex.IsMatch(s, "^UPDATE\b", Opt) Then s = RewriteUpdate(s)
+            ' A HAVING without GROUP BY filters the rows for Jet; SQLite would test one arbitrary row.
+            Dim hv = Regex.Match(s, "^(SELECT\b.*?)\s+HAVING\s+(.+)$", Opt)
+            If hv.Success AndAlso Not Regex.IsMatch(s, "\bGROUP\s+BY\b", Opt) Then
+                Dim w = Regex.Match(hv.Groups(1).Value, "^(.*)\s+WHERE\s+(.+)$", Opt)
+                s = If(w.Success, w.Groups(1).Value & " WHERE (" & w.Groups(2).Value & ") AND ", hv.Groups(1).Value & " WHERE ") & hv.Groups(2).Value
+            End If
             Dim into = Regex.Match(s, "^(SELECT\b.*?)\s+INTO\s+([^\s(]+)(\s+IN\s+" & Mk & "(\d+)" & MkEnd & ")?\s+(FROM\b.*)$", Opt)
             If into.Success Then
                 plan.IntoTable = Unmask(into.Groups(2).Value, lits)
