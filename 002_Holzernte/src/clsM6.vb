@@ -1,6 +1,6 @@
 ''' <summary>
 ''' M6 Arbeitsverfahren: Kosten aller Teilarbeiten eines Hiebs aus ihren Tarifen (Zeitlohn,
-''' Stücklohn, EST-Stücksätze), Maschinen, Löhnen und Lohnnebenkosten. Die Kosten einer Teilarbeit
+''' Stücklohn, EST-Stücksätze, Seiltarif WIND), Maschinen, Löhnen und Lohnnebenkosten. Die Kosten einer Teilarbeit
 ''' werden nach dem Volumen auf ihre Lose verteilt und als Zeilen in WORK.M6ResKosten geschrieben;
 ''' daraus entsteht HIEB.ResKostzeit.
 ''' </summary>
@@ -79,8 +79,44 @@ Public Class clsM6
         Dim arlPosten As New ArrayList
 
         If oTeilarbeit.TeilarbeitArtID = enuTeilarbeitArt.KombinierteSeillinienverfahren Then
-            arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": Seillinientarife werden nicht berechnet.")
-            Exit Sub
+            ' Seiltarif WIND (Tarife 20 bis 25): Grundzeit (Min je Baum) nach der Stückmassestufe der
+            ' Teilarbeit und Nadel-/Laubholz der Lose (ArbMSNr 1 Arbeiter, 2 Motorsäge), mal Korrekturfaktor
+            ' plus Zuschlag je Baum; Lohn mit dem Geldfaktor (Ct je Vorgabeminute), begrenzt durch
+            ' Garantielohn und Verdienstgrenze; tatsächliche Zeit = Vorgabezeit / Zeitgrad.
+            If oTeilarbeit.TarifIDSeil < 20 Or oTeilarbeit.TarifIDSeil > 25 Then
+                arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": Seillinientarif " & CStr(oTeilarbeit.TarifIDSeil) & " wird nicht berechnet.")
+                Exit Sub
+            End If
+            Dim oWIND As New clsKosten.SeilTarifWIND(oTeilarbeit)
+            ReadM6TeilarbeitSeilWIND(intHiebID, oWIND)
+            Dim oStm As clsStueckmasse = If(blnVorkalkulation, GetM6StueckmasseGesamt(oTeilarbeit.ID), GetM6StueckmasseNKGesamt(oTeilarbeit.ID))
+            Dim shtStufe As Short = GetWINDStufeID(CSng(Math.Round(oStm.VolumenSorten_EfmoR, 2)))
+            Dim sngArbMin, sngMSMin As Single
+            For Each oLos As clsM6Los In arlLose
+                Dim sngBaeume As Single = oStm.Stueckzahl * IIf(sngVolumen > 0, oLos.SumVol_EfmoR * sngAnteilFlaeche / sngVolumen, 1 / arlLose.Count)
+                Dim sngArb As Single = GetGrundzeitWIND(FnGetBaumartNbLb(oLos.BaumartID), oWIND.TarifID, 1, shtStufe)
+                If sngArb <= 0 Then
+                    arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": kein Tarifwert im Seiltarif " & CStr(oWIND.TarifID))
+                    Exit Sub
+                End If
+                sngArbMin += sngBaeume * (sngArb * oWIND.KorrFaktSchlepper + oWIND.ZuschlagArbeiter_MinproBaum)
+                sngMSMin += sngBaeume * (GetGrundzeitWIND(FnGetBaumartNbLb(oLos.BaumartID), oWIND.TarifID, 2, shtStufe) * oWIND.KorrFaktSchlepper + oWIND.ZuschlagMotorsaege_MinproBaum)
+            Next
+            With oWIND
+                Dim sngStd As Single = sngArbMin / 60 / (IIf(.Zeitgrad_pz > 0, .Zeitgrad_pz, 100) / 100)
+                Dim sngLohn As Single = sngArbMin * .GeldFaktorArbeiter_CtMin / 100
+                If .GarantieLohn_EURh > 0 Then sngLohn = Math.Max(sngLohn, sngStd * .GarantieLohn_EURh)
+                If .VerdienstGrenze_EURh > 0 Then sngLohn = Math.Min(sngLohn, sngStd * .VerdienstGrenze_EURh)
+                Dim sngDauer_h As Single = sngStd / Math.Max(.Gruppengroesse, 1S)
+                Dim oPosten As stcTeilarbeitResultat = NeuerPosten(oTeilarbeit, .Gruppengroesse, sngDauer_h, .MwSteuerID, .MwSteuer_pz, 0)
+                oPosten.AnzahlBaumOderSorte = oStm.Stueckzahl * sngAnteilFlaeche
+                oPosten.ESTSeil_Vorgabezeit = sngArbMin
+                oPosten.Zeitgrad_pz = .Zeitgrad_pz
+                oPosten.KostenZeit_h = sngStd
+                oPosten.ESTSeilZeit_EUR_h = IIf(sngStd > 0, sngLohn / sngStd, 0)
+                arlPosten.Add(Lohnposten(oPosten, sngLohn, .LohnNebenKosten_pz, blnRegie, sngStd))
+                arlPosten.Add(Sachposten(oPosten, sngMSMin * .GeldFaktorMotorsaege_CtMin / 100 + sngStd * .Werkzeug_EURh + sngDauer_h * .MietsatzMaschine_EURpMas))
+            End With
         End If
 
         Select Case oTeilarbeit.LohnformID
@@ -162,6 +198,7 @@ Public Class clsM6
                     .Kosten *= sngAnteil
                     .Dauer_h *= sngAnteil
                     .KostenZeit_h *= sngAnteil
+                    .ESTSeil_Vorgabezeit *= sngAnteil
                     .Verdienst *= sngAnteil
                     .VerdienstZeit *= sngAnteil
                 End With
