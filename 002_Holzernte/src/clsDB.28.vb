@@ -161,6 +161,29 @@ Partial Public Class clsDB
 
     End Function
 
+    ''' <summary>
+    ''' Entfernungsstufe des MGV-Tarifs für eine Rückeentfernung: die Stufe der kleinsten
+    ''' Entfernung_m des Tarifs, die die Entfernung erreicht, darüber die größte; ohne Zeile 0.
+    ''' </summary>
+    Public Shared Function GetMGVEntfStufe(ByVal shtTarifNr As Short, ByVal sngEntfernung_m As Single) As Short
+
+        Dim shtStufe As Short = 0
+        If clsGlobal.cnnDbHieb.State = ConnectionState.Closed Then clsGlobal.cnnDbHieb.Open()
+
+        Dim cmd As New OleDbCommand("SELECT EntfStufe, Entfernung_m FROM Def1TarifTabMGV WHERE TarifNr = ? ORDER BY Entfernung_m;", clsGlobal.cnnDbHieb)
+        cmd.Parameters.Add("@TarifNr", OleDbType.SmallInt).Value = shtTarifNr
+
+        Dim reader As OleDbDataReader = cmd.ExecuteReader
+        While reader.Read()
+            If Not reader.IsDBNull(0) Then shtStufe = CShort(reader.GetValue(0))
+            If Not reader.IsDBNull(1) AndAlso CSng(reader.GetValue(1)) >= sngEntfernung_m Then Exit While
+        End While
+        reader.Close()
+
+        Return shtStufe
+
+    End Function
+
 #End Region
 
 End Class

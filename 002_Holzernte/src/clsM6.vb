@@ -1,6 +1,6 @@
 ''' <summary>
 ''' M6 Arbeitsverfahren: Kosten aller Teilarbeiten eines Hiebs aus ihren Tarifen (Zeitlohn,
-''' Stücklohn, EST-Stücksätze, Seiltarif WIND), Maschinen, Löhnen und Lohnnebenkosten. Die Kosten einer Teilarbeit
+''' Stücklohn, EST-Stücksätze, Seiltarife), Maschinen, Löhnen und Lohnnebenkosten. Die Kosten einer Teilarbeit
 ''' werden nach dem Volumen auf ihre Lose verteilt und als Zeilen in WORK.M6ResKosten geschrieben;
 ''' daraus entsteht HIEB.ResKostzeit.
 ''' </summary>
@@ -79,37 +79,27 @@ Public Class clsM6
         Dim arlPosten As New ArrayList
 
         If oTeilarbeit.TeilarbeitArtID = enuTeilarbeitArt.KombinierteSeillinienverfahren Then
-            ' Seiltarif WIND (Tarife 20 bis 25): Grundzeit (Min je Baum) nach der Stückmassestufe der
-            ' Teilarbeit und Nadel-/Laubholz der Lose (ArbMSNr 1 Arbeiter, 2 Motorsäge), mal Korrekturfaktor
-            ' plus Zuschlag je Baum; Lohn mit dem Geldfaktor (Ct je Vorgabeminute), begrenzt durch
-            ' Garantielohn und Verdienstgrenze; tatsächliche Zeit = Vorgabezeit / Zeitgrad.
-            If oTeilarbeit.TarifIDSeil < 20 Or oTeilarbeit.TarifIDSeil > 25 Then
-                arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": Seillinientarif " & CStr(oTeilarbeit.TarifIDSeil) & " wird nicht berechnet.")
-                Exit Sub
-            End If
-            Dim oWIND As New clsKosten.SeilTarifWIND(oTeilarbeit)
-            ReadM6TeilarbeitSeilWIND(intHiebID, oWIND)
-            Dim oStm As clsStueckmasse = If(blnVorkalkulation, GetM6StueckmasseGesamt(oTeilarbeit.ID), GetM6StueckmasseNKGesamt(oTeilarbeit.ID))
-            Dim shtStufe As Short = GetWINDStufeID(CSng(Math.Round(oStm.VolumenSorten_EfmoR, 2)))
-            Dim sngArbMin, sngMSMin As Single
-            For Each oLos As clsM6Los In arlLose
-                Dim sngBaeume As Single = oStm.Stueckzahl * IIf(sngVolumen > 0, oLos.SumVol_EfmoR * sngAnteilFlaeche / sngVolumen, 1 / arlLose.Count)
-                Dim sngArb As Single = GetGrundzeitWIND(FnGetBaumartNbLb(oLos.BaumartID), oWIND.TarifID, 1, shtStufe)
-                If sngArb <= 0 Then
-                    arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": kein Tarifwert im Seiltarif " & CStr(oWIND.TarifID))
+            ' Seiltarife: Vorgabeminuten für Arbeiter und Motorsäge nach der Tarifart; Lohn mit dem
+            ' Geldfaktor (Ct je Vorgabeminute), begrenzt durch Garantielohn und Verdienstgrenze;
+            ' tatsächliche Zeit = Vorgabezeit / Zeitgrad.
+            Dim sngArbMin, sngMSMin, sngBaeume As Single
+            Dim oSeil As clsKosten.Seil
+            Select Case oTeilarbeit.TarifIDSeil
+                Case 20 To 25, 30 To 32
+                    oSeil = SeilWIND(intHiebID, oTeilarbeit, arlLose, sngAnteilFlaeche, sngVolumen, sngArbMin, sngMSMin, sngBaeume)
+                Case Else
+                    arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": Seillinientarif " & CStr(oTeilarbeit.TarifIDSeil) & " wird nicht berechnet.")
                     Exit Sub
-                End If
-                sngArbMin += sngBaeume * (sngArb * oWIND.KorrFaktSchlepper + oWIND.ZuschlagArbeiter_MinproBaum)
-                sngMSMin += sngBaeume * (GetGrundzeitWIND(FnGetBaumartNbLb(oLos.BaumartID), oWIND.TarifID, 2, shtStufe) * oWIND.KorrFaktSchlepper + oWIND.ZuschlagMotorsaege_MinproBaum)
-            Next
-            With oWIND
+            End Select
+            If oSeil Is Nothing Then Exit Sub
+            With oSeil
                 Dim sngStd As Single = sngArbMin / 60 / (IIf(.Zeitgrad_pz > 0, .Zeitgrad_pz, 100) / 100)
                 Dim sngLohn As Single = sngArbMin * .GeldFaktorArbeiter_CtMin / 100
                 If .GarantieLohn_EURh > 0 Then sngLohn = Math.Max(sngLohn, sngStd * .GarantieLohn_EURh)
                 If .VerdienstGrenze_EURh > 0 Then sngLohn = Math.Min(sngLohn, sngStd * .VerdienstGrenze_EURh)
                 Dim sngDauer_h As Single = sngStd / Math.Max(.Gruppengroesse, 1S)
                 Dim oPosten As stcTeilarbeitResultat = NeuerPosten(oTeilarbeit, .Gruppengroesse, sngDauer_h, .MwSteuerID, .MwSteuer_pz, 0)
-                oPosten.AnzahlBaumOderSorte = oStm.Stueckzahl * sngAnteilFlaeche
+                oPosten.AnzahlBaumOderSorte = sngBaeume
                 oPosten.ESTSeil_Vorgabezeit = sngArbMin
                 oPosten.Zeitgrad_pz = .Zeitgrad_pz
                 oPosten.KostenZeit_h = sngStd
@@ -207,6 +197,49 @@ Public Class clsM6
         Next
 
     End Sub
+
+    ''' <summary>
+    ''' Seiltarif WIND (20 bis 25) und MGV (30 bis 32): Grundzeit (Min je Baum) nach der Stückmassestufe
+    ''' der Teilarbeit und Nadel-/Laubholz der Lose (ArbMSNr 1 Arbeiter, 2 Motorsäge), bei MGV auch nach
+    ''' der Stufe der Rückeentfernung, mal Korrekturfaktor plus Zuschlag je Baum. Ohne Tarifwert Nothing.
+    ''' </summary>
+    Private Function SeilWIND(ByVal intHiebID As Integer, ByVal oTeilarbeit As clsTeilarbeit, ByVal arlLose As ArrayList, ByVal sngAnteilFlaeche As Single, _
+                              ByVal sngVolumen As Single, ByRef sngArbMin As Single, ByRef sngMSMin As Single, ByRef sngBaeume As Single) As clsKosten.SeilTarifWIND
+        Dim blnMGV As Boolean = oTeilarbeit.TarifIDSeil >= 30
+        Dim oWIND As clsKosten.SeilTarifWIND
+        Dim shtEntfStufe As Short
+        If blnMGV Then
+            Dim oMGV As New clsKosten.SeilTarifMGV(oTeilarbeit)
+            ReadM6TeilarbeitSeilMGV(intHiebID, oMGV)
+            shtEntfStufe = GetMGVEntfStufe(oMGV.TarifID, oMGV.RueckeEntfernung_m)
+            oWIND = oMGV
+        Else
+            oWIND = New clsKosten.SeilTarifWIND(oTeilarbeit)
+            ReadM6TeilarbeitSeilWIND(intHiebID, oWIND)
+        End If
+        Dim oStm As clsStueckmasse = If(blnVorkalkulation, GetM6StueckmasseGesamt(oTeilarbeit.ID), GetM6StueckmasseNKGesamt(oTeilarbeit.ID))
+        Dim sngStm As Single = CSng(Math.Round(oStm.VolumenSorten_EfmoR, 2))
+        Dim shtStufe As Short = If(blnMGV, GetMGVStufeID(sngStm), GetWINDStufeID(sngStm))
+        sngBaeume = oStm.Stueckzahl * sngAnteilFlaeche
+        For Each oLos As clsM6Los In arlLose
+            Dim sngLosBaeume As Single = oStm.Stueckzahl * IIf(sngVolumen > 0, oLos.SumVol_EfmoR * sngAnteilFlaeche / sngVolumen, 1 / arlLose.Count)
+            Dim sngZeit(1) As Single
+            For shtArbMS As Short = 1 To 2
+                If Not blnMGV Then
+                    sngZeit(shtArbMS - 1) = GetGrundzeitWIND(FnGetBaumartNbLb(oLos.BaumartID), oWIND.TarifID, shtArbMS, shtStufe)
+                ElseIf shtStufe > 0 Then
+                    sngZeit(shtArbMS - 1) = GetMGVGrundzeit(FnGetBaumartNbLb(oLos.BaumartID), oWIND.TarifID, shtArbMS, shtEntfStufe)(shtStufe - 1)
+                End If
+            Next
+            If sngZeit(0) <= 0 Then
+                arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": kein Tarifwert im Seiltarif " & CStr(oWIND.TarifID))
+                Return Nothing
+            End If
+            sngArbMin += sngLosBaeume * (sngZeit(0) * oWIND.KorrFaktSchlepper + oWIND.ZuschlagArbeiter_MinproBaum)
+            sngMSMin += sngLosBaeume * (sngZeit(1) * oWIND.KorrFaktSchlepper + oWIND.ZuschlagMotorsaege_MinproBaum)
+        Next
+        Return oWIND
+    End Function
 
     ''' <summary>
     ''' Posten eines Stücksatzes: Menge ist die erfasste Anzahl, sonst das bearbeitete Volumen (Efm).
