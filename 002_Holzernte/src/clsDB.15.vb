@@ -468,6 +468,8 @@ Partial Public Class clsDB
             drwTA("mDm_cmoR") = oESTResultat.mDm_cmoR
             drwTA("Volumen_EfmoR") = oESTResultat.Volumen_EfmoR
             drwTA("Volumen_EfmmR") = oESTResultat.Volumen_EfmmR
+            drwTA("TAVolumen_EfmoR") = oESTResultat.Volumen_EfmoR
+            drwTA("TAVolumen_EfmmR") = oESTResultat.Volumen_EfmmR
             drwTA("Dauer_h") = oESTResultat.Dauer_h
 
 

@@ -554,7 +554,7 @@ Partial Public Class clsDB
                     intBruttoErloes = Math.Round(CSng(row("SummevonBruttoErloes")), 1)
                 End If
 
-                sngResKostenSum = ReadM6ResKostenSum(shtResKostenSum, shtBa, shtHksSorteID, shtLosNrID, shtHksKlasse)
+                sngResKostenSum = ReadM6ResKostenSum(shtOptArt, shtBa, shtHksSorteID, shtLosNrID, shtHksKlasse)
 
                 ' A group whose costs and revenue add up to 0 or less gets no row.
                 If sngResKostenSum + intBruttoErloes > 0 Then

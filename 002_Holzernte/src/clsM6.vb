@@ -12,6 +12,8 @@ Public Class clsM6
     Private blnVorkalkulation As Boolean
     Private blnMeldung As Boolean
     Private oPlausi As clsPlausiM6
+    ' Volumen der Lose je Güteklasse aus den Erlösen (ResSorterloes) für die Verteilung der Kosten
+    Private tblKlassen As DataTable
 
     ''' <summary>
     ''' Vorkalkulation: Stückmassen aus den Modellbäumen (M6Stueckmasse), sonst die der
@@ -35,6 +37,7 @@ Public Class clsM6
             DeleteTabelleWork("M6Modellbaum")
             InsertM6ResLos(intHiebID)
             InsertM6BaumSortenDaten(intHiebID)
+            tblKlassen = GetM6ResSorterloesByLosKlasse(intHiebID)
 
             Dim sngHiebsflaeche_ha As Single = Math.Max(FnGetHiebsflaeche_ha(intHiebID), 0)
 
@@ -51,6 +54,9 @@ Public Class clsM6
             ' Ergebnisse je Teilarbeit, Tarif, Baumart und Kostenart in den Hieb übernehmen
             DeleteTabelleHieb("ResKostzeit", intHiebID)
             InsertHiebResKostzeit(intHiebID, sngHiebsflaeche_ha)
+            ' Erlöse und Kosten je Los, Sorte und Klasse
+            DeleteTabelleHieb("ResKostenSorteKl", intHiebID)
+            InsertHiebResKostenSorteKl(intHiebID)
         Catch ex As Exception
             arlFehlerListe.Add("M6; Hieb " & CStr(intHiebID) & ": " & ex.Message)
         End Try
@@ -169,30 +175,34 @@ Public Class clsM6
                 Next
         End Select
 
-        ' Verteilung auf die Lose nach Volumen (ohne Volumen zu gleichen Teilen)
+        ' Verteilung auf die Lose nach Volumen (ohne Volumen zu gleichen Teilen), im Los auf seine Güteklassen
         For Each oPosten As stcTeilarbeitResultat In arlPosten
             If oPosten.Kosten = 0 Then Continue For
             For Each oLos As clsM6Los In arlLose
-                Dim sngAnteil As Single = IIf(sngVolumen > 0, oLos.SumVol_EfmoR * sngAnteilFlaeche / sngVolumen, 1 / arlLose.Count)
-                Dim oResultat As stcTeilarbeitResultat = oPosten
-                With oResultat
-                    .LosNrID = oLos.LosNrID
-                    .BaumartID = oLos.BaumartID
-                    .BaumartName = FnGetBaumartName(oLos.BaumartID, strSprache)
-                    .NbLbHolzart = FnGetBaumartNbLb(oLos.BaumartID)
-                    .HksSorteID = oLos.HKSSorteID
-                    .SortimentName = oLos.SortimentName
-                    .Volumen_EfmoR = oLos.SumVol_EfmoR * sngAnteilFlaeche
-                    .Volumen_EfmmR = oLos.SumVol_EfmmR * sngAnteilFlaeche
-                    .FlaecheBearbeitet_ha = sngHiebsflaeche_ha * sngAnteilFlaeche * sngAnteil
-                    .Kosten *= sngAnteil
-                    .Dauer_h *= sngAnteil
-                    .KostenZeit_h *= sngAnteil
-                    .ESTSeil_Vorgabezeit *= sngAnteil
-                    .Verdienst *= sngAnteil
-                    .VerdienstZeit *= sngAnteil
-                End With
-                InsertWorkM6ResKostenEST(oResultat, oTeilarbeit)
+                For Each oKlasse As DictionaryEntry In GetKlassenAnteile(oLos)
+                    Dim sngKlasse As Single = CSng(oKlasse.Value)
+                    Dim sngAnteil As Single = sngKlasse * IIf(sngVolumen > 0, oLos.SumVol_EfmoR * sngAnteilFlaeche / sngVolumen, 1 / arlLose.Count)
+                    Dim oResultat As stcTeilarbeitResultat = oPosten
+                    With oResultat
+                        .LosNrID = oLos.LosNrID
+                        .HksKlasseID = CShort(oKlasse.Key)
+                        .BaumartID = oLos.BaumartID
+                        .BaumartName = FnGetBaumartName(oLos.BaumartID, strSprache)
+                        .NbLbHolzart = FnGetBaumartNbLb(oLos.BaumartID)
+                        .HksSorteID = oLos.HKSSorteID
+                        .SortimentName = oLos.SortimentName
+                        .Volumen_EfmoR = oLos.SumVol_EfmoR * sngAnteilFlaeche * sngKlasse
+                        .Volumen_EfmmR = oLos.SumVol_EfmmR * sngAnteilFlaeche * sngKlasse
+                        .FlaecheBearbeitet_ha = sngHiebsflaeche_ha * sngAnteilFlaeche * sngAnteil
+                        .Kosten *= sngAnteil
+                        .Dauer_h *= sngAnteil
+                        .KostenZeit_h *= sngAnteil
+                        .ESTSeil_Vorgabezeit *= sngAnteil
+                        .Verdienst *= sngAnteil
+                        .VerdienstZeit *= sngAnteil
+                    End With
+                    InsertWorkM6ResKostenEST(oResultat, oTeilarbeit)
+                Next
             Next
         Next
 
@@ -239,6 +249,26 @@ Public Class clsM6
             sngMSMin += sngLosBaeume * (sngZeit(1) * oWIND.KorrFaktSchlepper + oWIND.ZuschlagMotorsaege_MinproBaum)
         Next
         Return oWIND
+    End Function
+
+    ''' <summary>
+    ''' Anteile der Güteklassen (HKSKlasseID -> Anteil) am Volumen eines Loses; ohne Erlöszeilen Klasse 0 ganz.
+    ''' </summary>
+    Private Function GetKlassenAnteile(ByVal oLos As clsM6Los) As Hashtable
+        Dim htAnteile As New Hashtable
+        Dim sngSumme As Single = 0
+        Dim rows() As DataRow = tblKlassen.Select("IDBa = " & CStr(oLos.BaumartID) & " AND IDKollektiv = " & CStr(oLos.KollektivID) & _
+                                                  " AND IDLosNr = " & CStr(oLos.LosNrID) & " AND HKSSorteID = " & CStr(oLos.HKSSorteID))
+        For Each row As DataRow In rows
+            If Not IsDBNull(row("SummevonVol_EfmoR")) Then sngSumme += CSng(row("SummevonVol_EfmoR"))
+        Next
+        For Each row As DataRow In rows
+            If sngSumme > 0 AndAlso Not IsDBNull(row("SummevonVol_EfmoR")) AndAlso Not IsDBNull(row("HKSKlasseID")) Then
+                htAnteile(CShort(row("HKSKlasseID"))) = CSng(htAnteile(CShort(row("HKSKlasseID")))) + CSng(row("SummevonVol_EfmoR")) / sngSumme
+            End If
+        Next
+        If htAnteile.Count = 0 Then htAnteile.Add(0S, 1.0F)
+        Return htAnteile
     End Function
 
     ''' <summary>
