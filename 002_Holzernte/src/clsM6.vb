@@ -87,6 +87,8 @@ Public Class clsM6
             Select Case oTeilarbeit.TarifIDSeil
                 Case 20 To 25, 30 To 32
                     oSeil = SeilWIND(intHiebID, oTeilarbeit, arlLose, sngAnteilFlaeche, sngVolumen, sngArbMin, sngMSMin, sngBaeume)
+                Case Is >= 40
+                    oSeil = SeilWV(intHiebID, oTeilarbeit, arlLose, sngAnteilFlaeche, sngVolumen, sngArbMin, sngMSMin, sngBaeume)
                 Case Else
                     arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": Seillinientarif " & CStr(oTeilarbeit.TarifIDSeil) & " wird nicht berechnet.")
                     Exit Sub
@@ -197,6 +199,38 @@ Public Class clsM6
         Next
 
     End Sub
+
+    ''' <summary>
+    ''' Seiltarif WV (ab 40): Vorgabezeit (Min je Efm o.R.) nach der Stückmassestufe der Teilarbeit und
+    ''' Nadel-/Laubholz der Lose (ArbMSNr 1 Arbeiter, 2 Motorsäge), aus der Zeile der Baumart, sonst aus
+    ''' der allgemeinen Zeile, mal Volumen des Loses plus Prozentzuschlag. Ohne Tarifwert Nothing.
+    ''' Kurzholz/Vermessen je Baumart (M6ZuschlagBaumWV) haben in keiner Tabelle einen Zuschlag.
+    ''' </summary>
+    Private Function SeilWV(ByVal intHiebID As Integer, ByVal oTeilarbeit As clsTeilarbeit, ByVal arlLose As ArrayList, ByVal sngAnteilFlaeche As Single, _
+                            ByVal sngVolumen As Single, ByRef sngArbMin As Single, ByRef sngMSMin As Single, ByRef sngBaeume As Single) As clsKosten.SeilTarifWV
+        Dim oWV As New clsKosten.SeilTarifWV(oTeilarbeit)
+        ReadM6TeilarbeitSeilWV(intHiebID, oWV)
+        Dim oStm As clsStueckmasse = If(blnVorkalkulation, GetM6StueckmasseGesamt(oTeilarbeit.ID), GetM6StueckmasseNKGesamt(oTeilarbeit.ID))
+        Dim shtStufe As Short = GetWVStufeID(CSng(Math.Round(oStm.VolumenSorten_EfmoR, 2)))
+        sngBaeume = oStm.Stueckzahl * sngAnteilFlaeche
+        For Each oLos As clsM6Los In arlLose
+            Dim sngZeit(1) As Single
+            ' ohne Stufe (-1) kein Tarifwert
+            If shtStufe > 0 Then
+                For shtArbMS As Short = 1 To 2
+                    sngZeit(shtArbMS - 1) = GetZuschlagWVmitBA(FnGetBaumartNbLb(oLos.BaumartID), oWV.TarifID, shtArbMS, oLos.BaumartID, shtStufe)
+                    If sngZeit(shtArbMS - 1) = 0 Then sngZeit(shtArbMS - 1) = GetZuschlagWV(FnGetBaumartNbLb(oLos.BaumartID), oWV.TarifID, shtArbMS, shtStufe)
+                Next
+            End If
+            If sngZeit(0) <= 0 Then
+                arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": kein Tarifwert im Seiltarif " & CStr(oWV.TarifID))
+                Return Nothing
+            End If
+            sngArbMin += oLos.SumVol_EfmoR * sngAnteilFlaeche * sngZeit(0) * (1 + oWV.ZuschlagArbeiter_pz / 100)
+            sngMSMin += oLos.SumVol_EfmoR * sngAnteilFlaeche * sngZeit(1) * (1 + oWV.ZuschlagMotorsaege_pz / 100)
+        Next
+        Return oWV
+    End Function
 
     ''' <summary>
     ''' Seiltarif WIND (20 bis 25) und MGV (30 bis 32): Grundzeit (Min je Baum) nach der Stückmassestufe
