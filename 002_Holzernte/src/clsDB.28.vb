@@ -162,6 +162,99 @@ Partial Public Class clsDB
     End Function
 
     ''' <summary>
+    ''' Modellbäume des Hiebs aus M6Modellbaum (Baumart, Kollektiv, Anzahl, BHD, Kennung
+    ''' Baumfall/Kranlänge, KSV-Stückzahlen). strFilter wird nach "IdHieb = ?" angehängt, leer
+    ''' oder mit AND beginnend.
+    ''' </summary>
+    Public Shared Function ReadM6ModellbaeumeKSV(ByVal intHiebID As Integer, ByVal strFilter As String) As ArrayList
+
+        Dim arlBaeume As New ArrayList
+        Dim strSQL As String = "SELECT IdBa, IdKollektiv, BaumAnzahl, BaumBHD, IdBaumfallOderKranLaenge, " & _
+                 "KSV_StueckzahlSTH, KSV_StueckzahlKranAbgelaengt, KSV_StueckzahlKranUnvermessen " & _
+                 "FROM M6Modellbaum WHERE (M6Modellbaum.IdHieb = ? " & strFilter & ");"
+
+        If clsGlobal.cnnDbWork.State = ConnectionState.Closed Then clsGlobal.cnnDbWork.Open()
+
+        Dim cmd As New OleDbCommand(strSQL, clsGlobal.cnnDbWork)
+        cmd.Parameters.Add("@IdHieb", OleDbType.Integer).Value = intHiebID
+
+        Dim reader As OleDbDataReader = cmd.ExecuteReader
+        While reader.Read()
+            Dim oBaum As New clsGlobal.stcM6ModellBaum
+            With oBaum
+                .IdHieb = intHiebID
+                If Not reader.IsDBNull(0) Then .IdBA = CShort(reader.GetValue(0))
+                If Not reader.IsDBNull(1) Then .IdKollektiv = CShort(reader.GetValue(1))
+                If Not reader.IsDBNull(2) Then .BaumAnzahl = CShort(reader.GetValue(2))
+                If Not reader.IsDBNull(3) Then .BaumBHD = CSng(reader.GetValue(3))
+                If Not reader.IsDBNull(4) Then .IdLaenge_BaumfallOderKran = CShort(reader.GetValue(4))
+                If Not reader.IsDBNull(5) Then .KSV_StueckzahlSTH = CShort(reader.GetValue(5))
+                If Not reader.IsDBNull(6) Then .KSV_StueckzahlKranAbgelaengt = CShort(reader.GetValue(6))
+                If Not reader.IsDBNull(7) Then .KSV_StueckzahlKranUnvermessen = CShort(reader.GetValue(7))
+            End With
+            arlBaeume.Add(oBaum)
+        End While
+        reader.Close()
+
+        Return arlBaeume
+
+    End Function
+
+    ''' <summary>
+    ''' Minuten je Baum des Seiltarifs KSV aus der BHD-Stufe von Def1TarifTabKSV (größtes D1_cm bis
+    ''' zum BHD): Ndh Arbeiter/Motorsäge, Lbh ganzer Baum Arbeiter/Motorsäge, Lbh Stammholz
+    ''' Arbeiter/Motorsäge; Nothing, wenn keine Stufe passt.
+    ''' </summary>
+    Public Shared Function GetDef1TarifTabKSV(ByVal sngBHD_cm As Single) As Single()
+
+        Dim sngWerte() As Single = Nothing
+        Dim strSQL As String = "SELECT NdhArbZeit_MinpBaum, NdhMSZeit_MinpBaum, LbhBaumArbZeit_MinpBaum, LbhBaumMSZeit_MinpBaum, " & _
+                 "LbhSthArbZeit_MinpBaum, LbhSthMSZeit_MinpBaum FROM Def1TarifTabKSV WHERE D1_cm <= ? ORDER BY D1_cm DESC;"
+
+        If clsGlobal.cnnDbHieb.State = ConnectionState.Closed Then clsGlobal.cnnDbHieb.Open()
+
+        Dim cmd As New OleDbCommand(strSQL, clsGlobal.cnnDbHieb)
+        cmd.Parameters.Add("@D1_cm", OleDbType.Single).Value = sngBHD_cm
+
+        Dim reader As OleDbDataReader = cmd.ExecuteReader
+        If reader.Read() Then
+            ReDim sngWerte(reader.FieldCount - 1)
+            For i As Integer = 0 To reader.FieldCount - 1
+                If Not reader.IsDBNull(i) Then sngWerte(i) = CSng(reader.GetValue(i))
+            Next
+        End If
+        reader.Close()
+
+        Return sngWerte
+
+    End Function
+
+    ''' <summary>
+    ''' Zusatzzeiten des Seiltarifs KSV (erste Zeile von Def1TarifTabKSVZusatz): Gesundschnitt Ndh
+    ''' je Baum, Lbh je Stück Stammholz, Kran abgelängt, Kran unvermessen; ohne Zeile 0.
+    ''' </summary>
+    Public Shared Function GetDef1TarifTabKSVZusatz() As Single()
+
+        Dim sngWerte(3) As Single
+        Dim strSQL As String = "SELECT ZeitGesundschnittNdh_MinpBaum, ZeitLbhStammholz_MinpStk, ZeitLbhKranAbgelaengt_MinpStk, " & _
+                 "ZeitLbhKranUnvermessen_MinpStk FROM Def1TarifTabKSVZusatz ORDER BY ID;"
+
+        If clsGlobal.cnnDbHieb.State = ConnectionState.Closed Then clsGlobal.cnnDbHieb.Open()
+
+        Dim cmd As New OleDbCommand(strSQL, clsGlobal.cnnDbHieb)
+        Dim reader As OleDbDataReader = cmd.ExecuteReader
+        If reader.Read() Then
+            For i As Integer = 0 To 3
+                If Not reader.IsDBNull(i) Then sngWerte(i) = CSng(reader.GetValue(i))
+            Next
+        End If
+        reader.Close()
+
+        Return sngWerte
+
+    End Function
+
+    ''' <summary>
     ''' Entfernungsstufe des MGV-Tarifs für eine Rückeentfernung: die Stufe der kleinsten
     ''' Entfernung_m des Tarifs, die die Entfernung erreicht, darüber die größte; ohne Zeile 0.
     ''' </summary>

@@ -85,6 +85,7 @@ Public Class clsM6
             Dim sngArbMin, sngMSMin, sngBaeume As Single
             Dim oSeil As clsKosten.Seil
             Select Case oTeilarbeit.TarifIDSeil
+                Case 10 : oSeil = SeilKSV(intHiebID, oTeilarbeit, arlLose, sngAnteilFlaeche, sngVolumen, sngArbMin, sngMSMin, sngBaeume)
                 Case 20 To 25, 30 To 32
                     oSeil = SeilWIND(intHiebID, oTeilarbeit, arlLose, sngAnteilFlaeche, sngVolumen, sngArbMin, sngMSMin, sngBaeume)
                 Case Else
@@ -242,6 +243,46 @@ Public Class clsM6
     End Function
 
     ''' <summary>
+    ''' Seiltarif KSV (10): Minuten je Baum für Arbeiter und Motorsäge nach der BHD-Stufe jedes
+    ''' Modellbaums der Teilarbeit (Nadelholz, Laubholz ganzer Baum bzw. mit Stammholz-/Kranstücken),
+    ''' Zusatzzeit Arbeiter je Laubholzstück bzw. Nadelholzbaum (Gesundschnitt); alles mal Zuschlag A
+    ''' plus Zuschlag B der Baumart und mal Flächenanteil. Ohne Tarifwert Nothing.
+    ''' </summary>
+    Private Function SeilKSV(ByVal intHiebID As Integer, ByVal oTeilarbeit As clsTeilarbeit, ByVal arlLose As ArrayList, ByVal sngAnteilFlaeche As Single, _
+                             ByVal sngVolumen As Single, ByRef sngArbMin As Single, ByRef sngMSMin As Single, ByRef sngBaeume As Single) As clsKosten.SeilTarifKSV
+        Dim oKSV As New clsKosten.SeilTarifKSV(oTeilarbeit)
+        ReadM6TeilarbeitSeilKSV(intHiebID, oKSV)
+        ReadM6ZuschlagB(intHiebID, oKSV)
+        ' Zusatz: Gesundschnitt Ndh je Baum, Lbh je Stück Stammholz, Kran abgelängt, Kran unvermessen
+        Dim sngZusatz() As Single = GetDef1TarifTabKSVZusatz()
+        Dim strBedingung As String = ModellbaumBedingung(oTeilarbeit)
+        For Each oBaum As clsGlobal.stcM6ModellBaum In ReadM6ModellbaeumeKSV(intHiebID, IIf(strBedingung = String.Empty, String.Empty, " AND (" & strBedingung & ")"))
+            ' Tarifzeile: Ndh Arb/MS, Lbh ganzer Baum Arb/MS, Lbh Stammholz Arb/MS
+            Dim sngTarif() As Single = GetDef1TarifTabKSV(oBaum.BaumBHD)
+            If sngTarif Is Nothing Then
+                arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": kein Tarifwert im Seiltarif " & CStr(oTeilarbeit.TarifIDSeil))
+                Return Nothing
+            End If
+            Dim blnNdh As Boolean = (FnGetBaumartNbLb(oBaum.IdBA) = 1)
+            Dim intSpalte As Integer = If(blnNdh, 0, If(oBaum.IdLaenge_BaumfallOderKran = 2, 4, 2))
+            Dim sngArb As Single = oBaum.BaumAnzahl * sngTarif(intSpalte)
+            Dim sngMS As Single = oBaum.BaumAnzahl * sngTarif(intSpalte + 1)
+            If blnNdh Then
+                sngArb += oBaum.BaumAnzahl * sngZusatz(0)
+            Else
+                sngArb += oBaum.KSV_StueckzahlSTH * sngZusatz(1) + oBaum.KSV_StueckzahlKranAbgelaengt * sngZusatz(2) + _
+                          oBaum.KSV_StueckzahlKranUnvermessen * sngZusatz(3)
+            End If
+            Dim sngFaktor As Single = (1 + (oKSV.ZuschlagA_pz + oKSV.ZuschlagB.GetZuschlagB_entrindet(oBaum.IdBA) + _
+                                            oKSV.ZuschlagB.GetZuschlagB_unentrindet(oBaum.IdBA)) / 100) * sngAnteilFlaeche
+            sngArbMin += sngArb * sngFaktor
+            sngMSMin += sngMS * sngFaktor
+            sngBaeume += oBaum.BaumAnzahl * sngAnteilFlaeche
+        Next
+        Return oKSV
+    End Function
+
+    ''' <summary>
     ''' Posten eines Stücksatzes: Menge ist die erfasste Anzahl, sonst das bearbeitete Volumen (Efm).
     ''' </summary>
     Private Function StueckPosten(ByVal oTeilarbeit As clsTeilarbeit, ByVal oStueck As clsKosten.Stueck, ByVal sngVolumen As Single, _
@@ -323,15 +364,7 @@ Public Class clsM6
 
         If GetM6ModellbaumAnzahlBA(intHiebID, String.Empty) = 0 Then InsertM6BaumSortenDaten(intHiebID)
 
-        Dim strBedingung As String = String.Empty
-        If oTeilarbeit.GetLosListe.Count > 0 Then
-            For Each oLos As clsTeilarbeit.TeilarbeitLos In oTeilarbeit.GetLosListe.Values
-                strBedingung &= IIf(strBedingung = String.Empty, "", " OR ") & "(M6Modellbaum.IdBa = " & CStr(oLos.BaumartID) & _
-                                " AND M6Modellbaum.IdKollektiv = " & CStr(oLos.KollektivID) & ")"
-            Next
-        ElseIf oTeilarbeit.BaumartID > 0 Then
-            strBedingung = "M6Modellbaum.IdBa = " & CStr(oTeilarbeit.BaumartID)
-        End If
+        Dim strBedingung As String = ModellbaumBedingung(oTeilarbeit)
         Dim strFilter As String = IIf(strBedingung = String.Empty, String.Empty, " AND (" & strBedingung & ")")
 
         Dim shtAnzahl As Short = GetM6ModellbaumAnzahlBA(intHiebID, strFilter)
@@ -382,6 +415,23 @@ Public Class clsM6
         InsertEditRecordStueckmasse(oGesamt)
 
     End Sub
+
+    ''' <summary>
+    ''' Bedingung auf M6Modellbaum für die Modellbäume der Teilarbeit: die Baumart/Kollektiv-Paare
+    ''' ihrer Lose, ohne Lose ihre Baumart, sonst leer (alle Modellbäume).
+    ''' </summary>
+    Private Shared Function ModellbaumBedingung(ByVal oTeilarbeit As clsTeilarbeit) As String
+        Dim strBedingung As String = String.Empty
+        If oTeilarbeit.GetLosListe.Count > 0 Then
+            For Each oLos As clsTeilarbeit.TeilarbeitLos In oTeilarbeit.GetLosListe.Values
+                strBedingung &= IIf(strBedingung = String.Empty, "", " OR ") & "(M6Modellbaum.IdBa = " & CStr(oLos.BaumartID) & _
+                                " AND M6Modellbaum.IdKollektiv = " & CStr(oLos.KollektivID) & ")"
+            Next
+        ElseIf oTeilarbeit.BaumartID > 0 Then
+            strBedingung = "M6Modellbaum.IdBa = " & CStr(oTeilarbeit.BaumartID)
+        End If
+        Return strBedingung
+    End Function
 
 #End Region
 
