@@ -137,7 +137,6 @@ Partial Public Class clsDB
     Public Shared Function GetDef1TarifWertBezug(ByVal strTabelle As String, ByVal strSpalten As String, _
                                                  ByVal shtTarifID As Short, ByVal sngBezug As Single) As Single()
 
-        Dim sngWerte() As Single = Nothing
         Dim strSQL As String = "SELECT " & strSpalten & " FROM " & strTabelle & _
                  " WHERE IDTarifNr = ? AND BezugVon <= ? AND BezugBis >= ? ORDER BY BezugVon;"
 
@@ -148,6 +147,14 @@ Partial Public Class clsDB
         cmd.Parameters.Add("@BezugVon", OleDbType.Single).Value = sngBezug
         cmd.Parameters.Add("@BezugBis", OleDbType.Single).Value = sngBezug
 
+        Return ErsteZeile(cmd)
+
+    End Function
+
+    ''' <summary>Werte der ersten Zeile einer Abfrage als Single (NULL als 0); Nothing ohne Zeile.</summary>
+    Private Shared Function ErsteZeile(ByVal cmd As OleDbCommand) As Single()
+
+        Dim sngWerte() As Single = Nothing
         Dim reader As OleDbDataReader = cmd.ExecuteReader
         If reader.Read() Then
             ReDim sngWerte(reader.FieldCount - 1)
@@ -207,7 +214,6 @@ Partial Public Class clsDB
     ''' </summary>
     Public Shared Function GetDef1TarifTabKSV(ByVal sngBHD_cm As Single) As Single()
 
-        Dim sngWerte() As Single = Nothing
         Dim strSQL As String = "SELECT NdhArbZeit_MinpBaum, NdhMSZeit_MinpBaum, LbhBaumArbZeit_MinpBaum, LbhBaumMSZeit_MinpBaum, " & _
                  "LbhSthArbZeit_MinpBaum, LbhSthMSZeit_MinpBaum FROM Def1TarifTabKSV WHERE D1_cm <= ? ORDER BY D1_cm DESC;"
 
@@ -216,16 +222,7 @@ Partial Public Class clsDB
         Dim cmd As New OleDbCommand(strSQL, clsGlobal.cnnDbHieb)
         cmd.Parameters.Add("@D1_cm", OleDbType.Single).Value = sngBHD_cm
 
-        Dim reader As OleDbDataReader = cmd.ExecuteReader
-        If reader.Read() Then
-            ReDim sngWerte(reader.FieldCount - 1)
-            For i As Integer = 0 To reader.FieldCount - 1
-                If Not reader.IsDBNull(i) Then sngWerte(i) = CSng(reader.GetValue(i))
-            Next
-        End If
-        reader.Close()
-
-        Return sngWerte
+        Return ErsteZeile(cmd)
 
     End Function
 
@@ -235,22 +232,12 @@ Partial Public Class clsDB
     ''' </summary>
     Public Shared Function GetDef1TarifTabKSVZusatz() As Single()
 
-        Dim sngWerte(3) As Single
         Dim strSQL As String = "SELECT ZeitGesundschnittNdh_MinpBaum, ZeitLbhStammholz_MinpStk, ZeitLbhKranAbgelaengt_MinpStk, " & _
                  "ZeitLbhKranUnvermessen_MinpStk FROM Def1TarifTabKSVZusatz ORDER BY ID;"
 
         If clsGlobal.cnnDbHieb.State = ConnectionState.Closed Then clsGlobal.cnnDbHieb.Open()
 
-        Dim cmd As New OleDbCommand(strSQL, clsGlobal.cnnDbHieb)
-        Dim reader As OleDbDataReader = cmd.ExecuteReader
-        If reader.Read() Then
-            For i As Integer = 0 To 3
-                If Not reader.IsDBNull(i) Then sngWerte(i) = CSng(reader.GetValue(i))
-            Next
-        End If
-        reader.Close()
-
-        Return sngWerte
+        Return If(ErsteZeile(New OleDbCommand(strSQL, clsGlobal.cnnDbHieb)), New Single(3) {})
 
     End Function
 
