@@ -101,7 +101,10 @@ Public Class clsM6
                     arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": Seillinientarif " & CStr(oTeilarbeit.TarifIDSeil) & " wird nicht berechnet.")
                     Exit Sub
             End Select
-            If oSeil Is Nothing Then Exit Sub
+            If oSeil Is Nothing Then
+                arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": kein Tarifwert im Seiltarif " & CStr(oTeilarbeit.TarifIDSeil))
+                Exit Sub
+            End If
             With oSeil
                 Dim sngStd As Single = sngArbMin / 60 / (IIf(.Zeitgrad_pz > 0, .Zeitgrad_pz, 100) / 100)
                 Dim sngLohn As Single = sngArbMin * .GeldFaktorArbeiter_CtMin / 100
@@ -235,7 +238,6 @@ Public Class clsM6
                 Next
             End If
             If sngZeit(0) <= 0 Then
-                arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": kein Tarifwert im Seiltarif " & CStr(oWV.TarifID))
                 Return Nothing
             End If
             sngArbMin += oLos.SumVol_EfmoR * sngAnteilFlaeche * sngZeit(0) * (1 + oWV.ZuschlagArbeiter_pz / 100)
@@ -278,7 +280,6 @@ Public Class clsM6
                 End If
             Next
             If sngZeit(0) <= 0 Then
-                arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": kein Tarifwert im Seiltarif " & CStr(oWIND.TarifID))
                 Return Nothing
             End If
             sngArbMin += sngLosBaeume * (sngZeit(0) * oWIND.KorrFaktSchlepper + oWIND.ZuschlagArbeiter_MinproBaum)
@@ -325,7 +326,6 @@ Public Class clsM6
             ' Tarifzeile: Ndh Arb/MS, Lbh ganzer Baum Arb/MS, Lbh Stammholz Arb/MS
             Dim sngTarif() As Single = GetDef1TarifTabKSV(oBaum.BaumBHD)
             If sngTarif Is Nothing Then
-                arlFehlerListe.Add("M6; TeilarbeitNr = " & CStr(oTeilarbeit.ID) & ": kein Tarifwert im Seiltarif " & CStr(oTeilarbeit.TarifIDSeil))
                 Return Nothing
             End If
             Dim blnNdh As Boolean = (FnGetBaumartNbLb(oBaum.IdBA) = 1)
