@@ -224,9 +224,4 @@ Module modM3
         Return shtGuete
     End Function
 
-    Private Function FnWert(ByVal o As Object) As Single
-        If IsDBNull(o) Then Return 0
-        Return CSng(o)
-    End Function
-
 End Module

@@ -369,7 +369,8 @@ Module modM4
         Next
     End Sub
 
-    Private Function FnWert(ByVal o As Object) As Single
+    ''' <summary>Zahl einer Zelle; NULL oder Nothing als 0 (auch für modM3 und modM5).</summary>
+    Friend Function FnWert(ByVal o As Object) As Single
         If IsDBNull(o) OrElse o Is Nothing Then Return 0
         Return CSng(o)
     End Function

@@ -68,9 +68,4 @@ Module modM5
         Return tbl
     End Function
 
-    Private Function FnWert(ByVal o As Object) As Single
-        If IsDBNull(o) Then Return 0
-        Return CSng(o)
-    End Function
-
 End Module
