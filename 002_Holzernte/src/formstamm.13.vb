@@ -72,7 +72,7 @@ Partial Public Class formstamm
                         writestr = writestr & "FEHLER: Der Güte-Bis Wert ist gleich oder kleiner dem Güte-Von Wert!" & vbNewLine
                         proofLossingle = False
                     Else
-                        If ucbgutnSTH.Value IsNot Nothing Then
+                        If ucbgutnSTH.Value IsNot Nothing AndAlso Not IsDBNull(ucbgutnSTH.Value) Then
                             If CShort(ucbgutnSTH.Value) <= CShort(ucbgutbSTH.Value) Then
                                 writestr = writestr & "FEHLER: Der nächste-Güte Wert ist gleich oder kleiner dem Güte-bis Wert!" & vbNewLine
                                 proofLossingle = False

@@ -282,6 +282,18 @@ Public Class StammdatenTests
     End Sub
 
     <Fact>
+    Public Sub SortimentOhneNaechsteGueteAendern()
+        Dim intID = SortimentNeu()
+        Waehle("ucbSorti", intID)
+        C(Of TextBox)("txtSorti").Text = "Fi Lang"
+        Using m As New Meldungen
+            Klicke("btnsavetbpgbassort")
+            Assert.Empty(m.Texte)
+        End Using
+        Assert.Equal("Fi Lang|", Wert("SELECT Sortiment, NaechstAbschnittGute FROM Vor4Sortimente WHERE IDSortiment = " & intID))
+    End Sub
+
+    <Fact>
     Public Sub SchliessenMeldetWZSortimentOhnePartner()
         Sqlite(strHieb, "INSERT INTO Vor4Sortimente(IDSortiment, Sortiment, INAKT, WZSortKZ, WZKombiSatzID, WZUsed) VALUES (90, 'WZ Fi', 0, 1, 0, 0)")
         Using m As New Meldungen
