@@ -225,30 +225,32 @@ Partial Public Class formadmin
 
     ''' <summary>
     ''' RowValidated fires whenever focus leaves a row, edited or not. Update writes nothing when
-    ''' the table has no pending changes, so an unedited row costs no database write.
+    ''' the table has no pending changes, so an unedited row costs no database write. Mono's
+    ''' DataGridView raises no RowValidated: there RowLeave saves the row left and Validated the
+    ''' row left with the grid or the form.
     ''' </summary>
-    Private Sub dgvDefBiomassKompBA_RowValidated(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDefBiomassKompBA.RowValidated
+    Private Sub dgvDefBiomassKompBA_RowValidated(sender As Object, e As EventArgs) Handles dgvDefBiomassKompBA.RowValidated, dgvDefBiomassKompBA.RowLeave, dgvDefBiomassKompBA.Validated
         daBiomassKompBA.Update(dsAdmin, "zDef_BioKompBA")
     End Sub
 
     ''' <summary>
     ''' Saves zDef_BioKompKoeff the same way as the BA table above.
     ''' </summary>
-    Private Sub dgvDefBiomassKompKoef_RowValidated(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDefBiomassKompKoef.RowValidated
+    Private Sub dgvDefBiomassKompKoef_RowValidated(sender As Object, e As EventArgs) Handles dgvDefBiomassKompKoef.RowValidated, dgvDefBiomassKompKoef.RowLeave, dgvDefBiomassKompKoef.Validated
         daBiomassKompKoef.Update(dsAdmin, "zDef_BioKompKoeff")
     End Sub
 
     ''' <summary>
     ''' Saves zDef_StoffgehaltBA the same way as the BA table above.
     ''' </summary>
-    Private Sub dgvDefStoffgehaltBA_RowValidated(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDefStoffgehaltBA.RowValidated
+    Private Sub dgvDefStoffgehaltBA_RowValidated(sender As Object, e As EventArgs) Handles dgvDefStoffgehaltBA.RowValidated, dgvDefStoffgehaltBA.RowLeave, dgvDefStoffgehaltBA.Validated
         daStoffgehaltBA.Update(dsAdmin, "zDef_StoffgehaltBA")
     End Sub
 
     ''' <summary>
     ''' Saves zDef_StoffgehaltKoeff the same way as the BA table above.
     ''' </summary>
-    Private Sub dgvDefStoffgehaltKoef_RowValidated(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDefStoffgehaltKoef.RowValidated
+    Private Sub dgvDefStoffgehaltKoef_RowValidated(sender As Object, e As EventArgs) Handles dgvDefStoffgehaltKoef.RowValidated, dgvDefStoffgehaltKoef.RowLeave, dgvDefStoffgehaltKoef.Validated
         daStoffgehaltKoef.Update(dsAdmin, "zDef_StoffgehaltKoeff")
     End Sub
 End Class

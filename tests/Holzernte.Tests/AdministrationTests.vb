@@ -219,14 +219,18 @@ Public Class AdministrationTests
         Application.DoEvents()
         Dim dgv As DataGridView = Teil(frm, "dgvDefBiomassKompBA")
         Using m As New Meldungen
+            dgv.Focus()
             dgv.CurrentCell = dgv.Rows(17).Cells("BiomasseKorrFaktor")
             dgv.CurrentCell.Value = 1.5F
+            ' The edited row is saved when the user leaves it,
             dgv.CurrentCell = dgv.Rows(0).Cells("BiomasseKorrFaktor")
-            ' Leaving the edited row validates it; Mono's DataGridView never raises RowValidated.
-            GetType(DataGridView).GetMethod("OnRowValidated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New DataGridViewCellEventArgs(2, 17)})
+            Assert.Equal("1.5", Wert("SELECT BiomasseKorrFaktor FROM zDef_BioKompBA WHERE IDBAHolzernte = 18"))
+            ' and when the user closes the form.
+            dgv.CurrentCell.Value = 2.5F
+            CType(Teil(frm, "btnZurtbctrladmin"), Button).PerformClick()
             Assert.Empty(m.Texte)
         End Using
-        Assert.Equal("1.5", Wert("SELECT BiomasseKorrFaktor FROM zDef_BioKompBA WHERE IDBAHolzernte = 18"))
+        Assert.Equal("2.5", Wert("SELECT BiomasseKorrFaktor FROM zDef_BioKompBA WHERE IDBAHolzernte = 1"))
     End Sub
 
     <Fact>
