@@ -699,8 +699,8 @@ Public Class Form1
         Dim ret As Boolean = False
 
         'Kopiere die vorbereitete Arbeitsdatenbankdatei netWork.accdb vom Applikationsordner in den Default-Ordner im Holzernteverzeichnis.
-        Dim strArbeitsDatenbankdateiPfadSource As String = Application.StartupPath & "\netWork.accdb"
-        Dim strArbeitsDatenbankdateiPfadTarget As String = tbStandardpfad.Text & "\Default\netWork.accdb"
+        Dim strArbeitsDatenbankdateiPfadSource As String = Application.StartupPath & "\netWORK.accdb"
+        Dim strArbeitsDatenbankdateiPfadTarget As String = tbStandardpfad.Text & "\Default\netWORK.accdb"
 
         'Existenz-check netWork-Datenbank am Applikationsordner
         If Not System.IO.File.Exists(strArbeitsDatenbankdateiPfadSource) Then

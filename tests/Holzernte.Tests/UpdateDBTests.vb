@@ -39,8 +39,12 @@ Public Class UpdateDBTests
 
     <Fact>
     Public Sub UpdateAuf82()
+        ' The program folder as its start lays it out, with the work database that the update copies.
+        DatenbankenNeu()
         Using m As New Meldungen
             Starten(strDB, True).Close()
+            Assert.Empty(m.Texte)
+            Assert.Equal(Sqlite(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "netWORK.accdb"), ".dump"), Sqlite(Path.Combine(strOrdner, "Default", "netWORK.accdb"), ".dump"))
             Assert.Single(Directory.GetFiles(strOrdner, "netHieb_*_Sicherung.accdb"))
             Assert.Equal("8.2.0.0", Sqlite(strDB, "SELECT Version FROM Version"))
             Assert.True(CInt(Sqlite(strDB, "SELECT count(*) FROM zDef_BioKompBA")) > 0)
