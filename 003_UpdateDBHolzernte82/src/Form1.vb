@@ -718,7 +718,7 @@ Public Class Form1
             ' reported.
             System.IO.File.Copy(strArbeitsDatenbankdateiPfadSource, strArbeitsDatenbankdateiPfadTarget, True)
             ret = True
-            tbStatus.Text &= "Neue Arbeitsdatenbankdatei netWork nach " & tbStandardpfad.Text & "\Default\netWork.accdb erfolgreich kopiert" & vbCrLf
+            tbStatus.Text &= "Neue Arbeitsdatenbankdatei netWork nach " & tbStandardpfad.Text & "\Default\netWORK.accdb erfolgreich kopiert" & vbCrLf
 
         Catch ex As Exception
             ret = False
