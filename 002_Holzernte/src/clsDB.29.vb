@@ -88,6 +88,12 @@ Partial Public Class clsDB
         sqlCommand = New OleDbCommand("SELECT UGruppe FROM Def1User WHERE UID = ?", DBConnection1)
         sqlCommand.Parameters.AddWithValue("@UID", strUSER)
         strUGRUPPE = CStr(sqlCommand.ExecuteScalar())
+        ' The day's date of the session, and the program's own forest office and state. strDate
+        ' is both a header's text and a value for date columns, so it takes the form that the
+        ' database reads as a date in any locale.
+        Lib_global.dtakt = Now
+        Lib_global.strDate = Format(Lib_global.dtakt, "yyyy-MM-dd")
+        Lib_IROM.readForstamt()
     End Sub
 
     ''' <summary>

@@ -20,8 +20,6 @@ Public Class StammdatenTests
             File.Delete(strDatei)
         Next
         Programm.DatenbankenNeu()
-        ' The initial office, as the program's start reads it (Lib_IROM is Friend).
-        IROM("readFAHerkunft", 1)
         ' The grade table already holds species 2 in quality 3.
         Sqlite(strHieb, "INSERT INTO Vor3GueteQualBA VALUES (0, 2, 3)")
         Using m As New Meldungen
@@ -62,7 +60,7 @@ Public Class StammdatenTests
     End Function
 
     ' Delete key on the shown grid with only this row selected.
-    Private Sub Loesche(ByVal grid As UltraGrid, ByVal row As UltraGridRow)
+    Friend Shared Sub Loesche(ByVal grid As UltraGrid, ByVal row As UltraGridRow)
         grid.ActiveRow = row
         Dim dgv = CType(grid.Controls(0), DataGridView)
         dgv.ClearSelection()
