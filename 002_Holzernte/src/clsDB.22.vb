@@ -66,6 +66,8 @@ Partial Public Class clsDB
                 .Item("EHolzNettoErloes") = ErloesNettoEH
                 .Item("Kosten") = Kosten
                 .Item("EHolzKosten") = KostenEH
+                .Item("KostenFreierErloes") = ErloesNetto - Kosten
+                .Item("EHolzKostenFreierErloes") = ErloesNettoEH - KostenEH
 
                 ' A zero volume sets both per-unit values to 0 instead of dividing. A DBNull
                 ' volume makes CSng throw.

@@ -2,7 +2,7 @@
 ''' M6 Arbeitsverfahren: Kosten aller Teilarbeiten eines Hiebs aus ihren Tarifen (Zeitlohn,
 ''' Stücklohn, EST-Stücksätze, Seiltarife), Maschinen, Löhnen und Lohnnebenkosten. Die Kosten einer Teilarbeit
 ''' werden nach dem Volumen auf ihre Lose verteilt und als Zeilen in WORK.M6ResKosten geschrieben;
-''' daraus entsteht HIEB.ResKostzeit.
+''' daraus entstehen HIEB.ResKostzeit und die Kosten je Baumart in ResBaHieb.
 ''' </summary>
 Public Class clsM6
 
@@ -57,6 +57,13 @@ Public Class clsM6
             ' Erlöse und Kosten je Los, Sorte und Klasse
             DeleteTabelleHieb("ResKostenSorteKl", intHiebID)
             InsertHiebResKostenSorteKl(intHiebID)
+            ' Erlöse und Kosten (Holz und Energieholz) je Baumart in ResBaHieb
+            Dim arlBa As New ArrayList, arlErloes As New ArrayList, arlErloesEH As New ArrayList
+            ReadResBaHiebRecords(intHiebID, arlBa, arlErloes, arlErloesEH)
+            For i As Integer = 0 To arlBa.Count - 1
+                UpdateResBaHiebErloes(intHiebID, CShort(arlBa(i)), CSng(arlErloes(i)), CSng(arlErloesEH(i)), _
+                                      GetResKostzeit(False, intHiebID, CShort(arlBa(i))), GetResKostzeit(True, intHiebID, CShort(arlBa(i))))
+            Next
         Catch ex As Exception
             arlFehlerListe.Add("M6; Hieb " & CStr(intHiebID) & ": " & ex.Message)
         End Try
