@@ -452,6 +452,14 @@ Partial Public Class clsDB
             mycommand.CommandText = Lib_global.strsql
             mycommand.ExecuteNonQuery()
 
+            'M6ESTStuecksaetze: die Stücksätze der EST-Teilarbeiten
+            mycommand.CommandText = "INSERT INTO M6ESTStuecksaetze ( IDHieb, IDTeilarbeit, KostenartID, EinheitID, AnzahlEinheit, LohnKosten, Sachkosten, Zuschlag_pz, MwSt, MwSt_pz, Dauer_h, Rotte, LNK_pz ) " &
+                                    "SELECT ?, IDTeilarbeit, KostenartID, EinheitID, AnzahlEinheit, LohnKosten, Sachkosten, Zuschlag_pz, MwSt, MwSt_pz, Dauer_h, Rotte, LNK_pz " &
+                                    "FROM M6ESTStuecksaetze WHERE IDHieb = ? ;"
+            mycommand.Parameters.AddWithValue("@IDHiebNeu", intZielHiebID)
+            mycommand.Parameters.AddWithValue("@IDHieb", intQuellHiebID)
+            mycommand.ExecuteNonQuery()
+
             ' The commit comes only after the last insert, so the new harvest becomes visible to
             ' other readers only once all tables are copied.
             mytransaction.Commit()
