@@ -1166,6 +1166,8 @@ Public Class frmSoTafel
                         Dim volumeSTH As Single = 0
                         Dim erloesBetragSTH As Single = 0
                         Dim SumVolumen As Single = 0
+                        ' Volumen und Erlös der Sorten 2-6, über ihre Klassen summiert
+                        Dim htVolumen As New Hashtable, htErloes As New Hashtable
 
                         For Each Row As DataRow In tblResSorterloes.Rows
                             ' Assortment 1 gets one column per HKS class plus a total. All other
@@ -1206,10 +1208,10 @@ Public Class frmSoTafel
                                     Case 4
                                         strSortentafel = "NVD"
                                         strClsAbschnitt = "NVDerbholz"
-                                        ' SumVolumen is taken only from assortment 4 and is
+                                        ' SumVolumen is summed only from assortment 4 and is
                                         ' subtracted from SorteVolumen after the loop.
                                         If Not IsDBNull(Row.Item("SummevonVol_EfmoR")) Then
-                                            SumVolumen = CSng(Row.Item("SummevonVol_EfmoR"))
+                                            SumVolumen += CSng(Row.Item("SummevonVol_EfmoR"))
                                         End If
                                     Case 5
                                         strSortentafel = "Energieholz"
@@ -1217,22 +1219,27 @@ Public Class frmSoTafel
                                         strSortentafel = "Restholz"
                                 End Select
 
+                                ' Each class row adds to the sums of its assortment; the values below are
+                                ' written from the sums, so the last class row leaves the total of all classes.
+                                htVolumen(strSortentafel) = CSng(htVolumen(strSortentafel)) + CSng(Row.Item("SummevonVol_EfmoR"))
+                                htErloes(strSortentafel) = CSng(htErloes(strSortentafel)) + CSng(Row.Item("SummevonNettoErloes"))
+
                                 ' Volumen Prozent ResSortentafel wird auf jeden Fall gefüllt
                                 If strClsAbschnitt <> String.Empty AndAlso SorteVolumen > 0 Then
-                                    dtrSortentafel.Item(strClsAbschnitt) = Int((CSng(Row.Item("SummevonVol_EfmoR")) * 100 / SorteVolumen) + 0.5)
+                                    dtrSortentafel.Item(strClsAbschnitt) = Int((CSng(htVolumen(strSortentafel)) * 100 / SorteVolumen) + 0.5)
 
                                 End If
 
                                 ' prüfe Indikator Ergebnistyp-Deckungsbeitragsberechnung: 0=Abschnittsbaumartbezogen 1=Sortenbezogen
                                 ' bei 1 keine Deckungsbeitragsspezifischen Daten schreiben
                                 ' Volumen in m3 und Prozent ieder Ergebnistabelle befüllen
-                                dtrDeckungsbeitrag.Item("Vol" & strSortentafel) = Int((CSng(Row.Item("SummevonVol_EfmoR")) * factorProzent) + 0.5)
+                                dtrDeckungsbeitrag.Item("Vol" & strSortentafel) = Int((CSng(htVolumen(strSortentafel)) * factorProzent) + 0.5)
 
                                 ' Angaben zum Erlösbetrag werden inkl. 0-Erlöse geschrieben
-                                If Int((CSng(Row.Item("SummevonNettoErloes")) + 0.5)) > 0 Then
+                                If Int((CSng(htErloes(strSortentafel)) + 0.5)) > 0 Then
                                     ' Erloes columns are set only when the rounded net revenue sum
                                     ' is above 0; otherwise they stay DBNull in the new row.
-                                    dtrDeckungsbeitrag.Item("Erloes" & strSortentafel) = Int((CSng(Row.Item("SummevonNettoErloes")) * factorProzent) + 0.5)
+                                    dtrDeckungsbeitrag.Item("Erloes" & strSortentafel) = Int((CSng(htErloes(strSortentafel)) * factorProzent) + 0.5)
                                 End If
                             End If
                         Next
