@@ -40,6 +40,7 @@ Module modM2
                 Hoehen(Key, BaKoll, arlBaum)
                 Volumen(BaKoll, arlBaum)
                 EHVolumen(BaKoll, arlBaum)
+                Biomasse(arlBaum)
 
                 Dim uVon, uBis As Short
                 Dim sngSodo As Single
@@ -246,6 +247,23 @@ Module modM2
             Dim baum As clsGlobal.ModellBaum = arlBaum(i)
             Dim sngVol As Single = EH.GetEnergieholzVolumen(CInt(clsGlobal.ghtBAEHolz(baum.Ba)), baum.Bhd, baum.Hoehe, baum.VolEfmmR)
             baum.VolBaumEfmmR = If(sngVol > baum.VolEfmmR, sngVol, baum.VolEfmmR)
+            arlBaum(i) = baum
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Biomasse der Kompartimente je Modellbaum (kg) aus BHD und Höhe über clsBiomasseKompartiment
+    ''' (Stammdaten zDef_BioKompBA/zDef_BioKompKoeff).
+    ''' </summary>
+    Public Sub Biomasse(ByVal arlBaum As ArrayList)
+        Dim BM As New clsBiomasseKompartiment
+        For i As Integer = 0 To arlBaum.Count - 1
+            Dim baum As clsGlobal.ModellBaum = arlBaum(i)
+            BM.SetBiomasseAlleKompartimente(baum.Ba, baum.Bhd, baum.Hoehe)
+            baum.BiomasseKompartimente_kg = BM.BiomasseBaumGesamt
+            baum.BiomasseStock_kg = BM.BiomasseStock : baum.BiomasseStockrinde_kg = BM.BiomasseStockrinde : baum.BiomasseStockMitRinde_kg = BM.BiomasseStockMitRinde
+            baum.BiomasseDerbGesamt_kg = BM.BiomasseDerbGesamt : baum.BiomasseRindeDerbGesamt_kg = BM.BiomasseRindeDerbGesamt : baum.BiomasseDerbGesamtMitRinde_kg = BM.BiomasseDerbGesamtMitRinde
+            baum.BiomasseNichtDerbMitRinde_kg = BM.BiomasseNichtDerbMitRinde : baum.BiomasseNadeln_kg = BM.BiomasseNadeln
             arlBaum(i) = baum
         Next
     End Sub
