@@ -125,10 +125,11 @@ Module modM3
                 arlNeu.Add(baum)
                 Continue For
             End If
-            ' Qualität der BHD-Stufe (Tabellen nach BHD absteigend)
+            ' Qualität der BHD-Stufe: IDBHD ist die Obergrenze ("bis BHD cm", 999 das ganze Kollektiv), es gilt
+            ' die erste Stufe, deren Grenze den BHD erreicht (Tabellen nach BHD absteigend, also die letzte passende)
             Dim shtQual As Short = shtQualStandard
             For Each dr As DataRow In tblBHD.Rows
-                If CSng(dr("IDBHD")) <= baum.Bhd Then shtQual = CShort(dr("IDGQual")) : Exit For
+                If CSng(dr("IDBHD")) >= baum.Bhd Then shtQual = CShort(dr("IDGQual"))
             Next
             baum.GueteKollektiv = shtQual
             baum.GueteIL = FnGuete(arlGueten, 2, shtQual, baum.Bhd)
@@ -137,11 +138,11 @@ Module modM3
             Next
             If blnKrone Then baum.KronenNutzungsGrad = BaKoll.M3_KroneNutz
 
-            ' Güte-Teilkollektive der nächstkleineren angesprochenen BHD-Stufe
+            ' Güte-Teilkollektive der ersten angesprochenen BHD-Stufe, deren Obergrenze den BHD erreicht
             Dim arlTeil As New ArrayList
             Dim sngStufe As Single = -1
             For Each dr As DataRow In tblStamm.Rows
-                If sngStufe < 0 AndAlso CSng(dr("IDBHD")) <= baum.Bhd Then sngStufe = CSng(dr("IDBHD"))
+                If CSng(dr("IDBHD")) >= baum.Bhd AndAlso CSng(dr("IDBHD")) <> sngStufe Then sngStufe = CSng(dr("IDBHD")) : arlTeil.Clear()
                 If sngStufe >= 0 AndAlso CSng(dr("IDBHD")) = sngStufe Then arlTeil.Add(dr)
             Next
 
