@@ -16,6 +16,8 @@ Module modM4
 
     Private arlKlassenHKS As ArrayList
     Private intSortimentID As Integer
+    ''' <summary>Energieholznutzung (M4EnergieHolzNutzung) der Baumartengruppe des Kollektivs in Arbeit.</summary>
+    Private EnergieHolz As clsGlobal.stcEnergieHolzNutz
 
     Public Function StartM4(ByVal IDHieb As Integer, ByVal blnProtokoll As Boolean, ByVal blnErgebnisSchreiben As Boolean) As String
         Dim Hieb As New clsGlobal.stcHieb
@@ -46,6 +48,8 @@ Module modM4
                 clsDB.ReadM4Los(Key, tblLos)
                 Dim arlBaum As New ArrayList
                 clsDB.ReadM3Modellbaum(Key, arlBaum)
+                EnergieHolz = New clsGlobal.stcEnergieHolzNutz
+                If Hieb.M4_EnergieHolzFlag Then clsDB.ReadM4EnergieholzNutzung(IDHieb, CShort(clsGlobal.ghtBANbLb(Key.IdBa)), EnergieHolz)
                 If arlBaum.Count = 0 Then Return "FEHLER M4: Keine sortierten Modellbäume (Baumart " & Key.IdBa.ToString & ", Kollektiv " & Key.IdKollektiv.ToString & "), Güten neu berechnen !"
 
                 Dim arlLose As New ArrayList
@@ -168,7 +172,8 @@ Module modM4
     ''' <summary>
     ''' Schneidet einen Baum ab der aktuellen Höhe: je Schnitt das erste Los in der Prioritätenfolge,
     ''' dessen Baumart-BHD, Güte, Länge und Durchmesser passen; die Länge ist die größte zulässige bis
-    ''' zum Zopf bzw. Mindest-Zopfdurchmesser, auf die Rundung des Loses abgerundet.
+    ''' zum Zopf bzw. Mindest-Zopfdurchmesser, auf die Rundung des Loses abgerundet, und, wenn sie die
+    ''' Grenzen des Loses nicht einhält, die nächst kürzere in Schritten der Rundung bis zur Mindestlänge.
     ''' </summary>
     Private Sub SortiereBaum(ByVal Key As clsGlobal.stcKeyKollektiv, ByRef baum As clsGlobal.ModellBaum, ByVal tblLos As DataTable, ByVal slLosVolumen As SortedList,
                              ByVal arlSorten As ArrayList, ByVal arlSchnitt As ArrayList)
@@ -197,19 +202,24 @@ Module modM4
                 If h + sngL + sngZugabe > sngOben Then sngL = sngOben - h - sngZugabe
                 Dim sngRund As Single = FnWert(drLos("LaengeRund_m"))
                 If sngRund > 0 Then sngL = CSng(Int(sngL / sngRund + 0.0001) * sngRund)
-                If sngL <= 0 OrElse sngL < FnWert(drLos("LaengeMin_m")) Then Continue For
-                sngZugabe = FnLaengenZugabe_m(drLos, sngL)
+                ' von der größten Länge abwärts in Schritten der Rundung: die erste, die die Grenzen des Loses einhält
+                Dim shtGuete As Short, blnPasst As Boolean = False
+                Do While Not blnPasst
+                    If sngL <= 0 OrElse sngL < FnWert(drLos("LaengeMin_m")) Then Continue For
+                    sngZugabe = FnLaengenZugabe_m(drLos, sngL)
 
-                Dim shtGuete As Short = If(shtSorte = 2, CShort(baum.GueteIL), FnGueteStueck(baum, h, h + sngL))
-                Dim shtVon As Short = CShort(FnWert(drLos("GuetevonID"))), shtBis As Short = CShort(FnWert(drLos("GueteBisID")))
-                ' bessere Güten gehen in die Mindestgüte des Loses ein (wie in modOptimierung)
-                If shtBis > 0 AndAlso shtGuete > shtBis Then Continue For
-                If shtGuete < shtVon Then shtGuete = shtVon
+                    shtGuete = If(shtSorte = 2, CShort(baum.GueteIL), FnGueteStueck(baum, h, h + sngL))
+                    Dim shtVon As Short = CShort(FnWert(drLos("GuetevonID"))), shtBis As Short = CShort(FnWert(drLos("GueteBisID")))
+                    ' bessere Güten gehen in die Mindestgüte des Loses ein (wie in modOptimierung)
+                    blnPasst = Not (shtBis > 0 AndAlso shtGuete > shtBis)
+                    If shtGuete < shtVon Then shtGuete = shtVon
 
-                Dim sngDm As Single = modM2.FnDurchmesser(baum, h + sngL / 2, blnMitRinde)
-                If FnWert(drLos("DmMin_cm")) > 0 AndAlso sngDm < FnWert(drLos("DmMin_cm")) Then Continue For
-                If FnWert(drLos("DmMax_cm")) > 0 AndAlso sngDm > FnWert(drLos("DmMax_cm")) Then Continue For
-                If FnWert(drLos("DzMax_cm")) > 0 AndAlso modM2.FnDurchmesser(baum, h + sngL, blnMitRinde) > FnWert(drLos("DzMax_cm")) Then Continue For
+                    Dim sngDm As Single = modM2.FnDurchmesser(baum, h + sngL / 2, blnMitRinde)
+                    If FnWert(drLos("DmMin_cm")) > 0 AndAlso sngDm < FnWert(drLos("DmMin_cm")) Then blnPasst = False
+                    If FnWert(drLos("DmMax_cm")) > 0 AndAlso sngDm > FnWert(drLos("DmMax_cm")) Then blnPasst = False
+                    If FnWert(drLos("DzMax_cm")) > 0 AndAlso modM2.FnDurchmesser(baum, h + sngL, blnMitRinde) > FnWert(drLos("DzMax_cm")) Then blnPasst = False
+                    If Not blnPasst Then sngL = If(sngRund > 0, CSng(Math.Round(sngL - sngRund, 3)), 0)
+                Loop
 
                 Dim stc As New clsGlobal.stcSortiment
                 SetSortiment(sngL, shtGuete, drLos, baum, stc)
@@ -244,23 +254,30 @@ Module modM4
 
     ''' <summary>
     ''' Rest des Baumes nach dem Schneiden: Derbholz bis zum Zopf (Los -1), verwertbares Derbholz über dem
-    ''' Zopf (Los -2) und das Nichtderbholz, bei Energieholznutzung als Energieholz (Los -4), sonst als
-    ''' Reisig (Los -6).
+    ''' Zopf (Los -2) und das Nichtderbholz als Reisig (Los -6); bei Energieholznutzung geht vom Derbholz
+    ''' der Derbholz-, vom Reisig der Reisig-Nutzungsanteil der Baumartengruppe ins Energieholz (Los -4).
     ''' </summary>
     Private Sub BaumRest(ByVal Hieb As clsGlobal.stcHieb, ByVal htRest As Hashtable, ByVal baum As clsGlobal.ModellBaum)
         Dim sngTop As Single = If(baum.HoeheAzopf > 0, baum.HoeheAzopf, baum.HoeheDerbholz)
-        If baum.HoeheAkt < sngTop Then Rest(htRest, LOS_REST, baum, baum.HoeheAkt, sngTop)
-        RestAddieren(htRest, LOS_ZOPF, baum.Anzahl, baum.VolAzopfoR * baum.Anzahl, baum.VolAzopfmR * baum.Anzahl)
+        If baum.HoeheAkt < sngTop Then Rest(htRest, LOS_REST, baum, baum.HoeheAkt, sngTop, EnergieHolz.DerbholzNutzung)
+        RestAddieren(htRest, LOS_ZOPF, baum.Anzahl, baum.VolAzopfoR * baum.Anzahl, baum.VolAzopfmR * baum.Anzahl, EnergieHolz.DerbholzNutzung)
         Dim sngNichtDerb As Single = (baum.VolBaumEfmmR - baum.VolEfmmR) * baum.Anzahl
-        If sngNichtDerb > 0 Then RestAddieren(htRest, If(Hieb.M4_EnergieHolzFlag, LOS_ENERGIEHOLZ, LOS_REISIG), baum.Anzahl, sngNichtDerb, sngNichtDerb)
+        If sngNichtDerb > 0 Then RestAddieren(htRest, LOS_REISIG, baum.Anzahl, sngNichtDerb, sngNichtDerb, EnergieHolz.ReisigNutzung)
+        If EnergieHolz.DerbholzNutzung > 0 OrElse EnergieHolz.ReisigNutzung > 0 Then RestAddieren(htRest, LOS_ENERGIEHOLZ, baum.Anzahl, 0, 0)
     End Sub
 
-    Private Sub Rest(ByVal htRest As Hashtable, ByVal shtLos As Short, ByVal baum As clsGlobal.ModellBaum, ByVal sngVon As Single, ByVal sngBis As Single)
+    Private Sub Rest(ByVal htRest As Hashtable, ByVal shtLos As Short, ByVal baum As clsGlobal.ModellBaum, ByVal sngVon As Single, ByVal sngBis As Single, Optional ByVal shtEnergie_pz As Short = 0)
         Dim f As Single = (1 - modM2.ERNTEVERLUST) * baum.Anzahl
-        RestAddieren(htRest, shtLos, baum.Anzahl, modM2.FnSchaftVolumen(baum, sngVon, sngBis, False) * f, modM2.FnSchaftVolumen(baum, sngVon, sngBis, True) * f)
+        RestAddieren(htRest, shtLos, baum.Anzahl, modM2.FnSchaftVolumen(baum, sngVon, sngBis, False) * f, modM2.FnSchaftVolumen(baum, sngVon, sngBis, True) * f, shtEnergie_pz)
     End Sub
 
-    Private Sub RestAddieren(ByVal htRest As Hashtable, ByVal shtLos As Short, ByVal intAnzahl As Integer, ByVal sngVoloR As Single, ByVal sngVolmR As Single)
+    ''' <summary>Addiert einen Rest in sein Restlos; der Anteil shtEnergie_pz (%) geht ins Energieholz (Los -4, ohne Anzahl).</summary>
+    Private Sub RestAddieren(ByVal htRest As Hashtable, ByVal shtLos As Short, ByVal intAnzahl As Integer, ByVal sngVoloR As Single, ByVal sngVolmR As Single, Optional ByVal shtEnergie_pz As Short = 0)
+        If shtEnergie_pz > 0 Then
+            RestAddieren(htRest, LOS_ENERGIEHOLZ, 0, sngVoloR * shtEnergie_pz / 100, sngVolmR * shtEnergie_pz / 100)
+            If shtEnergie_pz >= 100 Then Return
+            sngVoloR *= 1 - shtEnergie_pz / 100 : sngVolmR *= 1 - shtEnergie_pz / 100
+        End If
         Dim w() As Single = If(htRest.ContainsKey(shtLos), CType(htRest(shtLos), Single()), New Single() {0, 0, 0})
         w(0) += intAnzahl : w(1) += sngVoloR : w(2) += sngVolmR
         htRest(shtLos) = w
