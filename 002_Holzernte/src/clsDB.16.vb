@@ -335,14 +335,14 @@ Partial Public Class clsDB
             & " SUM(M4Sortenstueck.AnzahlStueck * M4Sortenstueck.BaumNrAnzahl) AS Anzahl" _
             & " FROM (M4Los LEFT OUTER JOIN " _
             & " M4Sortenstueck ON M4Los.IDBa = M4Sortenstueck.IDBa AND M4Los.IDHieb = M4Sortenstueck.IDHieb AND " _
-            & " M4Los.IDKollektiv = M4Sortenstueck.IDKollektiv AND M4Los.IDLosNr = M4Sortenstueck.LosNr AND M4Los.GuetevonID = M4Sortenstueck.Guete)" _
+            & " M4Los.IDKollektiv = M4Sortenstueck.IDKollektiv AND M4Los.IDLosNr = M4Sortenstueck.LosNr)" _
             & " GROUP BY M4Los.IDHieb, M4Los.IDKollektiv, M4Los.IDBa, M4Los.IDLosNr, M4Los.GuetevonID, M4Los.Sortiment, M4Los.HKSSorteID" _
             & " HAVING (M4Los.IDHieb = ? )" _
             & " ORDER BY M4Los.IDHieb, M4Los.IDBa, M4Los.IDKollektiv, M4Los.IDLosNr;"
 
         ' The LEFT OUTER JOIN keeps lots that have no matching piece records. Their sums are null,
         ' so they still get a result row with Anzahl 0 and null means and volumes. A piece counts
-        ' only toward the lot whose GuetevonID equals its Guete.
+        ' toward its lot whatever its Guete, so a lot over several grades counts all its pieces.
         ReadM4SortenStueck(strSQL, intHiebID, tblSelect)
 
         If clsGlobal.cnnDbWork.State = ConnectionState.Closed Then
