@@ -9,7 +9,7 @@ Namespace Infragistics.Win.UltraWinGrid
     Public Class UltraGrid
         Inherits UltraGridBase
 
-        Private WithEvents Dgv As New DataGridView()
+        Private WithEvents Dgv As New ShownGrid()
         Private _pending As DataRowView
         Private _syncing As Boolean
         Private _allowDelete As Boolean = True
@@ -217,7 +217,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim i = IndexOf(value)
                 If i < 0 OrElse i = Cm.Position Then Return
                 RaiseEvent BeforeRowActivate(Me, New RowEventArgs(value))
-                Cm.Position = i
+                Dgv.Selecting(Sub() Cm.Position = i)
             End Set
         End Property
 
@@ -311,7 +311,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Friend Sub SelectRow(row As UltraGridRow, value As Boolean)
             Dim i = IndexOf(row)
-            If i >= 0 AndAlso i < Dgv.Rows.Count Then Dgv.Rows(i).Selected = value
+            If i >= 0 AndAlso i < Dgv.Rows.Count Then Dgv.Selecting(Sub() Dgv.Rows(i).Selected = value)
         End Sub
 
         Friend Function SelectedRowList() As List(Of UltraGridRow)
@@ -429,7 +429,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private Sub Dgv_KeyDown(sender As Object, e As KeyEventArgs) Handles Dgv.KeyDown
             OnKeyDown(e)
             If e.KeyCode = Keys.Down AndAlso _allowAdd AndAlso Not Dgv.ReadOnly AndAlso Cm IsNot Nothing AndAlso Cm.Position = Cm.Count - 1 Then
-                Dim cur = TryCast(Cm.Current, DataRowView)
+                Dim cur = If(Cm.Count = 0, Nothing, TryCast(Cm.Current, DataRowView))
                 If cur IsNot Nothing AndAlso cur.IsNew Then Return
                 UpdateData()
                 Cm.AddNew()
@@ -452,10 +452,11 @@ Namespace Infragistics.Win.UltraWinGrid
             RaiseEvent AfterRowsDeleted(Me, EventArgs.Empty)
         End Sub
 
-        ' A disabled grid takes no selection: the DataGridView's own reselection after a data
-        ' change is not reported.
+        ' Only a selection made by the user or by code (active row, selected rows) is reported, and
+        ' none in a disabled grid: the DataGridView's own reselection on binding and data changes
+        ' is not.
         Private Sub Dgv_SelectionChanged(sender As Object, e As EventArgs) Handles Dgv.SelectionChanged
-            If _syncing OrElse Not Enabled Then Return
+            If _syncing OrElse Not Enabled OrElse Not Dgv.IsSelecting Then Return
             RaiseEvent AfterSelectChange(Me, New AfterSelectChangeEventArgs())
         End Sub
 
@@ -494,6 +495,32 @@ Namespace Infragistics.Win.UltraWinGrid
         Private Sub Dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles Dgv.MouseUp
             OnMouseUp(e)
         End Sub
+    End Class
+
+    ' The shown grid: knows while the user (mouse, keys) or the code selects.
+    Friend Class ShownGrid
+        Inherits DataGridView
+        Friend IsSelecting As Boolean
+
+        Friend Sub Selecting(act As Action)
+            Dim was = IsSelecting
+            IsSelecting = True
+            Try
+                act()
+            Finally
+                IsSelecting = was
+            End Try
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            Selecting(Sub() MyBase.OnMouseDown(e))
+        End Sub
+
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            Dim done As Boolean
+            Selecting(Sub() done = MyBase.ProcessDataGridViewKey(e))
+            Return done
+        End Function
     End Class
 
     Public Class UltraGridPrintDocument

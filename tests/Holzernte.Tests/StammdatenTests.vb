@@ -10,7 +10,7 @@ Public Class StammdatenTests
     Implements IDisposable
 
     Private ReadOnly haupt As form1HE
-    Private ReadOnly frm As formstamm
+    Private frm As formstamm
     Private ReadOnly strHieb As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "netHIEB.accdb")
     Private ReadOnly LadeTexte As List(Of String)
 
@@ -24,15 +24,20 @@ Public Class StammdatenTests
         IROM("readFAHerkunft", 1)
         ' The grade table already holds species 2 in quality 3.
         Sqlite(strHieb, "INSERT INTO Vor3GueteQualBA VALUES (0, 2, 3)")
+        haupt = New form1HE
+        haupt.Show()
+        LadeTexte = Oeffne()
+    End Sub
+
+    ' Opens the form from form1HE's item; returns the messages that opening shows.
+    Private Function Oeffne() As List(Of String)
         Using m As New Meldungen
-            haupt = New form1HE
-            haupt.Show()
             CType(Teil(haupt, "StammdatenToolStripMenuItem"), ToolStripMenuItem).PerformClick()
             Application.DoEvents()
-            LadeTexte = m.Texte
+            frm = haupt.MdiChildren.OfType(Of formstamm)().First()
+            Return m.Texte
         End Using
-        frm = haupt.MdiChildren.OfType(Of formstamm)().First()
-    End Sub
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         haupt.Close()
@@ -56,8 +61,9 @@ Public Class StammdatenTests
         Application.DoEvents()
     End Sub
 
-    Private Function Neu(ByVal grid As UltraGrid, ByVal strMember As String) As UltraGridRow
-        frm.BindingContext(Teil(frm, "dsStamm"), strMember).AddNew()
+    ' Down key on the shown grid's last row, or in the empty grid, starts a new row.
+    Private Function Neu(ByVal grid As UltraGrid) As UltraGridRow
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid.Controls(0), {New KeyEventArgs(Keys.Down)})
         Return grid.ActiveRow
     End Function
 
@@ -89,7 +95,7 @@ Public Class StammdatenTests
     Public Sub ForstamtMitBetriebAnlegenUndLoeschen()
         Assert.Empty(LadeTexte)
         Dim ugrForst = C(Of UltraGrid)("ugrForst")
-        Dim amt = Neu(ugrForst, "Def1Forstamt")
+        Dim amt = Neu(ugrForst)
         Assert.Equal(2, CInt(amt.Cells("IDHerkunft").Value))
         amt.Cells("IDForstamt").Value = "2"
         amt.Cells("ForstamtName").Value = "Forstamt Süd"
@@ -165,11 +171,16 @@ Public Class StammdatenTests
     Private Sub VerfahrenMitTeilarbeit()
         Tab(4)
         Dim ugrVerf = C(Of UltraGrid)("ugrVerf")
-        Dim verf = Neu(ugrVerf, "Vor6Verfahren")
+        Dim verf = Neu(ugrVerf)
         verf.Cells("Verfahrensname").Value = "Harvester"
         verf.Cells("Datum").Value = #1/1/2020#
         ugrVerf.UpdateData()
-        CType(ugrVerf.Controls(0), DataGridView).Rows(0).Selected = True
+        ' The user clicks the procedure's row header.
+        Dim dgv = CType(ugrVerf.Controls(0), DataGridView)
+        Dim rct = dgv.GetRowDisplayRectangle(0, False)
+        For Each strMaus In {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(strMaus, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New MouseEventArgs(MouseButtons.Left, 1, rct.X + 5, rct.Y + rct.Height \ 2, 0)})
+        Next
         Application.DoEvents()
         Klicke("btnNewtbpgArbeit")
         C(Of UltraCombo)("ucbTA").Value = 40
@@ -184,6 +195,10 @@ Public Class StammdatenTests
         VerfahrenMitTeilarbeit()
         Assert.Equal("1|1|Harvester", Wert("SELECT IDHerkunft, IDVerfahren, Verfahrensname FROM Vor6Verfahren"))
         Assert.Equal("1|40|1|80|25", Wert("SELECT IDTeilarbeit, TeilarbeitArtID, EinsatzID, Flaechenanteil_pz, LNK_pz FROM Vor6Teilarbeit WHERE IDHerkunft = 1 AND IDVerfahren = 1"))
+        ' Closed and opened again with the work part saved: opening shows no message.
+        Klicke("btnZurtbctrlStamm")
+        Assert.Empty(Oeffne())
+        Tab(4)
 
         C(Of NumericUpDown)("nudFLAnt").Value = 100
         C(Of NumericUpDown)("nudLNKPZ").Value = 0
@@ -251,7 +266,7 @@ Public Class StammdatenTests
 
         Tab(3)
         Dim ugrPreise = C(Of UltraGrid)("ugrPreise")
-        Dim preis = Neu(ugrPreise, "Vor5Holzpreise")
+        Dim preis = Neu(ugrPreise)
         preis.Cells("Baumart").Value = 1
         preis.Cells("HKSSorte").Value = 1
         preis.Cells("IDGuete").Value = 1

@@ -220,10 +220,10 @@ Public Class VorkalkulationTests
         Return Texte
     End Function
 
-    ''' <summary>Saves lot 1 "Fi L" of spruce collective 1: stem wood of grades B to C, 4 to 20 m, mid diameter from 10 cm.</summary>
-    Private Function Los() As List(Of String)
+    ''' <summary>Saves lot intLos "Fi L" of spruce collective 1: stem wood of grades B to C, 4 to 20 m, mid diameter from 10 cm.</summary>
+    Private Function Los(Optional ByVal intLos As Integer = 1) As List(Of String)
         Assert.Empty(Waehle("ucbBaLos", 1))
-        DirectCast(Teil(frm, "lbllosNr"), Label).Text = "1"
+        DirectCast(Teil(frm, "lbllosNr"), Label).Text = CStr(intLos)
         DirectCast(Teil(frm, "txtSorti"), TextBox).Text = "Fi L"
         Teil(frm, "ucbePrio").Value = 1
         Combo("ucbHKSSort").Value = 1
@@ -277,6 +277,11 @@ Public Class VorkalkulationTests
         Assert.Equal("", Fehlerliste())
         Assert.Equal("1|1|1|Fi L|1|2|3|4|20", Wert("SELECT IDBa, IDKollektiv, IDLosNr, Sortiment, HKSSorteID, GuetevonID, GueteBisID, LaengeMin_m, LaengeMax_m FROM M4Los WHERE IDHieb = " & intHieb))
         Assert.Equal(1, Grid("ugrLose").Rows.Count)
+        ' "neu" is open again after the first save, and the next lot is saved beside it.
+        Assert.True(DirectCast(Teil(frm, "btnNewtbpgvorLos"), Button).Enabled)
+        Assert.Empty(Klicke("btnNewtbpgvorLos"))
+        Assert.Empty(Los(2))
+        Assert.Equal("1" & vbLf & "2", Wert("SELECT IDLosNr FROM M4Los WHERE IDHieb = " & intHieb & " ORDER BY IDLosNr"))
     End Sub
 
     <Fact>
