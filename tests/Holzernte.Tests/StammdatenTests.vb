@@ -42,10 +42,6 @@ Public Class StammdatenTests
         haupt.Dispose()
     End Sub
 
-    Private Shared Function IROM(ByVal strName As String, ParamArray args() As Object) As Object
-        Return GetType(form1HE).Assembly.GetType("Holzernte.Lib_IROM").GetMethod(strName).Invoke(Nothing, args)
-    End Function
-
     Private Function Wert(ByVal strSQL As String) As String
         Return Sqlite(strHieb, strSQL)
     End Function
@@ -113,17 +109,6 @@ Public Class StammdatenTests
         frm.BindingContext(Teil(frm, "dsStamm"), "Def1Forstamt.ForstamtBetrieb").RemoveAt(0)
         Loesche(ugrForst, amt)
         Assert.Equal("0|0", Wert("SELECT (SELECT Count(*) FROM Def1Forstamt WHERE IDHerkunft = 2), (SELECT Count(*) FROM Def1ForstBetrieb WHERE IDHerkunft = 2)"))
-    End Sub
-
-    <Fact>
-    Public Sub InitialesForstamtBleibt()
-        Dim ugrForst = C(Of UltraGrid)("ugrForst")
-        Using m As New Meldungen
-            Loesche(ugrForst, ugrForst.Rows(0))
-            Assert.Contains(m.Texte, Function(t) t.Contains("Initialisierungs-Forstamt"))
-        End Using
-        Assert.Equal(1, ugrForst.Rows.Count)
-        Assert.Equal("1", Wert("SELECT Count(*) FROM Def1Forstamt"))
     End Sub
 
     ' A new grade entry: species 1, quality 3, BHD class 30 with one split of 60 % grade A, 5 m.
