@@ -138,7 +138,7 @@ Module modM4
                 Else
                     SortiereBaum(Key, baum, tblLos, slLosVolumen, arlSorten, arlSchnitt)
                 End If
-                If Not blnLosVoll Then BaumRest(Hieb, htRest, baum)
+                If Not blnLosVoll Then BaumRest(htRest, baum)
             Loop
         Next
     End Sub
@@ -203,13 +203,13 @@ Module modM4
                 Dim sngRund As Single = FnWert(drLos("LaengeRund_m"))
                 If sngRund > 0 Then sngL = CSng(Int(sngL / sngRund + 0.0001) * sngRund)
                 ' von der größten Länge abwärts in Schritten der Rundung: die erste, die die Grenzen des Loses einhält
+                Dim shtVon As Short = CShort(FnWert(drLos("GuetevonID"))), shtBis As Short = CShort(FnWert(drLos("GueteBisID")))
                 Dim shtGuete As Short, blnPasst As Boolean = False
                 Do While Not blnPasst
                     If sngL <= 0 OrElse sngL < FnWert(drLos("LaengeMin_m")) Then Continue For
                     sngZugabe = FnLaengenZugabe_m(drLos, sngL)
 
                     shtGuete = If(shtSorte = 2, CShort(baum.GueteIL), FnGueteStueck(baum, h, h + sngL))
-                    Dim shtVon As Short = CShort(FnWert(drLos("GuetevonID"))), shtBis As Short = CShort(FnWert(drLos("GueteBisID")))
                     ' bessere Güten gehen in die Mindestgüte des Loses ein (wie in modOptimierung)
                     blnPasst = Not (shtBis > 0 AndAlso shtGuete > shtBis)
                     If shtGuete < shtVon Then shtGuete = shtVon
@@ -257,7 +257,7 @@ Module modM4
     ''' Zopf (Los -2) und das Nichtderbholz als Reisig (Los -6); bei Energieholznutzung geht vom Derbholz
     ''' der Derbholz-, vom Reisig der Reisig-Nutzungsanteil der Baumartengruppe ins Energieholz (Los -4).
     ''' </summary>
-    Private Sub BaumRest(ByVal Hieb As clsGlobal.stcHieb, ByVal htRest As Hashtable, ByVal baum As clsGlobal.ModellBaum)
+    Private Sub BaumRest(ByVal htRest As Hashtable, ByVal baum As clsGlobal.ModellBaum)
         Dim sngTop As Single = If(baum.HoeheAzopf > 0, baum.HoeheAzopf, baum.HoeheDerbholz)
         If baum.HoeheAkt < sngTop Then Rest(htRest, LOS_REST, baum, baum.HoeheAkt, sngTop, EnergieHolz.DerbholzNutzung)
         RestAddieren(htRest, LOS_ZOPF, baum.Anzahl, baum.VolAzopfoR * baum.Anzahl, baum.VolAzopfmR * baum.Anzahl, EnergieHolz.DerbholzNutzung)
