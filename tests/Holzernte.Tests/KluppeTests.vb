@@ -176,6 +176,28 @@ Public Class KluppeTests
         Assert.Equal("1|1", Wert("SELECT IDBa||'|'||HoehenArtID FROM M2BaKollInfo WHERE IDHieb = " & IDHieb & " AND IDKollektiv = 1"))
         Assert.Equal("0001|0", Wert("SELECT Kennung||'|'||ZBaum FROM M2Kluppdatei WHERE IDHieb = " & IDHieb))
         Assert.Equal("2", Wert("SELECT Count(*) FROM M2Kluppdatei WHERE IDHieb IS NULL"))
+
+        ' Vorkalkulation offers the harvest for its year and office and opens it with "bearbeiten".
+        Using m As New Meldungen
+            DirectCast(Teil(haupt, "VorkalkulationToolStripMenuItem"), ToolStripMenuItem).PerformClick()
+            Application.DoEvents()
+            Dim vork As formVork = haupt.MdiChildren.OfType(Of formVork).Single()
+            Dim Waehle = Sub(strName As String, objWert As Object)
+                             Dim ucb As Infragistics.Win.UltraWinGrid.UltraCombo = Teil(vork, strName)
+                             ucb.Value = objWert
+                             ucb.ToggleDropdown()
+                             ucb.ToggleDropdown()
+                             Application.DoEvents()
+                         End Sub
+            DirectCast(Teil(vork, "txtJahr"), TextBox).Text = "2026"
+            Waehle("ucbAdr", 1)
+            Assert.Equal(1, CInt(Teil(vork, "ucbHiebID").Rows.FilteredInRowCount))
+            Waehle("ucbHiebID", CInt(IDHieb))
+            DirectCast(Teil(vork, "btnworkVork"), Button).PerformClick()
+            Application.DoEvents()
+            Assert.Empty(m.Texte)
+            Assert.True(DirectCast(Teil(vork, "tbctrlVork"), TabControl).Enabled)
+        End Using
     End Sub
 
     <Fact>
