@@ -40,7 +40,6 @@ Module modM2
                 Hoehen(Key, BaKoll, arlBaum)
                 Volumen(BaKoll, arlBaum)
                 EHVolumen(BaKoll, arlBaum)
-                Biomasse(arlBaum)
 
                 Dim uVon, uBis As Short
                 Dim sngSodo As Single
@@ -198,10 +197,13 @@ Module modM2
     ''' <summary>
     ''' Formvolumen der Modellbäume über die Schaftform- und Rindenkomponente: Vorratsfestmeter (Derbholz
     ''' mit Rinde bis zur Derbholzgrenze), Erntefestmeter mit und ohne Rinde (abzüglich Ernteverlust),
-    ''' D7 und Formigkeitszahl; die Formstufe des Kollektivs aus der mittleren Formigkeitszahl.
+    ''' D7 und Formigkeitszahl; die Formstufe des Kollektivs aus der mittleren Formigkeitszahl. Dazu die
+    ''' Biomasse: gesamt über clsBiomasse (BWI-Baumart, BHD, d03 = Durchmesser mit Rinde in 30 % der
+    ''' Höhe, Höhe) und je Kompartiment.
     ''' </summary>
     Public Sub Volumen(ByRef BaKoll As clsGlobal.stcBaKollektiv, ByVal arlBaum As ArrayList)
         Dim sumN As Single = 0, sumF As Single = 0
+        Dim BI As New clsBiomasse
         For i As Integer = 0 To arlBaum.Count - 1
             Dim baum As clsGlobal.ModellBaum = arlBaum(i)
             baum.VolVfm = 0 : baum.VolEfmmR = 0 : baum.VolEfmoR = 0
@@ -211,6 +213,7 @@ Module modM2
                 baum.VolEfmmR = baum.VolVfm * (1 - ERNTEVERLUST)
                 baum.VolEfmoR = FnSchaftVolumen(baum, 0, sngHD, False) * (1 - ERNTEVERLUST)
                 If baum.D7 = 0 Then baum.D7 = CSng(Math.Round(clsGlobal.libSchaft.GetSchaftDx(7.0!), 1))
+                baum.Biomasse_kg = BI.GetBiomasse_kg(CInt(clsGlobal.ghtBABWI(baum.Ba)), baum.Bhd, clsGlobal.libSchaft.GetSchaftDx(0.3! * baum.Hoehe), baum.Hoehe)
                 Dim intIDForm As Integer, sngFormZahl As Single
                 clsGlobal.libSchaft.Formigkeitszahl(CInt(clsGlobal.ghtBAFormigkeit(baum.Ba)), intIDForm, sngFormZahl)
                 If sngFormZahl > 0 Then
@@ -224,6 +227,7 @@ Module modM2
             Dim FQ As Object = clsGlobal.GetFormQ03Komponente()
             BaKoll.FormStufeID = FQ.GetFormstufe(sumF / sumN)
         End If
+        Biomasse(arlBaum)
     End Sub
 
     ''' <summary>Grundflächenmittelstamm: Wurzel aus dem stammzahlgewogenen Mittel der BHD-Quadrate, auf 0,1 cm.</summary>
