@@ -395,8 +395,8 @@ Partial Public Class clsDB
             "FROM ResBaKollHieb GROUP BY  IDHieb, IDBa " &
             "HAVING IDHieb = ? AND IDBa = ?  ;"
 
-        ' This variant only adds SumBiomasseKomp_kg. Code that reads the table must not assume
-        ' that column exists when the flag is off.
+        ' This variant adds SumBiomasseKomp_kg and the compartment sums. Code that reads the table
+        ' must not assume these columns exist when the flag is off.
         If clsGlobal.flagDBVersion82andHigher Then
             strCmd = "SELECT IdBa, " &
             "Sum(Stichprobe_Stck) AS [SumStichprobe_Stck], " &
@@ -417,6 +417,14 @@ Partial Public Class clsDB
             " Sum(VolBaum_EfmmR) AS [SumVolBaum_EfmmR], " &
             " Sum(Biomasse_kg) AS [SumBiomasse_kg], " &
             " Sum(BiomasseKomp_kg) AS [SumBiomasseKomp_kg], " &
+            " Sum(BiomasseStock_kg) AS [SumBiomasseStock_kg], " &
+            " Sum(BiomasseStockrinde_kg) AS [SumBiomasseStockrinde_kg], " &
+            " Sum(BiomasseStockMitRinde_kg) AS [SumBiomasseStockMitRinde_kg], " &
+            " Sum(BiomasseDerbGesamt_kg) AS [SumBiomasseDerbGesamt_kg], " &
+            " Sum(BiomasseRindeDerbGesamt_kg) AS [SumBiomasseRindeDerbGesamt_kg], " &
+            " Sum(BiomasseDerbGesamtMitRinde_kg) AS [SumBiomasseDerbGesamtMitRinde_kg], " &
+            " Sum(BiomasseNichtDerbMitRinde_kg) AS [SumBiomasseNichtDerbMitRinde_kg], " &
+            " Sum(BiomasseNadeln_kg) AS [SumBiomasseNadeln_kg], " &
             " Sum(NettoErloes) AS [SumNettoErloes], " &
             " Sum(BruttoErloes) AS [SumBruttoErloes], " &
             " Sum(MwSt_Euro) AS [SumMwSt], " &
