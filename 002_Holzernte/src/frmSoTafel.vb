@@ -355,7 +355,7 @@ Public Class frmSoTafel
     ''' run is not blocked.
     ''' </summary>
     Private Sub txtBHDVon_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtBHDVon.Validating
-        If Not IsNumeric(txtBHDVon.Text) Then
+        If Not Integer.TryParse(txtBHDVon.Text, Nothing) Then
             ErrorProvider1.SetError(txtBHDVon, "Kein numerischer Wert")
         ElseIf Convert.ToInt32(txtBHDVon.Text) < 0 Or Convert.ToInt32(txtBHDVon.Text) > 500 Then
             ErrorProvider1.SetError(txtBHDVon, "Wertebereich überschritten ( 0-500)")
@@ -368,11 +368,11 @@ Public Class frmSoTafel
     ''' Accepts 1 to 500, and not below the start value.
     ''' </summary>
     Private Sub txtBHDBis_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtBHDBis.Validating
-        If Not IsNumeric(txtBHDBis.Text) Then
+        If Not Integer.TryParse(txtBHDBis.Text, Nothing) Then
             ErrorProvider1.SetError(txtBHDBis, "Kein numerischer Wert")
         ElseIf Convert.ToInt32(txtBHDBis.Text) <= 0 Or Convert.ToInt32(txtBHDBis.Text) > 500 Then
             ErrorProvider1.SetError(txtBHDBis, "Wertebereich überschritten ( 0-500)")
-        ElseIf Convert.ToInt32(txtBHDBis.Text) < Convert.ToInt32(txtBHDVon.Text) Then
+        ElseIf Integer.TryParse(txtBHDVon.Text, Nothing) AndAlso Convert.ToInt32(txtBHDBis.Text) < Convert.ToInt32(txtBHDVon.Text) Then
             ErrorProvider1.SetError(txtBHDBis, "Startwert größer Endwert !")
         Else
             ErrorProvider1.SetError(txtBHDBis, "")
@@ -380,7 +380,7 @@ Public Class frmSoTafel
     End Sub
 
     Private Sub txtBHDStufe_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtBHDStufe.Validating
-        If Not IsNumeric(txtBHDStufe.Text) Then
+        If Not Integer.TryParse(txtBHDStufe.Text, Nothing) Then
             ErrorProvider1.SetError(txtBHDStufe, "Kein numerischer Wert")
         ElseIf Convert.ToInt32(txtBHDStufe.Text) <= 0 Or Convert.ToInt32(txtBHDStufe.Text) > 100 Then
             ErrorProvider1.SetError(txtBHDStufe, "Wertebereich überschritten ( 1-100)")
