@@ -61,9 +61,10 @@ Namespace Infragistics.Win.UltraWinGrid
             Return TextOf(Field(item, If(String.IsNullOrEmpty(_displayMember), _valueMember, _displayMember)))
         End Function
 
-        Friend Function FindValue(value As Object) As Integer
+        ' Index of the value in l (by default all rows of the list).
+        Friend Function FindValue(value As Object, Optional l As IList = Nothing) As Integer
             If value Is Nothing OrElse TypeOf value Is DBNull Then Return -1
-            Dim l = List
+            If l Is Nothing Then l = List
             For i = 0 To l.Count - 1
                 If SameValue(ItemValue(l(i)), value) Then Return i
             Next
@@ -76,8 +77,14 @@ Namespace Infragistics.Win.UltraWinGrid
             Return ItemText(List(i))
         End Function
 
+        ' The rows that pass the band's column filters: the rows the drop-down offers.
+        Friend Function Shown() As IList
+            Return List.Cast(Of Object).Where(AddressOf PassesFilters).ToList()
+        End Function
+
+        ' Typed text is resolved among the offered rows.
         Friend Function ValueOf(text As String) As Object
-            Dim l = List
+            Dim l = Shown()
             For i = 0 To l.Count - 1
                 If String.Equals(ItemText(l(i)), text, StringComparison.OrdinalIgnoreCase) Then Return ItemValue(l(i))
             Next
@@ -116,8 +123,9 @@ Namespace Infragistics.Win.UltraWinGrid
         ' The grid chose a value in a column that uses this list: a changed choice raises
         ' RowSelected and AfterCloseUp (not again while their handlers run).
         Friend Sub SelectValue(value As Object)
-            Dim i = FindValue(value)
-            Dim r = If(i < 0, Nothing, RowOf(List(i)))
+            Dim l = Shown()
+            Dim i = FindValue(value, l)
+            Dim r = If(i < 0, Nothing, RowOf(l(i)))
             If r Is _active OrElse _busy Then
                 _active = r
                 Return
@@ -141,6 +149,10 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _filling As Boolean
         Private _sync As Boolean
         Private _open As Boolean
+        ' The rows in the shown list, those that pass the column filters; the row of a value that
+        ' the code set and the filters exclude.
+        Private _shown As IList = New ArrayList()
+        Private _kept As UltraGridRow
 
         Public Event AfterCloseUp As EventHandler
         Public Event BeforeDropDown As EventHandler(Of CancelEventArgs)
@@ -195,12 +207,17 @@ Namespace Infragistics.Win.UltraWinGrid
             Refill()
         End Sub
 
+        Friend Overrides Sub ApplyFilters()
+            Refill()
+        End Sub
+
         Private Sub Refill()
             _filling = True
             Try
                 Cb.BeginUpdate()
                 Cb.Items.Clear()
-                For Each o In List
+                _shown = Shown()
+                For Each o In _shown
                     Cb.Items.Add(ItemText(o))
                 Next
                 Cb.EndUpdate()
@@ -211,10 +228,12 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Private Sub ShowValue(value As Object)
-            Dim i = FindValue(value)
+            Dim i = FindValue(value, _shown)
             If i >= Cb.Items.Count Then i = -1
             Cb.SelectedIndex = i
-            If i < 0 AndAlso Cb.DropDownStyle = ComboBoxStyle.DropDown Then Cb.Text = TextOf(value)
+            Dim k = If(i < 0, FindValue(value), -1)
+            _kept = If(k < 0, Nothing, RowOf(List(k)))
+            If i < 0 AndAlso Cb.DropDownStyle = ComboBoxStyle.DropDown Then Cb.Text = DisplayOf(value)
         End Sub
 
         Public Property Value As Object
@@ -248,8 +267,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property ActiveRow As UltraGridRow
             Get
                 Dim i = Cb.SelectedIndex
-                If i < 0 OrElse i >= List.Count Then Return Nothing
-                Return RowOf(List(i))
+                If i < 0 OrElse i >= _shown.Count Then Return _kept
+                Return RowOf(_shown(i))
             End Get
             Set(row As UltraGridRow)
                 If row Is Nothing Then
@@ -262,7 +281,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub SyncPosition()
             If Not _sync OrElse Cm Is Nothing Then Return
-            Dim i = Cb.SelectedIndex
+            Dim i = IndexOf(ActiveRow)
             If i >= 0 AndAlso i < Cm.Count Then Cm.Position = i
         End Sub
 
@@ -311,14 +330,14 @@ Namespace Infragistics.Win.UltraWinGrid
                 Case UltraComboAction.CloseDropdown
                     CloseUp()
                 Case UltraComboAction.FirstRow
-                    If List.Count > 0 Then ActiveRow = Rows(0)
+                    If _shown.Count > 0 Then ActiveRow = RowOf(_shown(0))
             End Select
             Return True
         End Function
 
         Private Sub Cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Cb.SelectedIndexChanged
-            If _filling OrElse Cb.SelectedIndex < 0 OrElse Cb.SelectedIndex >= List.Count Then Return
-            Dim v = ItemValue(List(Cb.SelectedIndex))
+            If _filling OrElse Cb.SelectedIndex < 0 OrElse Cb.SelectedIndex >= _shown.Count Then Return
+            Dim v = ItemValue(_shown(Cb.SelectedIndex))
             If SameValue(v, _value) Then Return
             _value = v
             SyncPosition()
@@ -326,6 +345,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Private Sub Cb_TextChanged(sender As Object, e As EventArgs) Handles Cb.TextChanged
+            If Not _filling Then _kept = Nothing
             If Not _filling AndAlso Cb.DropDownStyle = ComboBoxStyle.DropDown AndAlso Cb.SelectedIndex < 0 AndAlso Cb.Focused Then
                 Dim v = ValueOf(Cb.Text)
                 _value = If(v, CObj(Cb.Text))
