@@ -177,7 +177,9 @@ Public Class KluppeTests
         Assert.Equal("0001|0", Wert("SELECT Kennung||'|'||ZBaum FROM M2Kluppdatei WHERE IDHieb = " & IDHieb))
         Assert.Equal("2", Wert("SELECT Count(*) FROM M2Kluppdatei WHERE IDHieb IS NULL"))
 
-        ' Vorkalkulation offers the harvest for its year and office and opens it with "bearbeiten".
+        ' Vorkalkulation offers the harvest for its year and office, not those of 2025 or of office 2
+        ' with the same name, and opens it with "bearbeiten".
+        Wert("INSERT INTO M1HiebID (IDHieb, IDHerkunft, IDFBNummer, Jahr, Hieb, Variante, IDKalkulationsart, Modell) VALUES (90, 1, 1, 2025, 5, 0, 1, 0), (91, 2, 1, 2026, 5, 0, 1, 0)")
         Using m As New Meldungen
             DirectCast(Teil(haupt, "VorkalkulationToolStripMenuItem"), ToolStripMenuItem).PerformClick()
             Application.DoEvents()
@@ -191,7 +193,8 @@ Public Class KluppeTests
                          End Sub
             DirectCast(Teil(vork, "txtJahr"), TextBox).Text = "2026"
             Waehle("ucbAdr", 1)
-            Assert.Equal(1, CInt(Teil(vork, "ucbHiebID").Rows.FilteredInRowCount))
+            Assert.Equal({IDHieb}, DirectCast(Teil(vork, "ucbHiebID").Controls(0), ComboBox).Items.Cast(Of String)())
+            Assert.Equal({"5"}, DirectCast(Teil(vork, "ucbHieb").Controls(0), ComboBox).Items.Cast(Of String)())
             Waehle("ucbHiebID", CInt(IDHieb))
             DirectCast(Teil(vork, "btnworkVork"), Button).PerformClick()
             Application.DoEvents()
