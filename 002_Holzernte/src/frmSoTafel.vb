@@ -390,7 +390,7 @@ Public Class frmSoTafel
     End Sub
 
     Private Sub txtKronenNutzungsGrad_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtKronenNutzungsGrad.Validating
-        If Not IsNumeric(txtKronenNutzungsGrad.Text) Then
+        If Not Integer.TryParse(txtKronenNutzungsGrad.Text, Nothing) Then
             ErrorProvider1.SetError(txtKronenNutzungsGrad, "Kein numerischer Wert")
         ElseIf Convert.ToInt32(txtKronenNutzungsGrad.Text) <= 0 Or Convert.ToInt32(txtKronenNutzungsGrad.Text) > 100 Then
             ErrorProvider1.SetError(txtKronenNutzungsGrad, "Wertebereich überschritten ( 1-100)")
@@ -400,9 +400,9 @@ Public Class frmSoTafel
     End Sub
 
     Private Sub txtSLastfrei_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtSLastfrei.Validating
-        If Not IsNumeric(txtSLastfrei.Text) Then
+        If Not Single.TryParse(txtSLastfrei.Text, Nothing) Then
             ErrorProvider1.SetError(txtSLastfrei, "Kein numerischer Wert")
-        ElseIf Convert.ToInt32(txtSLastfrei.Text) <= 0 Or Convert.ToInt32(txtSLastfrei.Text) > 100 Then
+        ElseIf Convert.ToSingle(txtSLastfrei.Text) <= 0 Or Convert.ToSingle(txtSLastfrei.Text) > 100 Then
             ErrorProvider1.SetError(txtSLastfrei, "Wertebereich überschritten ( 1-100)")
         Else
             ErrorProvider1.SetError(txtSLastfrei, "")
