@@ -236,6 +236,7 @@ Partial Public Class formVork
         If drPreis Is Nothing Then Exit Sub
         ucbVorPreis.DisplayLayout.Bands(0).ColumnFilters("BaID").FilterConditions.Clear()
         ucbVorPreis.DisplayLayout.Bands(0).ColumnFilters("BaID").FilterConditions.Add(FilterComparisionOperator.Equals, drPreis("IDBa"))
+        ucbVorPreis.Value = Nothing
     End Sub
 
     Private Sub ugrPreise_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ugrPreise.Enter
