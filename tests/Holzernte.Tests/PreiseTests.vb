@@ -86,14 +86,16 @@ Public Class PreiseTests
 
     ''' <summary>
     ''' Lot 1's prices (with a class price and a deduction) are stored as a preset, and the preset
-    ''' taken over into lot 2: its prices, class price and deduction follow, its volumes stay.
+    ''' taken over into lot 2: its prices, class price and deduction follow, its volumes stay. A beech
+    ''' row chosen next keeps its prices when the preset list is closed without a pick.
     ''' </summary>
     <Fact>
     Public Sub PreisreiheAblegenUndUebernehmen()
         Hieb()
         Sqlite(strHieb, "UPDATE M5Holzpreise SET Skonto_pz = 3, MwSt_pz = 19, Kaeufer = 'Sägewerk' WHERE IDLosNr = 1;" &
             "INSERT INTO M5KLPreise(IDHieb,IDBa,IDKollektiv,IDLosNr,IDGuete,HKSKlID,Preis) VALUES (1,1,1,1,2,5,80);" &
-            "INSERT INTO M5ZuAbschlag(IDHieb,IDBa,IDKollektiv,IDLosNr,IDGuete,IDZuAb,Abschlag) VALUES (1,1,1,1,2,1,10);")
+            "INSERT INTO M5ZuAbschlag(IDHieb,IDBa,IDKollektiv,IDLosNr,IDGuete,IDZuAb,Abschlag) VALUES (1,1,1,1,2,1,10);" &
+            "INSERT INTO M5Holzpreise(IDHieb,IDBa,IDKollektiv,IDLosNr,IDGuete,Sortiment,EinheitMengeID,EinheitErloesID,FlagDPreis,Dpreis,Skonto_pz,MwSt_pz,Vol_EfmoR,Vol_EfmmR,OptiDuArtID) VALUES (1,2,1,1,2,'Bu L',1,1,-1,60,1,7,5,5.5,1);")
         Using m As New Meldungen
             Dim frm As formVork = Oeffnen()
             Dim ugr As UltraGrid = Preise(frm)
@@ -112,6 +114,12 @@ Public Class PreiseTests
             Assert.Equal("1|3|19|Sägewerk|4", Sqlite(strHieb, "SELECT IDPreis, printf('%g', Skonto_pz), printf('%g', MwSt_pz), Kaeufer, printf('%g', Vol_EfmoR) FROM M5Holzpreise WHERE IDLosNr = 2"))
             Assert.Equal("5|80", Sqlite(strHieb, "SELECT HKSKlID, printf('%g', Preis) FROM M5KLPreise WHERE IDLosNr = 2"))
             Assert.Equal("1|10", Sqlite(strHieb, "SELECT IDZuAb, printf('%g', Abschlag) FROM M5ZuAbschlag WHERE IDLosNr = 2"))
+
+            ugr.ActiveRow = ugr.Rows(2)
+            ucb.ToggleDropdown()
+            ucb.ToggleDropdown()
+            Application.DoEvents()
+            Assert.Equal("|-1|60|1|7|0", Sqlite(strHieb, "SELECT IDPreis, FlagDPreis, printf('%g', Dpreis), printf('%g', Skonto_pz), printf('%g', MwSt_pz), (SELECT Count(*) FROM M5KLPreise WHERE IDBa = 2) FROM M5Holzpreise WHERE IDBa = 2"))
             Assert.Empty(m.Texte)
         End Using
     End Sub
