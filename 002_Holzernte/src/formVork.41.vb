@@ -364,23 +364,27 @@ Partial Public Class formVork
         End Try
     End Sub
 
-    Private Sub btnPrinttbpgvorPreis_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrinttbpgvorPreis.Click
+    ''' <summary>
+    ''' Druckvorschau der Preise oder, vom Arbeits-Tab, der Teilarbeiten.
+    ''' </summary>
+    Private Sub btnPrinttbpgvorPreis_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrinttbpgvorPreis.Click, btnPrinttbpgArbeit.Click
+        Dim ugr As UltraGrid = If(sender Is btnPrinttbpgArbeit, ugrTA, ugrPreise)
         Try
-            Me.ugrPreise.DisplayLayout.Appearance.BackColor = Color.White
-            Me.ugrPreise.PrintPreview()
+            ugr.DisplayLayout.Appearance.BackColor = Color.White
+            ugr.PrintPreview()
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
-            Me.ugrPreise.DisplayLayout.ResetAppearance()
+            ugr.DisplayLayout.ResetAppearance()
         End Try
     End Sub
 
-    Private Sub ugrPreise_InitializePrintPreview(ByVal sender As Object, ByVal e As CancelablePrintPreviewEventArgs) Handles ugrPreise.InitializePrintPreview
+    Private Sub ugrPreise_InitializePrintPreview(ByVal sender As Object, ByVal e As CancelablePrintPreviewEventArgs) Handles ugrPreise.InitializePrintPreview, ugrTA.InitializePrintPreview
         e.DefaultLogicalPageLayoutInfo.FitWidthToPages = 1
         e.PrintPreviewSettings.DialogHeight = 500
         e.PrintPreviewSettings.DialogWidth = 800
         e.PrintPreviewSettings.Zoom = 1
-        e.DefaultLogicalPageLayoutInfo.PageHeader = "Holzpreise Hiebs-ID " & ucbHiebID.Text & " am " & strDate
+        e.DefaultLogicalPageLayoutInfo.PageHeader = If(sender Is ugrTA, "Teilarbeiten", "Holzpreise") & " Hiebs-ID " & ucbHiebID.Text & " am " & strDate
         e.DefaultLogicalPageLayoutInfo.PageHeaderHeight = 40
         e.DefaultLogicalPageLayoutInfo.PageHeaderAppearance.FontData.SizeInPoints = 14
         e.DefaultLogicalPageLayoutInfo.PageHeaderAppearance.TextHAlign = HAlign.Center

@@ -207,33 +207,6 @@ Partial Public Class formVork
         End Try
     End Sub
 
-    Private Sub btnPrinttbpgArbeit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrinttbpgArbeit.Click
-        Try
-            Me.ugrTA.DisplayLayout.Appearance.BackColor = Color.White
-            Me.ugrTA.PrintPreview()
-        Catch ex As Exception
-            MsgBox(ex.Message)
-        Finally
-            Me.ugrTA.DisplayLayout.ResetAppearance()
-        End Try
-    End Sub
-
-    Private Sub ugrTA_InitializePrintPreview(ByVal sender As Object, ByVal e As CancelablePrintPreviewEventArgs) Handles ugrTA.InitializePrintPreview
-        e.DefaultLogicalPageLayoutInfo.FitWidthToPages = 1
-        e.PrintPreviewSettings.DialogHeight = 500
-        e.PrintPreviewSettings.DialogWidth = 800
-        e.PrintPreviewSettings.Zoom = 1
-        e.DefaultLogicalPageLayoutInfo.PageHeader = "Teilarbeiten Hiebs-ID " & ucbHiebID.Text & " am " & strDate
-        e.DefaultLogicalPageLayoutInfo.PageHeaderHeight = 40
-        e.DefaultLogicalPageLayoutInfo.PageHeaderAppearance.FontData.SizeInPoints = 14
-        e.DefaultLogicalPageLayoutInfo.PageHeaderAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        e.DefaultLogicalPageLayoutInfo.PageHeaderBorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
-        e.DefaultLogicalPageLayoutInfo.PageFooter = "Seite <#>"
-        e.DefaultLogicalPageLayoutInfo.PageFooterHeight = 40
-        e.DefaultLogicalPageLayoutInfo.PageFooterAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        e.DefaultLogicalPageLayoutInfo.PageFooterBorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
-    End Sub
-
     ''' <summary>
     ''' Berechnet die Stückvolumina der aktuellen Teilarbeit (WORK.M6Stueckmasse) und zeigt sie.
     ''' </summary>
