@@ -400,9 +400,9 @@ Public Class frmSoTafel
     End Sub
 
     Private Sub txtSLastfrei_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtSLastfrei.Validating
-        If Not Single.TryParse(txtSLastfrei.Text, Nothing) Then
+        If Not Integer.TryParse(txtSLastfrei.Text, Nothing) Then
             ErrorProvider1.SetError(txtSLastfrei, "Kein numerischer Wert")
-        ElseIf Convert.ToSingle(txtSLastfrei.Text) <= 0 Or Convert.ToSingle(txtSLastfrei.Text) > 100 Then
+        ElseIf Convert.ToInt32(txtSLastfrei.Text) <= 0 Or Convert.ToInt32(txtSLastfrei.Text) > 100 Then
             ErrorProvider1.SetError(txtSLastfrei, "Wertebereich überschritten ( 1-100)")
         Else
             ErrorProvider1.SetError(txtSLastfrei, "")
