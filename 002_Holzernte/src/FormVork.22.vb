@@ -24,7 +24,7 @@ Partial Public Class formVork
             End If
             ' The later CInt(ucbHKSSort.Value) and ucbHKSSort.ActiveRow depend on a sort being
             ' selected, so the save stops here if none is.
-            If ucbHKSSort.Value Is DBNull.Value Then
+            If ucbHKSSort.Value Is Nothing OrElse ucbHKSSort.Value Is DBNull.Value Then
                 MsgBox("Bitte wählen Sie eine HKS-Sorte aus!")
                 Exit Sub
             End If
@@ -190,7 +190,7 @@ Partial Public Class formVork
                 rowsorti.Item("ZugabeMin_cm") = uneLZugMincm.Value
             End If
 
-            If IsNothing(ucbRund.Text) Then
+            If String.IsNullOrEmpty(ucbRund.Text) Then
                 rowsorti.Item("LaengeRund_m") = 0
             Else
                 rowsorti.Item("LaengeRund_m") = ucbRund.Text
