@@ -442,6 +442,8 @@ Module Lib_IROM
                 End If
 
                 dt.Rows.Add(dr)
+            Else
+                reader.Close()
             End If
             daXY.Update(dsIROM, "Flurstueck")
             dsIROM.Tables("Flurstueck").AcceptChanges()
@@ -587,8 +589,8 @@ Module Lib_IROM
                         drBA("XholzLaenge_m") = reader.GetValue(15)
                         drBA("KbruchAnt_pz") = reader.GetValue(16)
                         drBA("IDGQual") = reader.GetValue(17)
-                        If reader.GetValue(17) Is Nothing Then drBA("IDGQual") = _
-                            reader.GetValue(17)
+                        If reader.IsDBNull(17) Then drBA("IDGQual") = _
+                            reader.GetValue(18)
                         If blnInsert Then
                             dsIROM.Tables("FlurstueckBA").Rows.Add(drBA)
                             blnInsert = False
@@ -813,8 +815,10 @@ Module Lib_IROM
                 dr.Item("Hieb") = 0
                 dr.Item("IDHieb") = inthiebid
                 dr.Item("IDBP") = 0
+                dsIROM.Tables("Flurstueck").Rows.Add(dr)
+            Else
+                reader.Close()
             End If
-            dsIROM.Tables("Flurstueck").Rows.Add(dr)
             daXY.Update(dsIROM, "Flurstueck")
             dsIROM.Tables("Flurstueck").AcceptChanges()
 
@@ -1134,7 +1138,7 @@ Module Lib_IROM
                             If CInt(read.GetValue(5)) = 1 And CInt(read.GetValue(25)) < intdef Then strba = strba _
                                 & "HINWEIS: Mindest-Mittendurchmesser für STH < " & intdef & vbCrLf
 
-                            If CShort(read.GetValue(1)) = 2 And CBool(read.GetValue(29)) Then
+                            If CShort(read.GetValue(39)) = 2 And CBool(read.GetValue(29)) Then
                                 'Fehlerabfrage, ob Entrindung nicht angegeben
                                 strba = strba & "FEHLER: Entrindung für Laubholz" & vbCrLf
                                 proofLos = False
@@ -1235,6 +1239,8 @@ Module Lib_IROM
             reader.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+            If DBConnection2.State = ConnectionState.Open Then DBConnection2.Close()
             proofLos = False
         End Try
     End Function
@@ -1331,7 +1337,7 @@ Module Lib_IROM
             If reader.HasRows Then
                 reader.Read()
                 intpbIDFHerkunft = IIf(reader.IsDBNull(0), 0, reader.GetValue(0))
-                strpbIDFStaat = IIf(reader.IsDBNull(1), "D", reader.GetString(1))
+                strpbIDFStaat = If(reader.IsDBNull(1), "D", reader.GetString(1))
                 intpbIDFBL = IIf(reader.IsDBNull(2), 0, reader.GetValue(2))
                 readFAHerkunft = True
             End If
@@ -1373,6 +1379,7 @@ Module Lib_IROM
                 If reader.HasRows Then
                     getwaldorte = True
                 Else
+                    reader.Close()
                     Exit Function
                 End If
             End If
@@ -1560,6 +1567,7 @@ Module Lib_IROM
         Catch ex As Exception
             Cursor.Current = Cursors.Default
             MsgBox(ex.Message)
+            readForstamt = False
         Finally
             Cursor.Current = Cursors.Default
         End Try
