@@ -259,13 +259,11 @@ Partial Public Class clsDB
         If Reader.HasRows Then
             While Reader.Read()
                 'VolumenVerwertet_EfmoR
-                If Not Reader.IsDBNull(0) Then
+                If Not Reader.IsDBNull(0) AndAlso Not Reader.IsDBNull(1) Then
                     ' The lists are only appended to, never cleared. The caller must create them,
                     ' and earlier contents stay in front of the new values.
                     arlVolumenVerwertet_EfmoR.Add(Reader.GetValue(0))
-                End If
-                'IDBaumart
-                If Not Reader.IsDBNull(1) Then
+                    'IDBaumart
                     arlBaumartID.Add(Reader.GetValue(1))
                 End If
             End While
