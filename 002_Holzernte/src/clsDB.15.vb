@@ -300,12 +300,13 @@ Partial Public Class clsDB
             dssSort.Clear()
             Try
                 ' Errors here are only shown in developer mode and are not passed to
-                ' FehlerAusgabe. Outside developer mode a failure is silent.
+                ' FehlerAusgabe. They are rethrown to the caller.
                 dtaDbSort.Fill(dssSort, "M4Schnittstueck")
             Catch ex As Exception
                 If My.Settings.EntwicklerModus Then
                     MsgBox(ex.Message)
                 End If
+                Throw
             End Try
 
             Dim dbcbSort As OleDbCommandBuilder
@@ -363,6 +364,7 @@ Partial Public Class clsDB
                 If My.Settings.EntwicklerModus Then
                     MsgBox(ex.Message)
                 End If
+                Throw
             End Try
         End If
 
