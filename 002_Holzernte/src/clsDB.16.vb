@@ -165,6 +165,19 @@ Partial Public Class clsDB
                     drWork("KranWipfel") = drM4Los("KranWipfel")
                 End If
 
+                If Not IsDBNull(drM4Los("ZugBezGrID")) Then drWork("ZugBezGrID") = drM4Los("ZugBezGrID")
+                If Not IsDBNull(drM4Los("BHDMin_cm")) Then drWork("BHDMin_cm") = drM4Los("BHDMin_cm")
+                If Not IsDBNull(drM4Los("BHDMax_cm")) Then drWork("BHDMax_cm") = drM4Los("BHDMax_cm")
+                If Not IsDBNull(drM4Los("DmDzmRind")) Then drWork("DmDzmRind") = drM4Los("DmDzmRind")
+                If Not IsDBNull(drM4Los("DmMin_cm")) Then drWork("DmMin_cm") = drM4Los("DmMin_cm")
+                If Not IsDBNull(drM4Los("DmMax_cm")) Then drWork("DmMax_cm") = drM4Los("DmMax_cm")
+                If Not IsDBNull(drM4Los("DzMin_cm")) Then drWork("DzMin_cm") = drM4Los("DzMin_cm")
+                If Not IsDBNull(drM4Los("DzMax_cm")) Then drWork("DzMax_cm") = drM4Los("DzMax_cm")
+                If Not IsDBNull(drM4Los("EinheitMengeID")) Then drWork("EinheitMengeID") = drM4Los("EinheitMengeID")
+                If Not IsDBNull(drM4Los("MengeMin")) Then drWork("MengeMin") = drM4Los("MengeMin")
+                If Not IsDBNull(drM4Los("MengeMax")) Then drWork("MengeMax") = drM4Los("MengeMax")
+                If Not IsDBNull(drM4Los("IDSortiment")) Then drWork("IDSortiment") = drM4Los("IDSortiment")
+
                 dstWork.Tables("M4Los").Rows.Add(drWork)
             Next
             daDb.Update(dstWork, "M4Los")
