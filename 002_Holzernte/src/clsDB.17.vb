@@ -24,12 +24,12 @@ Partial Public Class clsDB
         Dim Anzahl As Single
 
 
-        ' GROUP BY without aggregates gives one row per distinct combination of lot, assortment
-        ' and flags. Kurzholz comes from the piece, so a lot whose pieces differ in Kurzholz gives
-        ' one row per value. Only HKSSorteID below 4 is taken, while ReadM5ResLosVolumen also
+        ' GROUP BY gives one row per distinct combination of lot, assortment and flags. Kurzholz
+        ' comes from the pieces and is taken with Min, so a lot with any short-wood piece gives
+        ' one row marked Kurzholz. Only HKSSorteID below 4 is taken, while ReadM5ResLosVolumen also
         ' counts 4.
         CommandString = "SELECT M4Schnittstueck.IDHieb, M4Schnittstueck.IDBa, M4Schnittstueck.IDKollektiv, " & _
-                        "M4Schnittstueck.LosNr, M4Los.Sortiment, M4Los.HKSSorteID, M4Schnittstueck.Kurzholz, " & _
+                        "M4Schnittstueck.LosNr, M4Los.Sortiment, M4Los.HKSSorteID, Min(M4Schnittstueck.Kurzholz) AS Kurzholz, " & _
                         "M4Los.Entrindet, M4Los.Mittenring, M4Los.Vermessen, M4Los.Abgelaengt, M4Los.Gesetzt, " & _
                         "M4Los.Abgelegt, M5ResLos.HKSSorteName, M5ResLos.BaumartName" & _
                         " FROM (M4Schnittstueck INNER JOIN M4Los ON (M4Schnittstueck.LosNr = M4Los.IDLosNr) AND " & _
@@ -39,7 +39,7 @@ Partial Public Class clsDB
                         "(M4Los.IDHieb = M5ResLos.IDHieb)" & _
                         " GROUP BY M4Schnittstueck.IDHieb, M4Schnittstueck.IDBa, M4Schnittstueck.IDKollektiv, " & _
                         "M4Schnittstueck.LosNr, M4Los.Sortiment, M4Los.HKSSorteID, M5ResLos.HKSSorteName, " & _
-                        "M4Schnittstueck.Kurzholz, M4Los.Entrindet, M4Los.Mittenring, M4Los.Vermessen, M4Los.Abgelaengt, " & _
+                        "M4Los.Entrindet, M4Los.Mittenring, M4Los.Vermessen, M4Los.Abgelaengt, " & _
                         "M4Los.Gesetzt, M4Los.Abgelegt, M5ResLos.BaumartName" & _
                         " HAVING (((M4Schnittstueck.IDHieb)= ? ) AND ((M4Los.HKSSorteID) < 4));"
         ' dt starts as Nothing and is read without a check below, so ReadM4SchnittStueck must
