@@ -522,7 +522,7 @@ Partial Public Class clsDB
             ' written to replv.
             Dim dbCommand As New OleDbCommandBuilder(daDB)
 
-            ' shtBa, shtHksSorteID, shtLosNrID, shtHksKlasse and intBruttoErloes are declared
+            ' shtBa, shtHksSorteID, shtLosNrID and shtHksKlasse are declared
             ' outside the loop. A null field therefore leaves the value from the previous row in
             ' place, and on the first row the value is 0.
             For i = 0 To tblVt.Rows.Count - 1
@@ -552,6 +552,8 @@ Partial Public Class clsDB
                     ' Gross revenue is rounded to one decimal before it is stored and before it is
                     ' used for the per-EFM values.
                     intBruttoErloes = Math.Round(CSng(row("SummevonBruttoErloes")), 1)
+                Else
+                    intBruttoErloes = 0
                 End If
 
                 sngResKostenSum = ReadM6ResKostenSum(shtOptArt, shtBa, shtHksSorteID, shtLosNrID, shtHksKlasse)
