@@ -166,11 +166,11 @@ Partial Public Class clsDB
         objReader = objCmd.ExecuteReader
         If objReader.HasRows Then
             While objReader.Read
-                ' Null fields are skipped, so the three lists can end up with different lengths
-                ' and indexes that do not line up. The lists are appended to, not cleared.
-                If Not objReader.IsDBNull(0) Then IDBa.Add(objReader.GetValue(0))
-                If Not objReader.IsDBNull(1) Then NettoErloes.Add(objReader.GetValue(1))
-                If Not objReader.IsDBNull(2) Then EHolzNettoErloes.Add(objReader.GetValue(2))
+                ' Null fields are added as Nothing, so the three lists keep the same length
+                ' and indexes line up. The lists are appended to, not cleared.
+                If objReader.IsDBNull(0) Then IDBa.Add(Nothing) Else IDBa.Add(objReader.GetValue(0))
+                If objReader.IsDBNull(1) Then NettoErloes.Add(Nothing) Else NettoErloes.Add(objReader.GetValue(1))
+                If objReader.IsDBNull(2) Then EHolzNettoErloes.Add(Nothing) Else EHolzNettoErloes.Add(objReader.GetValue(2))
                 intPos = intPos + 1
             End While
         End If
