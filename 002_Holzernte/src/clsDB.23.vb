@@ -560,7 +560,7 @@ Partial Public Class clsDB
                                          & " And ((BHD_cm) > 0) " _
                                          & " And ((Hoehe_m) > 0) " _
                                          & " And ((Anzahl) > 0)) " _
-                                         & "GROUP BY D7_cm ;"
+                                         & ";"
 
         Dim flagD7Externsource As Boolean = False
 
@@ -592,9 +592,9 @@ Partial Public Class clsDB
 
         If myDR.HasRows Then
 
-            ' Because of GROUP BY D7_cm, each row stands for one distinct D7 value, and only the
-            ' first row returned is read. The flag is True when that row's sum is above zero, and
-            ' False when there are no rows or the sum is null.
+            ' Without GROUP BY the query returns a single row holding the sum over all matching
+            ' trees. The flag is True when that sum is above zero, and False when there are no
+            ' rows or the sum is null.
             myDR.Read()
 
             If Not myDR.IsDBNull(0) Then
