@@ -64,7 +64,7 @@ Partial Public Class clsDB
                     ' Rows with a null species are left out of the list, but they still advance
                     ' zaehler.
                     If Not reader.IsDBNull(0) Then
-                        If zaehler = 0 Then
+                        If strHoehen.Length = 0 Then
                             strHoehen = reader.GetValue(0)
                         Else
                             ' Later values are appended with ", " to match the separator that
@@ -73,14 +73,14 @@ Partial Public Class clsDB
                         End If
                     End If
 
-                    ' zaehler counts rows read, including skipped null rows, and only decides
-                    ' whether a separator is written.
+                    ' zaehler counts rows read, including skipped null rows. The separator depends
+                    ' on whether a value is already in the list.
                     zaehler = zaehler + 1
 
                 Loop
-                reader.Close()
-                cmdHieb = Nothing
             End If
+            reader.Close()
+            cmdHieb = Nothing
 
 
         End If
@@ -137,33 +137,36 @@ Partial Public Class clsDB
             prmBestandKennung.Value = BestandKennung
 
             reader = cmdHieb.ExecuteReader
-            If reader.HasRows Then
-                Do While reader.Read
+            Try
+                If reader.HasRows Then
+                    Do While reader.Read
 
-                    If Not reader.IsDBNull(0) Then
                         If Not reader.IsDBNull(0) Then
-                            ' Species and collective IDs are narrowed to Int16 here, so the stored
-                            ' values must lie within -32768 to 32767.
-                            varBAID = reader.GetValue(0)
-                            If Not reader.IsDBNull(1) Then
-                                varKollektivID = reader.GetValue(1)
-                            Else
-                                ' A missing collective is recorded as 0, so the species still gets
-                                ' an entry.
-                                varKollektivID = 0
+                            If Not reader.IsDBNull(0) Then
+                                ' Species and collective IDs are narrowed to Int16 here, so the stored
+                                ' values must lie within -32768 to 32767.
+                                varBAID = reader.GetValue(0)
+                                If Not reader.IsDBNull(1) Then
+                                    varKollektivID = reader.GetValue(1)
+                                Else
+                                    ' A missing collective is recorded as 0, so the species still gets
+                                    ' an entry.
+                                    varKollektivID = 0
+                                End If
+                                ' Each species ID can be a key only once. If the query yields one
+                                ' species with two collectives, Add throws ArgumentException.
+                                lstKollekrive.Add(varBAID, varKollektivID)
+
                             End If
-                            ' Each species ID can be a key only once. If the query yields one
-                            ' species with two collectives, Add throws ArgumentException.
-                            lstKollekrive.Add(varBAID, varKollektivID)
 
                         End If
 
-                    End If
-
-                Loop
+                    Loop
+                End If
+            Finally
                 reader.Close()
-                cmdHieb = Nothing
-            End If
+            End Try
+            cmdHieb = Nothing
 
         End If
 
@@ -217,8 +220,8 @@ Partial Public Class clsDB
             Next
         End If
         ' The cleaned list is rejoined with ", ", so every IN clause below receives only digits,
-        ' commas and spaces.
-        strBAListeCSV = String.Join(", ", lstBAIDs)
+        ' commas and spaces, or NULL when no ID is left, which matches no row.
+        strBAListeCSV = If(lstBAIDs.Count > 0, String.Join(", ", lstBAIDs), "NULL")
 
 
         Dim mytransaction As OleDb.OleDbTransaction
@@ -558,8 +561,8 @@ Partial Public Class clsDB
                 varErhebungsart = resHieb.GetValue(0)
             End If
 
-            resHieb.Close()
         End If
+        resHieb.Close()
 
         Return varErhebungsart
 
