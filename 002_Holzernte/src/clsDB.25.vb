@@ -135,6 +135,7 @@ Partial Public Class clsDB
                 Else
                     ' Keine Datensätze 
                     ListeModellHiebID = Nothing
+                    MydbReader.Close()
                     Return
                 End If
 
@@ -462,7 +463,7 @@ Partial Public Class clsDB
     Public Shared Function GetFormigkeitFehler(ByVal HiebID As Integer, ByVal BaumartID As Short, ByVal KollektivID As Short) As String
 
         Dim strSQL As String
-        Dim mydbReader As OleDbDataReader
+        Dim mydbReader As OleDbDataReader = Nothing
         Dim mydbCom As New OleDbCommand
         Dim mydbParaHiebID As New OleDbParameter
         Dim mydbParaBaID As OleDbParameter
@@ -519,6 +520,7 @@ Partial Public Class clsDB
                       & vbCrLf & vbCrLf & "Methode:" & vbTab & myException.TargetSite.ToString _
                       & vbCrLf & vbCrLf & "Stack:" & vbCrLf & "Fehler" & myException.StackTrace.ToString
         Finally
+            If mydbReader IsNot Nothing AndAlso Not mydbReader.IsClosed Then mydbReader.Close()
             GetFormigkeitFehler = strFehler
         End Try
 
@@ -544,7 +546,7 @@ Partial Public Class clsDB
                                            ByRef strFehlerMeldung As String)
 
         Dim strSQL As String
-        Dim mydbReader As OleDbDataReader
+        Dim mydbReader As OleDbDataReader = Nothing
         Dim mydbCom As New OleDbCommand
         Dim mydbParaHiebID As New OleDbParameter
         Dim mydbParaBaID As OleDbParameter
@@ -597,6 +599,7 @@ Partial Public Class clsDB
             ' The error is shown in a message box and also handed back through strFehlerMeldung.
             MsgBox(strFehler)
         Finally
+            If mydbReader IsNot Nothing AndAlso Not mydbReader.IsClosed Then mydbReader.Close()
 
             ' These are assigned in Finally, so both outputs are always set, to 0 after a failure.
             ' strFehlerMeldung is empty only on success.
@@ -645,8 +648,8 @@ Partial Public Class clsDB
             ' True only when M4_OptimierungsartID is exactly 2. A missing row or a NULL value
             ' leaves sht at 0 and gives False.
             bln = sht = 2
-            mydbReader.Close()
         End If
+        mydbReader.Close()
 
         Return bln
 
@@ -685,8 +688,8 @@ Partial Public Class clsDB
             If Not mydbReader.IsDBNull(0) Then
                 bln = mydbReader.GetBoolean(0)
             End If
-            mydbReader.Close()
         End If
+        mydbReader.Close()
 
         IstBezugHektar = bln
 
@@ -713,7 +716,7 @@ Partial Public Class clsDB
 
         Dim strFehler As String = String.Empty
 
-        Dim MydbReader As OleDbDataReader
+        Dim MydbReader As OleDbDataReader = Nothing
 
         Dim MyDbComSql As New OleDbCommand
         Dim myDbParaKennung As New OleDbParameter
@@ -779,6 +782,7 @@ Partial Public Class clsDB
                       & vbCrLf & vbCrLf & "Methode:" & vbTab & e.TargetSite.ToString _
                       & vbCrLf & vbCrLf & "Stack:" & vbCrLf & "Fehler" & e.StackTrace.ToString
         Finally
+            If MydbReader IsNot Nothing AndAlso Not MydbReader.IsClosed Then MydbReader.Close()
 
             ' Fehlertext is always set, empty on success and holding the full exception text on
             ' failure.
@@ -811,7 +815,7 @@ Partial Public Class clsDB
 
         Dim strFehler As String = String.Empty
 
-        Dim MydbReader As OleDbDataReader
+        Dim MydbReader As OleDbDataReader = Nothing
 
         Dim MyDbComSql As New OleDbCommand
         Dim myDbParaKennung As New OleDbParameter
@@ -877,6 +881,7 @@ Partial Public Class clsDB
                       & vbCrLf & vbCrLf & "Methode:" & vbTab & e.TargetSite.ToString _
                       & vbCrLf & vbCrLf & "Stack:" & vbCrLf & "Fehler" & e.StackTrace.ToString
         Finally
+            If MydbReader IsNot Nothing AndAlso Not MydbReader.IsClosed Then MydbReader.Close()
 
             ' Fehlertext is always set, empty on success and holding the full exception text on
             ' failure.
