@@ -315,7 +315,7 @@ Partial Public Class clsDB
             For Each dr As DataRow In ds.Tables("M6ZuschlagBaumESTuKSV").Rows
 
                 Dim sngSummeZuschlagAlt As Single = 0
-                Dim shtIdHoehenStufeAlt As Short
+                Dim shtIdHoehenStufeAlt As Short = 0
                 If Not IsDBNull(dr("Hoehenstufe")) Then
                     shtIdHoehenStufeAlt = CShort(dr("Hoehenstufe"))
                 End If
