@@ -387,7 +387,7 @@ Partial Public Class clsDB
                  " AND HKSSorteID = ? " &
                  " AND (SortimentID = ? " &
                  " OR SortimentID IS NULL ) AND (HKSKlasseID = ? OR HKSKlasseID=0 OR HKSKlasseID IS NULL )) " &
-                 "ORDER BY SortimentID DESC;"
+                 "ORDER BY SortimentID ASC;"
 
         If cnnDbHieb.State = ConnectionState.Closed Then cnnDbHieb.Open()
         odtCmd.Connection = cnnDbHieb
@@ -415,7 +415,7 @@ Partial Public Class clsDB
         If odrReader.HasRows = True Then
 
             ' Every matching row overwrites the outputs column by column, so the result comes from
-            ' the last row in ORDER BY SortimentID DESC order. A NULL column in a later row keeps
+            ' the last row in ORDER BY SortimentID ASC order. A NULL column in a later row keeps
             ' the value taken from an earlier row.
             While odrReader.Read
                 If odrReader.IsDBNull(0) = False Then
@@ -440,7 +440,7 @@ Partial Public Class clsDB
 
     ''' <summary>
     ''' Same matching and overwrite rules as ReadDef1TarifZeitWert: ByRef outputs keep the caller's
-    ''' values when nothing matches, and the last row in SortimentID DESC order wins per column.
+    ''' values when nothing matches, and the last row in SortimentID ASC order wins per column.
     ''' </summary>
     Public Shared Sub ReadDef1TarifStueckWert(ByVal shtTarifID As Short, ByVal shtHKSSorteID As Short, ByVal intSortimentID As Integer, ByVal shtHKSKlasseID As Short, ByRef Lohnkosten As Single, ByRef Sachkosten As Single)
 
@@ -455,7 +455,7 @@ Partial Public Class clsDB
                  " AND HKSSorteID = ? " &
                  " AND (SortimentID = ? " &
                  " OR SortimentID IS NULL ) AND (HKSKlasseID = ? OR HKSKlasseID=0 OR HKSKlasseID IS NULL )) " &
-                 "ORDER BY SortimentID DESC;"
+                 "ORDER BY SortimentID ASC;"
 
         If cnnDbHieb.State = ConnectionState.Closed Then cnnDbHieb.Open()
         odtCmd.Connection = cnnDbHieb
