@@ -231,7 +231,7 @@ Partial Public Class clsDB
                         ' Neither direction is stored, so the result is built from the stored
                         ' 6-to-4 factor and a water-content term. Only the pairs 6/9, 6/5 and 6/8
                         ' (either direction) get a value; any other pair keeps the default 1.0.
-                        fltFaktor = FnGetUmrechFaktor(6, 4, shtIDBaGruppe, shtIDBaGewicht, WasserGehaltFrisch, WasserGehaltLutro)
+                        If Not ((shtIDEhMenge = 6 And shtIDzuEHMenge = 4) Or (shtIDEhMenge = 4 And shtIDzuEHMenge = 6)) Then fltFaktor = FnGetUmrechFaktor(6, 4, shtIDBaGruppe, shtIDBaGewicht, WasserGehaltFrisch, WasserGehaltLutro)
 
                         'Test hier Probeabfragen auf 4al >> 9Rm
                         If (shtIDEhMenge = 6 And shtIDzuEHMenge = 9) Or (shtIDEhMenge = 9 And shtIDzuEHMenge = 6) Then
@@ -272,6 +272,7 @@ Partial Public Class clsDB
                                     fltUmrechFaktor = fltUmrechFaktor * (5000.5 - 56.8 * WasserGehaltFrisch)
                             End Select
                         End If
+                        If shtIDzuEHMenge = 6 And (shtIDEhMenge = 9 Or shtIDEhMenge = 5 Or shtIDEhMenge = 8) Then fltUmrechFaktor = 1 / fltUmrechFaktor
                     End If
                 End With
             End If
@@ -399,7 +400,7 @@ Partial Public Class clsDB
         'Wird für die Masterliste benötigt
         Dim shtMaxIDBa As Int16
 
-        Dim strSQL As String = "SELECT COUNT(IdBa) AS Anzahl FROM DefM3KoeffAzopf ;"
+        Dim strSQL As String = "SELECT MAX(IdBa) AS Anzahl FROM DefM3KoeffAzopf ;"
 
         Dim dtrMdb As OleDbDataReader
         Dim cmdMdb As New OleDbCommand
@@ -417,13 +418,13 @@ Partial Public Class clsDB
         'Datensatz vorhanden/nicht vorhanden?
         If dtrMdb.HasRows = True Then
             dtrMdb.Read()
-            ' COUNT skips rows with a NULL IdBa.
+            ' MAX skips rows with a NULL IdBa.
             If dtrMdb.IsDBNull(0) = False Then shtMaxIDBa = CShort(dtrMdb.GetValue(0))
             dtrMdb.Close()
             cmdMdb = Nothing
         End If
-        ' The array upper bound equals the row count, so indices run from 0 to count. For example,
-        ' 5 rows give indices 0..5. Each IDBa must not exceed the count, or the indexer throws. An
+        ' The array upper bound equals the largest IdBa, so indices run from 0 to that ID. For
+        ' example, a largest IdBa of 5 gives indices 0..5. An
         ' empty table gives a single element at index 0.
         ReDim arrKoeffAzopf(shtMaxIDBa)
 
