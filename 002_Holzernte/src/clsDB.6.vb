@@ -44,34 +44,37 @@ Partial Public Class clsDB
 
         ReaderM2 = cmS.ExecuteReader
 
+        Try
 
-        If ReaderM2.HasRows Then
-            While ReaderM2.Read = True
-                ' Reset for each row, so a NULL column gives 0 instead of the previous row's
-                ' value.
-                BaNr = 0
-                BaID = 0
-                If ReaderM2.IsDBNull(0) = False Then
-                    BaNr = ReaderM2.GetInt16(0)
-                End If
-                If ReaderM2.IsDBNull(1) = False Then
-                    BaID = ReaderM2.GetInt16(1)
-                End If
+            If ReaderM2.HasRows Then
+                While ReaderM2.Read = True
+                    ' Reset for each row, so a NULL column gives 0 instead of the previous row's
+                    ' value.
+                    BaNr = 0
+                    BaID = 0
+                    If ReaderM2.IsDBNull(0) = False Then
+                        BaNr = ReaderM2.GetInt16(0)
+                    End If
+                    If ReaderM2.IsDBNull(1) = False Then
+                        BaID = ReaderM2.GetInt16(1)
+                    End If
 
-                ' Hashtable.Add throws ArgumentException on a duplicate key. Two rows with the
-                ' same external code in one group, or two rows with a NULL external code (both
-                ' become key 0), abort the whole read.
-                HsBaNr.Add(BaNr, BaID)
+                    ' Hashtable.Add throws ArgumentException on a duplicate key. Two rows with the
+                    ' same external code in one group, or two rows with a NULL external code (both
+                    ' become key 0), abort the whole read.
+                    HsBaNr.Add(BaNr, BaID)
 
-            End While
-        End If
+                End While
+            End If
 
-        ' A code group with no rows returns an empty Hashtable, never Nothing.
-        GetBACodeListeHolzernte = HsBaNr
+            ' A code group with no rows returns an empty Hashtable, never Nothing.
+            GetBACodeListeHolzernte = HsBaNr
 
-        If ReaderM2 IsNot Nothing Then If ReaderM2.IsClosed = False Then ReaderM2.Close()
-        If ReaderM2 IsNot Nothing Then ReaderM2 = Nothing
-        If cmS IsNot Nothing Then cmS = Nothing
+        Finally
+            If ReaderM2 IsNot Nothing Then If ReaderM2.IsClosed = False Then ReaderM2.Close()
+            If ReaderM2 IsNot Nothing Then ReaderM2 = Nothing
+            If cmS IsNot Nothing Then cmS = Nothing
+        End Try
 
     End Function
 
@@ -202,30 +205,33 @@ Partial Public Class clsDB
         cmS.CommandText = sCmd
 
         ReaderM2 = cmS.ExecuteReader
+        Try
 
-        If ReaderM2.HasRows Then
-            While ReaderM2.Read = True
-                KlNr = 0
-                KlName = String.Empty
-                If ReaderM2.IsDBNull(0) = False Then
-                    KlNr = ReaderM2.GetInt16(0)
-                End If
-                If ReaderM2.IsDBNull(1) = False Then
-                    KlName = ReaderM2.GetString(1)
-                End If
+            If ReaderM2.HasRows Then
+                While ReaderM2.Read = True
+                    KlNr = 0
+                    KlName = String.Empty
+                    If ReaderM2.IsDBNull(0) = False Then
+                        KlNr = ReaderM2.GetInt16(0)
+                    End If
+                    If ReaderM2.IsDBNull(1) = False Then
+                        KlName = ReaderM2.GetString(1)
+                    End If
 
-                ' Names must be unique and non-NULL. A NULL name is stored as an empty string, and
-                ' a second empty or repeated name makes Add throw.
-                HsKlasse.Add(KlName, KlNr)
+                    ' Names must be unique and non-NULL. A NULL name is stored as an empty string, and
+                    ' a second empty or repeated name makes Add throw.
+                    HsKlasse.Add(KlName, KlNr)
 
-            End While
-        End If
+                End While
+            End If
 
-        GetListeHKSKlassenNameAlsKey = HsKlasse
+            GetListeHKSKlassenNameAlsKey = HsKlasse
 
-        If ReaderM2 IsNot Nothing Then If ReaderM2.IsClosed = False Then ReaderM2.Close()
-        If ReaderM2 IsNot Nothing Then ReaderM2 = Nothing
-        If cmS IsNot Nothing Then cmS = Nothing
+        Finally
+            If ReaderM2 IsNot Nothing Then If ReaderM2.IsClosed = False Then ReaderM2.Close()
+            If ReaderM2 IsNot Nothing Then ReaderM2 = Nothing
+            If cmS IsNot Nothing Then cmS = Nothing
+        End Try
 
     End Function
 #End Region
