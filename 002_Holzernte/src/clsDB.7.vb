@@ -36,11 +36,16 @@ Partial Public Class clsDB
 
         If clsGlobal.cnnDbHieb.State = ConnectionState.Open Then
             Try
-                ' A failed fill is shown to the user and not rethrown, so loading goes on.
+                ' A failed fill is shown to the user and not rethrown, and the lookup tables are left as they were.
                 oleDbDataAdapterBACodes.Fill(dstBACodes, "BACodes")
             Catch ex As Exception
                 MsgBox("Dataset BACODES nicht gefüllt. " & ex.Message)
+                Exit Sub
             End Try
+        End If
+
+        If dstBACodes.Tables("BACodes") Is Nothing Then
+            Exit Sub
         End If
 
         If Not clsGlobal.ghtBAKrone Is Nothing Then
@@ -115,7 +120,7 @@ Partial Public Class clsDB
         If Not clsGlobal.ghtBAH2oGehaltFrisch Is Nothing Then
             clsGlobal.ghtBAH2oGehaltFrisch = Nothing
         End If
-        ' Each call replaces every lookup table with an empty one, so no entries from an earlier
+        ' Each successful load replaces every lookup table with an empty one, so no entries from an earlier
         ' load survive a reload.
         clsGlobal.ghtBAKrone = New Hashtable
         clsGlobal.ghtBABDAT = New Hashtable
