@@ -295,11 +295,13 @@ Partial Public Class clsDB
 
     If rdr.HasRows Then
       While rdr.Read()
-        ' A null is skipped per column, not per row, so one null makes the two lists differ in
-        ' length and the same index no longer pairs a time with its wage. Example: rows (2.0,
-        ' 30.0) and (null, 28.0) give arlNkZeit_h = {2.0} and arlNkLohn_EURph = {30.0, 28.0}.
-        If Not rdr.IsDBNull(0) Then arlNkZeit_h.Add(rdr.GetValue(0))
-        If Not rdr.IsDBNull(1) Then arlNkLohn_EURph.Add(rdr.GetValue(1))
+        ' A row with a null in either column is skipped as a whole, so both lists keep the same
+        ' length and the same index pairs a time with its wage. Example: rows (2.0, 30.0) and
+        ' (null, 28.0) give arlNkZeit_h = {2.0} and arlNkLohn_EURph = {30.0}.
+        If Not rdr.IsDBNull(0) AndAlso Not rdr.IsDBNull(1) Then
+          arlNkZeit_h.Add(rdr.GetValue(0))
+          arlNkLohn_EURph.Add(rdr.GetValue(1))
+        End If
       End While
     Else
       ' No rows found.
