@@ -566,9 +566,13 @@ Public Class clsGlobal
             'Writing to a text file:
             Dim myTracer As New TextWriterTraceListener(LogDateiName, "Report")
             Trace.Listeners.Add(myTracer)
-            Trace.WriteLine(strLogEintrag)
-            Trace.Flush()
-            Trace.Close()
+            Try
+                Trace.WriteLine(strLogEintrag)
+                Trace.Flush()
+                Trace.Close()
+            Finally
+                Trace.Listeners.Remove(myTracer)
+            End Try
         Catch IOEx As System.IO.FileNotFoundException
             MsgBox("Log-Datei " & LogDateiName & " wurde nicht gefunden! (clsGlobal.ProtokollEintragSchreiben)")
         Catch ex As Exception
@@ -580,11 +584,15 @@ Public Class clsGlobal
         Dim softRegSchluessel As String = "SOFTWARE\Adobe\Acrobat Reader"
         Dim strSub As String
         Try
-            strSub = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(softRegSchluessel).GetSubKeyNames()(0).ToString
+            Using keyReader As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(softRegSchluessel)
+                strSub = keyReader.GetSubKeyNames()(0).ToString
+            End Using
             ' GetValue(Nothing) reads the unnamed default value of the InstallPath key.
-            Dim strAdProgrammOrdner As String = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(softRegSchluessel & "\" & strSub & "\InstallPath").GetValue(Nothing).ToString
-            ' Only the presence of the executable is tested; its version is not.
-            AdReaderTest = IO.File.Exists(System.IO.Path.Combine(strAdProgrammOrdner, "AcroRd32.exe"))
+            Using keyPfad As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(softRegSchluessel & "\" & strSub & "\InstallPath")
+                Dim strAdProgrammOrdner As String = keyPfad.GetValue(Nothing).ToString
+                ' Only the presence of the executable is tested; its version is not.
+                AdReaderTest = IO.File.Exists(System.IO.Path.Combine(strAdProgrammOrdner, "AcroRd32.exe"))
+            End Using
         Catch
             AdReaderTest = False
         End Try
@@ -721,6 +729,7 @@ Public Class clsGlobal
                     Next i
                 Catch ex As Exception
                     strMsg = "Dataset FORMIGKEIT nicht gefüllt. " & ex.Message
+                    If cnnDbHieb.State = ConnectionState.Open Then cnnDbHieb.Close()
                     Exit Sub
                 End Try
                 If cnnDbHieb.State = ConnectionState.Closed Then cnnDbHieb.Open()
@@ -729,6 +738,7 @@ Public Class clsGlobal
                     dtAdapter.Update(dataset, "Formigkeit")
                 Catch ex As Exception
                     strMsg = "Dataset-Änderungen nicht in DB schreibbar. " & ex.Message
+                    If cnnDbHieb.State = ConnectionState.Open Then cnnDbHieb.Close()
                     Exit Sub
                 End Try
                 If cnnDbHieb.State = ConnectionState.Open Then cnnDbHieb.Close()
