@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Imports tree rows from delimited files or OLE DB tables into the work tables M0SerienExternVoll
-''' and M0SerienExternSchaetzung. Species codes are mapped, and checks add notes or errors. In the
-''' text path, rows with errors are skipped.
+''' and M0SerienExternSchaetzung. Species codes are mapped, and checks add notes or errors. Rows
+''' with errors are skipped.
 ''' </summary>
 Public Class clsHESchnittstellen
 
@@ -417,6 +417,8 @@ Public Class clsHESchnittstellen
                     ' This is one modal box per rejected row. When the parser itself raised the
                     ' exception, no error text was set and the reason in brackets is empty.
                     MsgBox("Importfehler: Datenzeile " & CStr(lngLaufindex + 1) & " ist ungültig und wird übergangen. (" & strResultMeldung & ")")
+                Catch ex As Exception When TypeOf ex Is IndexOutOfRangeException OrElse TypeOf ex Is FormatException
+                    MsgBox("Importfehler: Datenzeile " & CStr(lngLaufindex + 1) & " ist ungültig und wird übergangen. (" & ex.Message & ")")
                 Finally
                     strResultMeldung = String.Empty
                 End Try
@@ -726,8 +728,8 @@ Public Class clsHESchnittstellen
     End Function
     ''' <summary>
     ''' Same layout and field order as ReadRecordTextdateiVoll, with "." replaced by "," in decimal
-    ''' fields. There is no exception handler here, so an index error from a short row leaves
-    ''' ParseTextFile, whose Catch only takes MalformedLineException.
+    ''' fields. There is no exception handler here; ParseTextFile skips a row whose index error
+    ''' leaves this method.
     ''' </summary>
     Private Function ReadRecordCSVdateiVoll(ByVal currentRow() As String, _
                                             ByVal BACodeGruppeID As Integer) As DatensatzVollerhebung
@@ -1087,7 +1089,7 @@ Public Class clsHESchnittstellen
         Try
 
             '' Anlegen der Verbindung zur Datenbank
-            If Dateiname.ToString.EndsWith(".mdb") Then
+            If Dateiname.ToString.ToLower.EndsWith(".mdb") Then
                 connDbIndex = Me.GetConnectionMDB(Dateiname)
             End If
             If Dateiname.ToString.ToLower.EndsWith(".udl") Then
@@ -1275,9 +1277,10 @@ Public Class clsHESchnittstellen
                         recDatensatz.GetHEErrorListen.FehlerHinzufügen(strMeldung)
                     End If
 
-                    Me.CheckGuete(.GueteIdAbschnitt1, recDatensatz)
-                    Me.CheckGuete(.GueteIdAbschnitt2, recDatensatz)
-                    Me.CheckGuete(.GueteIdAbschnitt3, recDatensatz)
+                    ' A grade is checked only when the source has its column; a missing column leaves 0.
+                    If tblIndSerie.Columns.Count > 9 Then Me.CheckGuete(.GueteIdAbschnitt1, recDatensatz)
+                    If tblIndSerie.Columns.Count > 11 Then Me.CheckGuete(.GueteIdAbschnitt2, recDatensatz)
+                    If tblIndSerie.Columns.Count > 13 Then Me.CheckGuete(.GueteIdAbschnitt3, recDatensatz)
 
                     Me.CheckGueten(.GueteIdAbschnitt1, .LaengeAbschnitt1_m, _
                                    .GueteIdAbschnitt2, .LaengeAbschnitt2_m, _
@@ -1287,10 +1290,15 @@ Public Class clsHESchnittstellen
 
                 End With
 
+                ' Rows with errors are skipped and their errors are copied to ErrorSchnittstelle.
+                ' Notes stay in the record's own lists.
+                If recDatensatz.GetHEErrorListen.FehlerVorhanden Then
+                    ErrorSchnittstelle.GetFehlerliste().AddRange(recDatensatz.GetHEErrorListen.GetFehlerliste)
+                    Continue For
+                End If
+
                 i = i + 1
 
-                ' Rows are added whatever the checks above found. Their notes and errors stay in
-                ' the record's own lists and are not copied to ErrorSchnittstelle.
                 Dim rucDatenreihe As DataRow = dsSerien.Tables("M0SerienExternVoll").NewRow
 
                 ' IDs run from 1 to n in source order. This SELECT has no IDSerie column, so these
@@ -1348,8 +1356,7 @@ Public Class clsHESchnittstellen
 
             '' Close Datenbanken/Tabellen
             connDbWork.Close()
-            ' Reached only on success. After an exception, both connections keep whatever state
-            ' they had.
+            ' After an exception, Finally closes both connections.
             connDbIndex.Close()
 
         Catch ex As Exception
@@ -1361,6 +1368,9 @@ Public Class clsHESchnittstellen
                       vbNewLine
             ErrorSchnittstelle.FehlerHinzufügen(strErrorMessage)
 
+        Finally
+            If connDbIndex IsNot Nothing Then connDbIndex.Close()
+            connDbWork.Close()
         End Try
 
     End Sub
@@ -1381,9 +1391,9 @@ Public Class clsHESchnittstellen
 
         Try
 
-            ' Same extension rules as in ImportOLEDbTabelleVollerhebung: ".mdb" is case-sensitive,
-            ' ".udl" is not.
-            If Dateiname.ToString.EndsWith(".mdb") Then
+            ' Same extension rules as in ImportOLEDbTabelleVollerhebung: neither ".mdb" nor ".udl"
+            ' is case-sensitive.
+            If Dateiname.ToString.ToLower.EndsWith(".mdb") Then
                 connDbIndex = Me.GetConnectionMDB(Dateiname)
             End If
             If Dateiname.ToString.ToLower.EndsWith(".udl") Then
@@ -1514,9 +1524,15 @@ Public Class clsHESchnittstellen
                     If recDatensatz.MittlHoehe_m > 0 And recDatensatz.MittlHoehe_m <= 1 Then
                         strMeldung = "Fehler Importdatensatz: mittlerer Höhe muß größer als 1 m sein. " & _
                                         "( DatensatzNr=" & CStr(i) & ", KennungBestand=" & recDatensatz.KennungBestand & ", BaumartID=" & CInt(recDatensatz.BaumartCodeHolzernte) & ")"
+                        recDatensatz.GetHEErrorListen.FehlerHinzufügen(strMeldung)
                     End If
 
                 End With
+
+                If recDatensatz.GetHEErrorListen.FehlerVorhanden Then
+                    ErrorSchnittstelle.GetFehlerliste().AddRange(recDatensatz.GetHEErrorListen.GetFehlerliste)
+                    Continue For
+                End If
 
                 i = i + 1
 
@@ -1576,6 +1592,9 @@ Public Class clsHESchnittstellen
 
             ErrorSchnittstelle.FehlerHinzufügen(strErrorMessage)
 
+        Finally
+            If connDbIndex IsNot Nothing Then connDbIndex.Close()
+            connDbWork.Close()
         End Try
 
     End Sub
