@@ -393,6 +393,7 @@ Public Class clsHieb
         Public Property Datum As Date
         Public Property Sortiment As String
         Public Property Kaeufer As String
+        Public Property Bemerkung As String
         Public Property EinheitMengeID As Short
         Public Property EinheitErloesID As Short
         Public Property FlagDPreis As Boolean

@@ -71,7 +71,7 @@ Partial Public Class clsImportAltdaten
                     _VorgabeHolzpreis.Kaeufer = rowVorgabePreis("Kaeufer")
                 End If
                 If Not IsDBNull(rowVorgabePreis("Bemerkung")) Then
-                    _VorgabeHolzpreis.Kaeufer = rowVorgabePreis("Bemerkung")
+                    _VorgabeHolzpreis.Bemerkung = rowVorgabePreis("Bemerkung")
                 End If
                 If Not IsDBNull(rowVorgabePreis("Masse_Einheit_Nr")) Then
                     _VorgabeHolzpreis.EinheitMengeID = rowVorgabePreis("Masse_Einheit_Nr")

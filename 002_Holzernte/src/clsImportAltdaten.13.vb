@@ -351,8 +351,8 @@ Partial Public Class clsImportAltdaten
 
     Private Sub InsertVor5HolzPreis(ByVal alListe As ArrayList)
         For Each o As clsHieb.VorgabeHolzpreise In alListe
-            InsertZeile("Vor5Holzpreise", "IDPreis, HerkunftID, BaID, HKSSorteID, GueteID, Datum, Sortiment, Kaeufer, EinheitMengeID, EinheitErloesID, FlagDPreis, Dpreis, Skonto_pz, INAKT",
-                        o.IDPreis, o.IDHerkunft, o.BaumartID, o.IDHksSorte, o.IDGuete, o.Datum, o.Sortiment, o.Kaeufer, o.EinheitMengeID, o.EinheitErloesID, o.FlagDPreis, o.Dpreis, o.Skonto_pz, o.Inaktiv)
+            InsertZeile("Vor5Holzpreise", "IDPreis, HerkunftID, BaID, HKSSorteID, GueteID, Datum, Sortiment, Kaeufer, Bemerkung, EinheitMengeID, EinheitErloesID, FlagDPreis, Dpreis, Skonto_pz, INAKT",
+                        o.IDPreis, o.IDHerkunft, o.BaumartID, o.IDHksSorte, o.IDGuete, o.Datum, o.Sortiment, o.Kaeufer, o.Bemerkung, o.EinheitMengeID, o.EinheitErloesID, o.FlagDPreis, o.Dpreis, o.Skonto_pz, o.Inaktiv)
         Next
     End Sub
 
