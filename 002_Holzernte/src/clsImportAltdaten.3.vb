@@ -314,7 +314,7 @@ Partial Public Class clsImportAltdaten
             ' fails.
             If CheckHiebschonImportiert(M1Hieb.ImportAltdatenKey) Then
                 Dim Fehler As String = "Dieser Hieb wurde schon importiert: " & strVariante
-                ErrorImport.FehlerHinzufügen(Fehler & strVariante)
+                ErrorImport.FehlerHinzufügen(Fehler)
                 strFehleraltdaten = "Hieb wurde schon importiert"
             End If
 
@@ -349,8 +349,8 @@ Partial Public Class clsImportAltdaten
                 boolDatensatz = False
                 ' A duplicate remark takes priority over the origin text.
                 If strFehleraltdaten = String.Empty Then
-                    strFehleraltdaten = "erforderl. HerkunftID=" & M1Hieb.IDHerkunft & " nicht in Tabelle [Def1Forstamt]"
-                    Dim Fehler As String = "Tabelle [M1HiebID], Spalte [HerkunftID]  wird mit Wert=0 eingetragen. HerkunftID=" & M1Hieb.IDHerkunft & " kann weder aus netHieb-Datenbank, Tabelle [Def1Forstamt] ermittelt werden noch aus den Parameter StaatID, BundeslandID " & StaatID99Def1Forst & "," & BundeslandID & " der FORSTAMT.mdb-Initialisierungsdatei INI und der angeg. ForstamtID=" & ForstamtID & " ermittelt werden. "
+                    strFehleraltdaten = "erforderl. HerkunftID=" & HerkunftID & " nicht in Tabelle [Def1Forstamt]"
+                    Dim Fehler As String = "Tabelle [M1HiebID], Spalte [HerkunftID]  wird mit Wert=0 eingetragen. HerkunftID=" & HerkunftID & " kann weder aus netHieb-Datenbank, Tabelle [Def1Forstamt] ermittelt werden noch aus den Parameter StaatID, BundeslandID " & StaatID99Def1Forst & "," & BundeslandID & " der FORSTAMT.mdb-Initialisierungsdatei INI und der angeg. ForstamtID=" & ForstamtID & " ermittelt werden. "
                     ErrorImport.FehlerHinzufügen(Fehler)
                 Else
                     ErrorImport.FehlerHinzufügen(strFehleraltdaten & strVariante)
