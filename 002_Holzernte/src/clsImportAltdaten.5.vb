@@ -50,6 +50,7 @@ Partial Public Class clsImportAltdaten
             If Not IsNothing(datarowZuordnungHiebID) Then 'Nur übernehmen, wenn Altdatendatensatz in der Hiebstabelle vorhanden ist
 
                 Try
+                    baK = Nothing
                     'M2 -Datensätze übertragen:
                     intNeueIDHieb = CInt(datarowZuordnungHiebID.Item("HiebIDneu"))
                     ba = New clsHieb.M2BaInfo
@@ -205,7 +206,7 @@ Partial Public Class clsImportAltdaten
 
                     Dim msgex As String = "Tabelle [M2BaKoll]- clsImportAltdaten.SetTabelleM2BaKoll: Datensatz konnte nicht hinzugefügt werden ! " & _
                         " Altdatensatzschlüssel (FWJ,FA,FB,Hnr,Var=" & AltdatensatzSchluessel & ") " & _
-                        "IDHiebneu=" & baK.IDHieb.ToString & " IDBaumart=" & baK.IDBaumart.ToString & " System-Meldetext:" & exp.Message
+                        "IDHiebneu=" & If(baK Is Nothing, "", baK.IDHieb.ToString) & " IDBaumart=" & If(baK Is Nothing, "", baK.IDBaumart.ToString) & " System-Meldetext:" & exp.Message
                     ' The failed row is left out and the loop goes on with the next row.
                     Me.ErrorImport.FehlerHinzufügen(msgex)
 
@@ -267,6 +268,7 @@ Partial Public Class clsImportAltdaten
             If Not IsNothing(datarowZuordnungHiebID) Then 'Nur übernehmen, wenn Altdatendatensatz in der Hiebstabelle vorhanden ist
 
                 Try
+                    ba = Nothing
                     'M2B -Datensätze übertragen:
                     intNeueIDHieb = CInt(datarowZuordnungHiebID.Item("HiebIDneu"))
                     ba = New clsHieb.M2BHD
@@ -293,7 +295,7 @@ Partial Public Class clsImportAltdaten
 
                     Dim msgex As String = "Tabelle [M2Bhd]: Datensatz konnte nicht hinzugefügt werden ! " & _
                         " Altdatensatzschlüssel (FWJ,FA,FB,Hnr,Var=" & AltdatensatzSchluessel & ") " & _
-                        "IDHiebneu=" & ba.IDHieb.ToString & " IDBaumart=" & ba.BaumartID.ToString & " System-Meldetext:" & exp.Message
+                        "IDHiebneu=" & If(ba Is Nothing, "", ba.IDHieb.ToString) & " IDBaumart=" & If(ba Is Nothing, "", ba.BaumartID.ToString) & " System-Meldetext:" & exp.Message
                     Me.ErrorImport.FehlerHinzufügen(msgex)
 
                 End Try
@@ -350,6 +352,7 @@ Partial Public Class clsImportAltdaten
             If Not IsNothing(datarowZuordnungHiebID) Then 'Nur übernehmen, wenn Altdatendatensatz in der Hiebstabelle vorhanden ist
 
                 Try
+                    M2Info = Nothing
                     'M2 -Hoehen übertragen:
                     intNeueIDHieb = CInt(datarowZuordnungHiebID("HiebIDneu"))
                     cntHoehen += 1
@@ -382,7 +385,7 @@ Partial Public Class clsImportAltdaten
                 Catch exp As Exception
                     Dim msgex As String = "Fehler: clsImportAltdaten.SetTabelleM2Hoehe: Datensatz konnte nicht hinzugefügt werden ! " & _
                         " Altdatensatzschlüssel (FWJ,FA,FB,Hnr,Var=" & AltdatensatzSchluessel & ") " & _
-                        "IDHiebneu=" & M2Info.IDHieb.ToString & " IDBaumart=" & M2Info.BaumartID.ToString & " System-Meldetext:" & exp.Message
+                        "IDHiebneu=" & If(M2Info Is Nothing, "", M2Info.IDHieb.ToString) & " IDBaumart=" & If(M2Info Is Nothing, "", M2Info.BaumartID.ToString) & " System-Meldetext:" & exp.Message
                     Me.ErrorImport.FehlerHinzufügen(msgex)
 
                 End Try
