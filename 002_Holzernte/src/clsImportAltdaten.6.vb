@@ -204,7 +204,7 @@ Partial Public Class clsImportAltdaten
                         alM3GueteStamm.Add(M3GueteStamm)
                     End If
                 Catch ex As Exception
-                    Dim strMsg As String = "Fehler: clsImportAltdaten.SetTabelleM3GueteBHDuStamm: Datensatz konnte nicht hinzugefügt werden !  Altdatensatzschlüssel (FWJ,FA,FB,Hnr,Var=" & AkeySTRING & ") IDHiebneu=" & M3GueteBHD.IDHieb.ToString & " IDBaumart=" & M3GueteBHD.BaumartID.ToString & " System-Meldetext:" & ex.Message
+                    Dim strMsg As String = "Fehler: clsImportAltdaten.SetTabelleM3GueteBHDuStamm: Datensatz konnte nicht hinzugefügt werden !  Altdatensatzschlüssel (FWJ,FA,FB,Hnr,Var=" & AkeySTRING & ") IDHiebneu=" & If(M3GueteBHD Is Nothing, "", M3GueteBHD.IDHieb.ToString) & " IDBaumart=" & If(M3GueteBHD Is Nothing, "", M3GueteBHD.BaumartID.ToString) & " System-Meldetext:" & ex.Message
                     ErrorImport.FehlerHinzufügen(strMsg)
                 End Try
             End If
@@ -334,7 +334,7 @@ Partial Public Class clsImportAltdaten
                         alM3GueteIL.Add(M3GueteIL)
                     End If
                 Catch ex As Exception
-                    Dim strMsg As String = "Fehler: clsImportAltdaten.SetTabelleM3GueteIL: Datensatz konnte nicht hinzugefügt werden !  Altdatensatzschlüssel (FWJ,FA,FB,Hnr,Var=" & AkeySTRING & ") IDHiebneu=" & M3GueteIL.IDHieb.ToString & " IDBaumart=" & M3GueteIL.BaumartID.ToString & " System-Meldetext: " & ex.Message
+                    Dim strMsg As String = "Fehler: clsImportAltdaten.SetTabelleM3GueteIL: Datensatz konnte nicht hinzugefügt werden !  Altdatensatzschlüssel (FWJ,FA,FB,Hnr,Var=" & AkeySTRING & ") IDHiebneu=" & If(M3GueteIL Is Nothing, "", M3GueteIL.IDHieb.ToString) & " IDBaumart=" & If(M3GueteIL Is Nothing, "", M3GueteIL.BaumartID.ToString) & " System-Meldetext: " & ex.Message
                     ErrorImport.FehlerHinzufügen(strMsg)
                 End Try
             End If
