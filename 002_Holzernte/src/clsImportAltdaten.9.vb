@@ -67,12 +67,12 @@ Partial Public Class clsImportAltdaten
             If dtlZeile IsNot Nothing Then
 
                 Try
+                    objM6Teilarbeit = New clsHieb.M6Teilarbeit
                     Dim Ab_Nr As Short
                     If Not IsDBNull(_row("Ab_Nr")) Then
                         Ab_Nr = CShort(_row("Ab_Nr"))
                     End If
 
-                    objM6Teilarbeit = New clsHieb.M6Teilarbeit
                     ' CInt throws when the mapping row holds no new ID; the Catch below logs the
                     ' record as failed.
                     HiebIDneu = CInt(dtlZeile("HiebIDneu"))
@@ -363,7 +363,7 @@ Partial Public Class clsImportAltdaten
                             End Select
                     End Select
 
-                    Dim newTAkey As String = objM6Teilarbeit.IDHieb.ToString & ";" & _
+                    Dim newTAkey As String = objM6Teilarbeit.IDHieb.ToString & "," & _
                             objM6Teilarbeit.IDTeilarbeit.ToString
 
                     If Not hashM6StuecksatzEST.ContainsKey(newTAkey) Then
@@ -448,8 +448,6 @@ Partial Public Class clsImportAltdaten
                             End If
 
 
-                            aryListM6StuecksatzEST.Add(objM6StuecksatzEST)
-
                             'Add the EK to hash for KA check when add MaMoSaKa
                             strPrevKeyM6StueckStz = objM6StuecksatzEST.IDHieb.ToString() & "," & _
                             objM6StuecksatzEST.IDTeilarbeit.ToString()
@@ -457,6 +455,7 @@ Partial Public Class clsImportAltdaten
                             ' line for the same harvest and partial-work number therefore lands in
                             ' the Catch below and is logged.
                             hashM6StuecksatzEST.Add(strPrevKeyM6StueckStz, objM6StuecksatzEST.KostenartID)
+                            aryListM6StuecksatzEST.Add(objM6StuecksatzEST)
 
                             _cntM6StuecksatzESTDatensaetze = _cntM6StuecksatzESTDatensaetze + 1
 
