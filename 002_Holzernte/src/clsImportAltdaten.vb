@@ -151,6 +151,7 @@ Partial Public Class clsImportAltdaten
         blnError = (conn71Hieb Is Nothing) Or
                     (conn71Forstamt Is Nothing) Or
                     (conn71Land Is Nothing)
+        Return Not blnError
 
     End Function
 
@@ -233,6 +234,7 @@ Partial Public Class clsImportAltdaten
             ' header records before tree species, lots before prices, prices before part-work, so
             ' that child rows always find their parent rows.
             If dtblHieb IsNot Nothing AndAlso SetTabelleM1Hieb(shtLand, shtForstamt, shtRevier, dtblHieb) Then
+                ImportAltdatenHieb = True
 
                 Dim dtblBaInfo As DataTable = GetTableBaInfo71Daten(strFilter)
                 If dtblBaInfo IsNot Nothing AndAlso SetTabelleM2BaKoll(dtblBaInfo) Then
@@ -316,10 +318,14 @@ Partial Public Class clsImportAltdaten
     ''' </summary>
     Public Function ImportAltdatenVorgabe(ByVal FlagLos As Boolean, ByVal FlagPreis As Boolean, ByVal FlagTeilarbeit As Boolean) As Boolean
 
+        ImportAltdatenVorgabe = True
+
         If FlagLos Then
             Dim dtblSortiment As DataTable = GetTableVorgabeSortiment()
             If dtblSortiment IsNot Nothing Then
                 SetTableVorSortiment(dtblSortiment)
+            Else
+                ImportAltdatenVorgabe = False
             End If
         End If
 
@@ -327,6 +333,8 @@ Partial Public Class clsImportAltdaten
             Dim dtblPreis As DataTable = GetTableVorgabePreis()
             If dtblPreis IsNot Nothing Then
                 SetTableVorHolzpreis(dtblPreis)
+            Else
+                ImportAltdatenVorgabe = False
             End If
         End If
 
@@ -338,7 +346,11 @@ Partial Public Class clsImportAltdaten
                 Dim dtblTeilarbeit As DataTable = GetTableVorgabeTeilarbeit()
                 If dtblTeilarbeit IsNot Nothing Then
                     SetTableVorTeilarbeit(dtblTeilarbeit)
+                Else
+                    ImportAltdatenVorgabe = False
                 End If
+            Else
+                ImportAltdatenVorgabe = False
             End If
         End If
 
