@@ -626,10 +626,10 @@ Public Class clsKosten
 
             Dim strTaArt As String, strText As String
             Dim strSubName As String = "M6; TeilarbeitNr = " & CStr(Teilarbeit.ID) & " "
-            ' Counts errors and hints together before any check. The return value compares the
-            ' later error count against this sum. With both lists empty on entry, the result
-            ' is True exactly when this call added no error.
-            Dim intCount As Integer = Teilarbeit.GetFehlerliste.Count + Teilarbeit.GetHinweisliste.Count
+            ' Counts the errors before any check. The return value compares the later error
+            ' count against this count, so the result is True exactly when this call added no
+            ' error.
+            Dim intCount As Integer = Teilarbeit.GetFehlerliste.Count
 
             If Teilarbeit.TeilarbeitArtID = 30 Then ' Set in InfoM6.xls und in clsFunktionen.TeilarbeitDefinition
 
@@ -650,10 +650,10 @@ Public Class clsKosten
                 End If
 
             End If
-            ' Defaults are taken from htLTW only when LohnNebenKosten_pz is positive and both
-            ' the worker and the chainsaw factor are zero or negative. If either factor is
-            ' already set, nothing is filled and DatenVeraendert stays untouched.
-            If LohnNebenKosten_pz > 0 And GeldFaktorArbeiter_CtMin <= 0 And GeldFaktorMotorsaege_CtMin <= 0 Then
+            ' Defaults are taken from htLTW only when LohnNebenKosten_pz is positive and the
+            ' worker or the chainsaw factor is zero or negative. If both factors are already
+            ' set, nothing is filled and DatenVeraendert stays untouched.
+            If LohnNebenKosten_pz > 0 And (GeldFaktorArbeiter_CtMin <= 0 Or GeldFaktorMotorsaege_CtMin <= 0) Then
                 If htLTW.Count > 0 Then
                     If Me.GeldFaktorArbeiter_CtMin <= 0 Then
                         ' TarifIDSeil 10 reads a different key than tariffs above 10. A
@@ -728,8 +728,8 @@ Public Class clsKosten
                 End If
             End If
 
-            ' Hints added above do not change the error count. With empty lists on entry, a
-            ' tariff with only hints still passes.
+            ' Hints added above do not change the error count. A tariff with only hints still
+            ' passes.
             Return (Teilarbeit.GetFehlerliste.Count = intCount)
 
         End Function
@@ -1218,8 +1218,8 @@ Public Class clsKosten
         ''' </summary>
         Public Sub AktuStueckvolumen(ByVal oStm As clsM6.clsStueckmasse, ByRef StmBhd_cmmR As Single, _
                              ByRef StmStueckmasse_EfmoR As Single, ByRef StmMasseVerwertet_EfmoR As Single)
-            ' Exceptions are caught here and not passed on. A caller cannot tell a failed call
-            ' from a real zero result.
+            ' Exceptions are caught here and not passed on. The message is added to the error
+            ' list of the Teilarbeit.
             Try
                 ' All outputs are zeroed first. If an exception occurs, they are left at 0 or
                 ' at the values assigned before it.
@@ -1259,6 +1259,7 @@ Public Class clsKosten
             Catch ex As Exception
                 Dim strFehler As String = "Programmfehler clsZeit.AktuStueckvolumen: " & ex.Message & _
                   " (" & Teilarbeit.ID & ", " & Teilarbeit.BaumartID & ")"
+                Teilarbeit.FehlerHinzufügen(strFehler)
             End Try
         End Sub
         ''' <summary>
