@@ -52,6 +52,7 @@ Public Class formFormzahl
         clsGlobal.cnnDbHieb = clsDB.DBConnection1
         clsGlobal.cnnDbWork = clsDB.UserDBConnection1
         Call ZeigeFormigkeitBaum()
+        Call ZeigeFormigkeitStufe()
         ' Save starts disabled. Only a changed cell or a removed row enables it.
         Me.pbtSave.Enabled = False
     End Sub
@@ -405,14 +406,12 @@ Public Class formFormzahl
                 daFormigkeit.Update(dtFormigkeit)
             Catch ex As Exception
                 strMsg = "Dataset-Änderungen nicht in DB schreibbar. " & ex.Message
-                MsgBox(strMsg)
             End Try
             If clsGlobal.cnnDbHieb.State = ConnectionState.Open Then
                 clsGlobal.cnnDbHieb.Close()
             End If
         Else
             strMsg = "Schaftkomponente nicht verfügbar. "
-            MsgBox(strMsg)
         End If
     End Sub
     ''' <summary>
@@ -424,6 +423,10 @@ Public Class formFormzahl
         'Runs the Formigkeitzahlberechnung and insert new Formigkeitstufe Rows after clearing db-data
         Dim strMsg As String = String.Empty
         Call Formzahlberechnung(strMsg)
+        If strMsg <> String.Empty Then
+            MsgBox(strMsg)
+            Exit Sub
+        End If
         Dim stcFormStufe As clsGlobal.stcFormStufe
         Dim alFStufe As ArrayList = clsDB.FnGetIniFormigKeitBaum() 'Get IniM0FormigkeitStufe als arraylist zurück
         For Each stcFormStufe In alFStufe
@@ -447,6 +450,8 @@ Public Class formFormzahl
             ' Reloads the trees so the grid shows the new IDFormigkeit and FormigkeitZahl values.
             GetDataFormzahl()
             Call ZeigeFormigkeitStufe()
+            Me.pbtSave.Enabled = False
+            Me.pbtcancel.Enabled = False
         Catch ex As Exception
             clsGlobal.FehlerAusgabe(ex, True)
         Finally
