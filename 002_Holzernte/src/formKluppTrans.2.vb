@@ -64,9 +64,9 @@ Partial Public Class formKluppTrans
                 ' appends. writeBestand groups over everything left in ResKluppeBHD.
                 delKluppe()
                 If blnDatei = True Then
-                    readklupp(stropensavefile)
+                    If readklupp(stropensavefile) = False Then GoTo Doitagain
                 Else
-                    readklupp(strKLUPPImportPath & txtfilename.Text.ToString)
+                    If readklupp(strKLUPPImportPath & txtfilename.Text.ToString) = False Then GoTo Doitagain
 
                 End If
 
@@ -431,10 +431,11 @@ Doitagain:
 
         Dim strBestand As String = String.Empty
         Dim strAufnahme As String = String.Empty
+        Dim objWriter As System.IO.StreamReader = Nothing
         Try
             readklupp = True
 
-            Dim objWriter As New System.IO.StreamReader(inistr)
+            objWriter = New System.IO.StreamReader(inistr)
             Dim objBuffer As String
             objBuffer = objWriter.ReadLine()
             Do While objBuffer IsNot Nothing
@@ -556,6 +557,10 @@ Doitagain:
             dsKluppTrans.Tables("ResKluppeHoehe").RejectChanges()
             readklupp = False
 
+        Finally
+            If objWriter IsNot Nothing Then
+                objWriter.Close()
+            End If
         End Try
 
     End Function
