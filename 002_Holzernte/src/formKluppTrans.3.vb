@@ -15,22 +15,26 @@ Partial Public Class formKluppTrans
                      " GROUP BY KluppNr, Bestand, BAIDT ORDER BY KluppNr, Bestand, BAIDT "
             clsDB.sqlCommand = New OleDbCommand(strsql, clsDB.DBConnection1)
             dakluppDBHoehe = New OleDbDataAdapter(clsDB.sqlCommand)
+            If dsKluppTrans.Tables.Contains("KluppeDBHoehe") Then
+                dsKluppTrans.Tables("KluppeDBHoehe").Clear()
+            End If
             dakluppDBHoehe.Fill(dsKluppTrans, "KluppeDBHoehe")
             For i As Integer = 0 To dsKluppTrans.Tables("KluppeDBHoehe").Rows.Count - 1
                 If CSng(dsKluppTrans.Tables("KluppeDBHoehe").Rows(i).Item(3)) > 1 Then
                     strmessage = "Für die Kennung " & CStr(dsKluppTrans.Tables("KluppeDBHoehe").Rows(i).Item("Bestand")) & " Baumart " & _
                                 CStr(dsKluppTrans.Tables("KluppeDBHoehe").Rows(i).Item("BAIDT")) & " gibt es mehrere Höhenmessungen. Diese werden nicht importiert!"
                     MsgBox(strmessage, MsgBoxStyle.Critical)
-                    ' The delete does not filter on KluppNr, so it removes the matching rows of
-                    ' every KluppNr for this Bestand and BAIDT.
+                    ' The delete also filters on KluppNr, so it removes only the matching rows of
+                    ' this KluppNr for this Bestand and BAIDT.
                     strsql = clsDB.strDelete & " FROM ResKluppeHoehe WHERE ((Bestand = ?)" & _
                              " AND (BAIDT = ?)" & _
-                            " AND (Hoehenart <> 'H'))"
+                            " AND (Hoehenart <> 'H') AND (KluppNr = ?))"
                     clsDB.sqlCommand = New OleDbCommand(strsql, clsDB.DBConnection1)
                     ' OLE DB parameters are positional, so they must be added in the order of the
-                    ' ? marks: Bestand, then BAIDT.
+                    ' ? marks: Bestand, then BAIDT, then KluppNr.
                     clsDB.sqlCommand.Parameters.AddWithValue("?", CStr(dsKluppTrans.Tables("KluppeDBHoehe").Rows(i).Item("Bestand")))
                     clsDB.sqlCommand.Parameters.AddWithValue("?", CStr(dsKluppTrans.Tables("KluppeDBHoehe").Rows(i).Item("BAIDT")))
+                    clsDB.sqlCommand.Parameters.AddWithValue("?", dsKluppTrans.Tables("KluppeDBHoehe").Rows(i).Item("KluppNr"))
                     clsDB.sqlCommand.ExecuteNonQuery()
                 End If
             Next
@@ -170,7 +174,7 @@ Partial Public Class formKluppTrans
             uddHieb.DisplayLayout.Bands(0).ColumnFilters("IDFBNummer").FilterConditions.Add(Infragistics.Win.UltraWinGrid.FilterComparisionOperator.Equals, Me.uddFlurst.ActiveRow.Cells("IDFBNummer").Value)
 
         End If
-        If Me.ugrKlupp.ActiveRow.Cells("IDHerkunft").Value Is DBNull.Value Then
+        If Me.ugrKlupp.ActiveRow.Cells("Hieb").Value IsNot DBNull.Value Then
             If Me.ugrKlupp.ActiveRow.Cells("IDFBNummer").DataChanged Then
                 Me.ugrKlupp.ActiveRow.Cells("IDHieb1").Value = DBNull.Value
                 Me.ugrKlupp.ActiveRow.Cells("IDHieb2").Value = DBNull.Value
@@ -185,7 +189,7 @@ Partial Public Class formKluppTrans
     Private Sub uddHieb_AfterCloseUp(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DropDownEventArgs) Handles uddHieb.AfterCloseUp
         If Me.uddHieb.ActiveRow IsNot Nothing Then
             blnuddHieb = True
-            If Me.ugrKlupp.ActiveRow.Cells("Jahr").Text Is Nothing Then
+            If String.IsNullOrEmpty(Me.ugrKlupp.ActiveRow.Cells("Jahr").Text) Then
                 Me.ugrKlupp.ActiveRow.Cells("Jahr").Value = Me.uddHieb.ActiveRow.Cells("Jahr").Value
             End If
 
