@@ -58,7 +58,7 @@ Partial Public Class formKluppTrans
                     ugrKlupp.ActiveRow.Cells("IDFBNummer").Value & ", '" & _
                     SqlText(ugrKlupp.ActiveRow.Cells("IDFBNummer").Text) & "', " & _
                     ugrKlupp.ActiveRow.Cells("Hieb").Value & ", " & _
-                    SqlNumber(ugrKlupp.ActiveRow.Cells("Variante").Text) & ",' " & _
+                    SqlNumber(ugrKlupp.ActiveRow.Cells("Variante").Text) & ",'" & _
                     SqlText(ugrKlupp.ActiveRow.Cells("VarInfo").Text) & "', " & _
                     intKalk & ", " & _
                     intDring & ", " & _
@@ -138,6 +138,8 @@ Partial Public Class formKluppTrans
             writeHieb = False
         Finally
             intErh = intErhtemp
+            intStich = intStichtemp
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
 
         End Try
     End Function
@@ -159,7 +161,7 @@ Partial Public Class formKluppTrans
                     If ugrKlupp.ActiveRow.Cells("IDHerkunft").Value IsNot DBNull.Value Then
                         sethiebid()
 
-                        writeHieb()
+                        If Not writeHieb() Then writeKlupp = False
 
                     End If
 
