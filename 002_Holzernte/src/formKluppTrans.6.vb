@@ -54,7 +54,7 @@ Partial Public Class formKluppTrans
             ' not try to write them again.
             dsKluppTrans.Tables("M2KluppDatei").RejectChanges()
         Finally
-            been.Close()
+            If been IsNot Nothing Then been.Close()
             clsDB.DBConnection2.Close()
         End Try
 
