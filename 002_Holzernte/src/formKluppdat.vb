@@ -14,8 +14,7 @@ Public Class formKluppdat
             btnImport.Hide()   'Button zur Datenübertragung
             strKluppDatei = ""
             dtakt = Now
-            ' Taken once at load, so every transfer during this form's lifetime proposes the same
-            ' target name.
+            ' Initial value; it is taken again for each transfer when the target name is proposed.
             strFileDat = Format(dtakt, "yyyMMdd_HHmmss")
             grpImport.Hide()
             ' Only a single installation reads the calliper configuration; otherwise the calliper
@@ -162,6 +161,7 @@ Public Class formKluppdat
                 Exit Sub
             End If
 
+            clsDB.strKLUPPImportPath = ucbKluppen.ActiveRow.Cells("DateiVerzeichnis").Text
             ' Here the file is expected not to exist; existing means left over from an earlier
             ' transfer.
             If prooffile("DateiVerzeichnis", "Dateiname", False) Then
@@ -213,6 +213,7 @@ Public Class formKluppdat
                 ' A zero-length file counts as no data, so the rename group is offered only for a
                 ' file with content.
                 If FileLen(clsDB.strKLUPPImportPath + strdelim + lblDatei.Text.ToString) > 0 Then
+                    strFileDat = Format(Now, "yyyMMdd_HHmmss")
                     txtfilename.Text = strFileDat + clsDB.strKluppFileTyp
                     grpImport.Show()
                     grpImport.Enabled = True
