@@ -75,16 +75,16 @@ Partial Public Class formReport
 
             For intZeile = 0 To tblResultBaHieb.Rows.Count - 1
                 drwResult = tblResultBaHieb.Rows(intZeile)
-                ' VB does not reset these locals on each pass, so a DBNull field keeps the
-                ' value from the previous species.
-                Dim sngBiomasseKomp_kg As Single
-                Dim sngBiomasseStockMR_kg As Single
-                Dim sngBiomasseStock_kg As Single
-                Dim sngBiomasseRinde_kg As Single
-                Dim sngBiomasseGesamtDerb_kg As Single
-                Dim sngBiomasseGesamtMR_kg As Single
-                Dim sngBiomasseNichtderbMR_kg As Single
-                Dim sngBiomasseNadeln_kg As Single
+                ' VB does not reset these locals on each pass unless they are initialised, so
+                ' each starts at zero and a DBNull field leaves it at zero.
+                Dim sngBiomasseKomp_kg As Single = 0
+                Dim sngBiomasseStockMR_kg As Single = 0
+                Dim sngBiomasseStock_kg As Single = 0
+                Dim sngBiomasseRinde_kg As Single = 0
+                Dim sngBiomasseGesamtDerb_kg As Single = 0
+                Dim sngBiomasseGesamtMR_kg As Single = 0
+                Dim sngBiomasseNichtderbMR_kg As Single = 0
+                Dim sngBiomasseNadeln_kg As Single = 0
 
                 strStockMR = ""
                 If Not IsDBNull(drwResult.Item("IDBa")) Then shtIDBa = CType(drwResult.Item("IDBa"), Short)
