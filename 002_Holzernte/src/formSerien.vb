@@ -261,18 +261,17 @@ Public Class formSerien
 
     Private Sub OpenFileDialogExtDatei_FileOk(sender As Object, e As CancelEventArgs) Handles OpenFileDialogExtDatei.FileOk
         tbExterneDatei.Text = OpenFileDialogExtDatei.FileName
-        ' EndsWith is case-sensitive here, so an upper-case extension leaves the file type as it
-        ' was.
-        If tbExterneDatei.Text.ToString.EndsWith(".txt") Then
+        ' The extension is compared without regard to case.
+        If tbExterneDatei.Text.ToString.EndsWith(".txt", StringComparison.OrdinalIgnoreCase) Then
             cbxFileType.Text = "Textdatei"
         End If
-        If tbExterneDatei.Text.ToString.EndsWith(".mdb") Then
+        If tbExterneDatei.Text.ToString.EndsWith(".mdb", StringComparison.OrdinalIgnoreCase) Then
             cbxFileType.Text = "MS Access Datenbank"
         End If
-        If tbExterneDatei.Text.ToString.EndsWith(".xml") Then
+        If tbExterneDatei.Text.ToString.EndsWith(".xml", StringComparison.OrdinalIgnoreCase) Then
             cbxFileType.Text = "XML-Datei"
         End If
-        If tbExterneDatei.Text.ToString.EndsWith(".csv") Then
+        If tbExterneDatei.Text.ToString.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then
             cbxFileType.Text = "CSV-Datei"
         End If
 
@@ -344,12 +343,12 @@ Public Class formSerien
     Private Sub pbtDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbtDelete.Click
 
         If BindingSourceSerie.AllowRemove Then
+            Dim geloeschteSerieID As Integer = CInt(CType(BindingSourceSerie.Current, DataRowView)("IDSerie"))
             BindingSourceSerie.RemoveCurrent()
             daSerie.Update(ds, "Serien")
 
-            ' This must run before serie is reassigned, because serie still carries the ID of the
-            ' row just removed.
-            DeleteSerienHiebe(serie.ID)
+            ' The ID was read from the row before it was removed.
+            DeleteSerienHiebe(geloeschteSerieID)
 
             BindingSourceSerie.ResetBindings(False)
             BindingSourceSerie.MoveLast()
@@ -501,26 +500,26 @@ Public Class formSerien
         dgvXML.Visible = False
         BindingSourceTabelleDB.ResetBindings(False)
 
-        Dim fileTypeText As Boolean = tbExterneDatei.Text.ToString.EndsWith(".txt") Or _
-                                      tbExterneDatei.Text.ToString.EndsWith(".csv")
+        Dim fileTypeText As Boolean = tbExterneDatei.Text.ToString.EndsWith(".txt", StringComparison.OrdinalIgnoreCase) Or _
+                                      tbExterneDatei.Text.ToString.EndsWith(".csv", StringComparison.OrdinalIgnoreCase)
 
         ' This runs first, because the False case shows cbxTabelleDB and the XML branch below has
         ' to hide it again.
         SetBearbeitenStatusTxtDatei(fileTypeText)
 
-        If flagEdit And tbExterneDatei.Text.ToString.EndsWith(".xml") Then
+        If flagEdit And tbExterneDatei.Text.ToString.EndsWith(".xml", StringComparison.OrdinalIgnoreCase) Then
             dgvXML.Visible = True
             cbxTabelleDB.Visible = False
         End If
 
         ' Database sources load their table list only in edit mode.
-        If flagEdit And tbExterneDatei.Text.ToString.EndsWith(".udl") Then
+        If flagEdit And tbExterneDatei.Text.ToString.EndsWith(".udl", StringComparison.OrdinalIgnoreCase) Then
             ZugriffDatenbankExtern(tbExterneDatei.Text.ToString)
             dgvXML.Visible = True
             cbxTabelleDB.Visible = True
         End If
 
-        If flagEdit And tbExterneDatei.Text.ToString.EndsWith(".mdb") Then
+        If flagEdit And tbExterneDatei.Text.ToString.EndsWith(".mdb", StringComparison.OrdinalIgnoreCase) Then
             ZugriffDatenbankExtern(tbExterneDatei.Text.ToString)
             dgvXML.Visible = True
             cbxTabelleDB.Visible = True
@@ -536,19 +535,19 @@ Public Class formSerien
             If File.Exists(dateiNameExtern) Then
 
                 ' Database sources need a chosen table. Without one, nothing is shown.
-                If tbExterneDatei.Text.ToString.EndsWith(".txt") Or _
-                   tbExterneDatei.Text.ToString.EndsWith(".csv") Then
+                If tbExterneDatei.Text.ToString.EndsWith(".txt", StringComparison.OrdinalIgnoreCase) Or _
+                   tbExterneDatei.Text.ToString.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then
                     tbQuelle.Text = IO.File.ReadAllText(dateiNameExtern)
                     tbQuelle.Visible = True
                     dgvXML.Visible = False
                     Exit Sub
-                ElseIf tbExterneDatei.Text.ToString.EndsWith(".xml") Then
+                ElseIf tbExterneDatei.Text.ToString.EndsWith(".xml", StringComparison.OrdinalIgnoreCase) Then
                     ZeigeXMLdaten(dateiNameExtern)
                     tbQuelle.Visible = False
                     dgvXML.Visible = True
                     Exit Sub
-                ElseIf tbExterneDatei.Text.ToString.EndsWith(".mdb") Or _
-                        tbExterneDatei.Text.ToString.EndsWith(".udl") Then
+                ElseIf tbExterneDatei.Text.ToString.EndsWith(".mdb", StringComparison.OrdinalIgnoreCase) Or _
+                        tbExterneDatei.Text.ToString.EndsWith(".udl", StringComparison.OrdinalIgnoreCase) Then
                     Dim externeTabelle As String = String.Empty
                     externeTabelle = cbxTabelleDB.Text.ToString
                     If externeTabelle <> String.Empty Then
@@ -569,9 +568,8 @@ Public Class formSerien
         Dim adocon As OleDbConnection = Nothing
         Dim sqlstring As String
         Try
-            ' The .mdb test is case-sensitive and the .udl test is not. A name matching neither
-            ' leaves adocon Nothing and shows nothing.
-            If Dateiname.ToString.EndsWith(".mdb") Then
+            ' A name matching neither extension leaves adocon Nothing and shows nothing.
+            If Dateiname.ToString.EndsWith(".mdb", StringComparison.OrdinalIgnoreCase) Then
                 adocon = GetConnectionMDB(Dateiname)
             End If
             If Dateiname.ToString.ToLower.EndsWith(".udl") Then
@@ -601,6 +599,8 @@ Public Class formSerien
             MsgBox(Now.ToLongTimeString & " - Fehler !" & vbCrLf & " Meldung: " & exp.Message & vbCrLf & " Quelle:" & vbTab & exp.Source & vbCrLf & _
                    " Methode:" & vbTab & exp.TargetSite.ToString & vbCrLf & " Stack:" & vbCrLf & _
                    " Fehler" & exp.StackTrace.ToString & vbCrLf & "------------------------------")
+        Finally
+            If Not adocon Is Nothing Then adocon.Close()
         End Try
     End Sub
 
@@ -629,8 +629,8 @@ Public Class formSerien
         Dim DBProvider As String = ""
 
         Try
-            If filename.ToString.EndsWith(".udl") Then adocon = GetConnectionUDL(filename)
-            If filename.ToString.EndsWith(".mdb") Then adocon = GetConnectionMDB(filename)
+            If filename.ToString.EndsWith(".udl", StringComparison.OrdinalIgnoreCase) Then adocon = GetConnectionUDL(filename)
+            If filename.ToString.EndsWith(".mdb", StringComparison.OrdinalIgnoreCase) Then adocon = GetConnectionMDB(filename)
 
             DBProvider = adocon.Provider.ToString
 
@@ -650,8 +650,11 @@ Public Class formSerien
             End With
 
         Catch exp As Exception
+            MsgBox(Now.ToLongTimeString & " - Fehler !" & vbCrLf & " Meldung: " & exp.Message & vbCrLf & " Quelle:" & vbTab & exp.Source & vbCrLf & _
+                   " Methode:" & vbTab & exp.TargetSite.ToString & vbCrLf & " Stack:" & vbCrLf & _
+                   " Fehler" & exp.StackTrace.ToString & vbCrLf & "------------------------------")
         Finally
-            adocon.Close()
+            If Not adocon Is Nothing Then adocon.Close()
         End Try
     End Sub
 
@@ -1556,7 +1559,9 @@ Public Class formSerien
                     pbtZuordnungSpeichern.Enabled = False
                 End If
             Catch ex As Exception
-
+                MsgBox(Now.ToLongTimeString & " - Fehler !" & vbCrLf & " Meldung: " & ex.Message & vbCrLf & " Quelle:" & vbTab & ex.Source & vbCrLf & _
+                       " Methode:" & vbTab & ex.TargetSite.ToString & vbCrLf & " Stack:" & vbCrLf & _
+                       " Fehler" & ex.StackTrace.ToString & vbCrLf & "------------------------------")
             End Try
         Else
             MsgBox("Speichern nicht möglich.")
@@ -1639,7 +1644,9 @@ Public Class formSerien
             serie.ErhebungsArt = CType(drv.Item("ErhebungsartID"), Short)
             serie.IDHerkunft = CType(drv.Item("IDHerkunft"), Integer)
             serie.DateiName = CStr(drv.Item("ExterneDatei"))
-            serie.TrennZeichen = CType(drv.Item("ExtDatTrennZeichen"), Short)
+            If Not drv.Item("ExtDatTrennZeichen").Equals(System.DBNull.Value) Then
+                serie.TrennZeichen = CType(drv.Item("ExtDatTrennZeichen"), Short)
+            End If
             serie.Textindikator = CBool(drv.Item("ExtDatTextindikator"))
             serie.ErsteZeileIstTitel = CBool(drv.Item("ExtDatErsteZeileTitel"))
 
