@@ -277,6 +277,8 @@ Partial Public Class formVork
                 ugrTA.SetDataBinding(dsvork, "M6Teilarbeit")
             End If
             If ugrTA.Rows.Count > 0 Then
+                ' A -1 left by a load without rows is reset to the first row.
+                If intTAIndex < 0 Then intTAIndex = 0
                 If ugrTA.ActiveRow Is Nothing Then
                     ' The row index is reset to the first row only on the first load. On later
                     ' loads the previous intTAIndex is kept.
@@ -305,7 +307,7 @@ Partial Public Class formVork
                         End If
                     End If
                     ' intTAIndex must lie between 0 and Rows.Count - 1 here. An index kept from an
-                    ' earlier load that is now out of range throws and ends in the message box
+                    ' earlier load that is now past the last row throws and ends in the message box
                     ' below.
                     ugrTA.ActiveRow = ugrTA.Rows(intTAIndex)
                     ugrTA.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
