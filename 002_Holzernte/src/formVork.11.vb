@@ -76,9 +76,9 @@ Partial Public Class formVork
                 lblBaumart.Text = ugrBHDuH.ActiveRow.Cells("IDBA").Text
                 lblBASch.Text = ugrBHDuH.ActiveRow.Cells("IDBA").Text
                 lblKollv.Text = ugrBHDuH.ActiveRow.Cells("IDKollektiv").Text
-                ucbKoll.Value = ugrBHDuH.ActiveRow.Cells("IDKollektiv").Text
+                ucbKoll.Value = ugrBHDuH.ActiveRow.Cells("IDKollektiv").Value
                 ' Cells without a value fall back to the matching form-level default.
-                If IsNothing(ugrBHDuH.ActiveRow.Cells("HoehenartID").Value) Then
+                If IsNothing(ugrBHDuH.ActiveRow.Cells("HoehenartID").Value) OrElse ugrBHDuH.ActiveRow.Cells("HoehenartID").Value Is System.DBNull.Value Then
                     ucbHoeheart.Value = inthoeheart
                 Else
                     ucbHoeheart.Value = ugrBHDuH.ActiveRow.Cells("HoehenartID").Value
@@ -100,7 +100,7 @@ Partial Public Class formVork
                 Else
                     nudSchaftl.Value = ugrBHDuH.ActiveRow.Cells("SLaenge").Value
                 End If
-                If IsNothing(ugrBHDuH.ActiveRow.Cells("EinheitSLID").Value) Then
+                If IsNothing(ugrBHDuH.ActiveRow.Cells("EinheitSLID").Value) OrElse ugrBHDuH.ActiveRow.Cells("EinheitSLID").Value Is System.DBNull.Value Then
                     ' Without a stored unit, species whose Krone is 0 get unit 0 and all others
                     ' the default.
                     If CInt(ucbBA.ActiveRow.Cells("Krone").Value) = 0 Then
@@ -118,7 +118,7 @@ Partial Public Class formVork
                 Else
                     ucbHoehest.Value = ugrBHDuH.ActiveRow.Cells("HStufeID").Value
                 End If
-                If IsNothing(ugrBHDuH.ActiveRow.Cells("FStufeID").Value) Then
+                If IsNothing(ugrBHDuH.ActiveRow.Cells("FStufeID").Value) OrElse ugrBHDuH.ActiveRow.Cells("FStufeID").Value Is System.DBNull.Value Then
                     ' Without a stored form factor, the first IDFormigkeit found for the species
                     ' in IniM0Formigkeit is used; if there is none, the combo keeps its previous
                     ' value. The shared reader is closed before any other use of the shared
@@ -136,7 +136,7 @@ Partial Public Class formVork
                 Else
                     ucbFormigkeit.Value = ugrBHDuH.ActiveRow.Cells("FStufeID").Value
                 End If
-                If IsNothing(ugrBHDuH.ActiveRow.Cells("SchaetzartID").Value) Then
+                If IsNothing(ugrBHDuH.ActiveRow.Cells("SchaetzartID").Value) OrElse ugrBHDuH.ActiveRow.Cells("SchaetzartID").Value Is System.DBNull.Value Then
                     ucbSchaetz.Value = intschatz
                 Else
                     ucbSchaetz.Value = ugrBHDuH.ActiveRow.Cells("SchaetzartID").Value
@@ -146,12 +146,12 @@ Partial Public Class formVork
                 Else
                     nudAushieb.Value = ugrBHDuH.ActiveRow.Cells("Aushieb").Value
                 End If
-                If IsNothing(ugrBHDuH.ActiveRow.Cells("EinheitAushiebID").Value) Then
+                If IsNothing(ugrBHDuH.ActiveRow.Cells("EinheitAushiebID").Value) OrElse ugrBHDuH.ActiveRow.Cells("EinheitAushiebID").Value Is System.DBNull.Value Then
                     ucbEHAusH.Value = intEHAushieb
                 Else
                     ucbEHAusH.Value = ugrBHDuH.ActiveRow.Cells("EinheitAushiebID").Value
                 End If
-                If IsNothing(ugrBHDuH.ActiveRow.Cells("VerteilungsbreiteID").Value) Then
+                If IsNothing(ugrBHDuH.ActiveRow.Cells("VerteilungsbreiteID").Value) OrElse ugrBHDuH.ActiveRow.Cells("VerteilungsbreiteID").Value Is System.DBNull.Value Then
                     ucbVertbreit.Value = intvertbreit
                 Else
                     ' When ucbErh is 3, a stored width of 0 counts as missing and takes the
@@ -162,7 +162,7 @@ Partial Public Class formVork
                         ucbVertbreit.Value = ugrBHDuH.ActiveRow.Cells("VerteilungsbreiteID").Value
                     End If
                 End If
-                If IsNothing(ugrBHDuH.ActiveRow.Cells("BHDAbrundenID").Value) Then
+                If IsNothing(ugrBHDuH.ActiveRow.Cells("BHDAbrundenID").Value) OrElse ugrBHDuH.ActiveRow.Cells("BHDAbrundenID").Value Is System.DBNull.Value Then
                     ucbBHDRund.Value = intBHDrund
                 Else
                     ucbBHDRund.Value = ugrBHDuH.ActiveRow.Cells("BHDAbrundenID").Value
