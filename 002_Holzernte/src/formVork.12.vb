@@ -558,7 +558,7 @@ Partial Public Class formVork
                 lblSchaft.Enabled = True
                 nudSchaftl.Enabled = True
                 ucbEHSchaft.Enabled = True
-                ugrBHDVert.DisplayLayout.Bands(0).Columns("AstfreieSL_m").Hidden = True
+                ugrBHDVert.DisplayLayout.Bands(0).Columns("AstfreieSL_m").Hidden = False
 
             End If
             ' Preselects the form class stored for the species from its first row; with none, the
