@@ -7,7 +7,7 @@ Partial Public Class formVork
 #Region "BHD-Bearbeitung"
     Private Sub ucbBHDBer_AfterCloseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ucbBHDBer.AfterCloseUp
         ' With an empty range list, both bounds show 0.
-        If ucbBHDBer.Rows.Count = 0 Then
+        If ucbBHDBer.Rows.Count = 0 OrElse ucbBHDBer.ActiveRow Is Nothing Then
             lblBHDvon.Text = "0"
             lblBHDbis.Text = "0"
             Exit Sub
@@ -49,7 +49,7 @@ Partial Public Class formVork
                             writestr = writestr & "FEHLER: Keine Angabe BHD-Verteilung ! " & vbCrLf
                             okay = False
                         End If
-                        If ucbBHDBer.Value Is DBNull.Value Or CInt(ucbBHDBer.Value) = 0 Then
+                        If ucbBHDBer.Value Is DBNull.Value OrElse CInt(ucbBHDBer.Value) = 0 Then
                             writestr = writestr & "FEHLER: Keine Angabe BHD-Bereich ! " & vbCrLf
                             okay = False
                         End If
@@ -153,6 +153,7 @@ Partial Public Class formVork
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            okay = False
         End Try
         Return okay
     End Function
@@ -186,7 +187,7 @@ Partial Public Class formVork
             End If
             If CInt(ucbeStufenbr.Value) = 0 Then
                 MsgBox("Bitte geben Sie die Stufenbreite für die BHD-Anlage ein!")
-                ucbeBHDvon.Select()
+                ucbeStufenbr.Select()
                 Exit Sub
             End If
             If clsDB.DBConnection1.State = ConnectionState.Closed Then clsDB.DBConnection1.Open()
@@ -327,6 +328,7 @@ Partial Public Class formVork
             End If
             clsDB.reader.Close()
         Catch ex As Exception
+            If clsDB.reader IsNot Nothing AndAlso Not clsDB.reader.IsClosed Then clsDB.reader.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
