@@ -253,6 +253,8 @@ Partial Public Class formVork
     ''' </summary>
     Private Function proofGut() As Boolean
         proofGut = True
+        Dim reader2 As OleDb.OleDbDataReader = Nothing
+        Dim reader3 As OleDb.OleDbDataReader = Nothing
 
         writestr = "Fehlerliste: AushaltungsKriterien und Güte-Ansprache " & vbCrLf
 
@@ -383,7 +385,7 @@ Partial Public Class formVork
                     sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2)
                     sqlCommand.Parameters.AddWithValue("IDHieb", ucbHiebID.Value)
 
-                    Dim reader2 As OleDb.OleDbDataReader = sqlCommand.ExecuteReader
+                    reader2 = sqlCommand.ExecuteReader
                     ' Reset before each sum at both places it is used, so values from earlier
                     ' iterations do not carry over.
                     Dim sumAnt As Double
@@ -413,7 +415,7 @@ Partial Public Class formVork
                             sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection3)
                             sqlCommand.Parameters.AddWithValue("IDHieb", ucbHiebID.Value)
 
-                            Dim reader3 As OleDb.OleDbDataReader = sqlCommand.ExecuteReader
+                            reader3 = sqlCommand.ExecuteReader
 
                             If reader3.HasRows Then
                                 sumAnt = 0
@@ -499,9 +501,9 @@ Partial Public Class formVork
 
                                     End If
                                 Loop
-                                ' Only a sum below 100 is reported here. For example, shares 60
+                                ' Any sum other than 100 is reported here. For example, shares 60
                                 ' and 30 give 90 and are flagged.
-                                If sumAnt < 100 Then
+                                If sumAnt < 100 Or sumAnt > 100 Then
                                     strba = strba & "FEHLER : Stammholz-Stammanteile ergeben nicht 100 %" & vbCrLf
                                     proofGut = False
                                 End If
@@ -574,6 +576,11 @@ Partial Public Class formVork
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            proofGut = False
+        Finally
+            If reader3 IsNot Nothing AndAlso Not reader3.IsClosed Then reader3.Close()
+            If reader2 IsNot Nothing AndAlso Not reader2.IsClosed Then reader2.Close()
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
         End Try
 
     End Function
