@@ -151,7 +151,7 @@ Partial Public Class formVork
     Private Sub ucbLaeZu_Leave(sender As Object, e As EventArgs) Handles ucbLaeZu.Leave
         ucbLaeZu.Value = ucbLaeZu.ActiveRow.Cells("Wert").Value
         ' A missing unit is treated as "%", which keeps the minimum-in-cm field visible.
-        If IsNothing(ucbLaeZu.ActiveRow.Cells("Einheit").Value) Then
+        If IsNothing(ucbLaeZu.ActiveRow.Cells("Einheit").Value) OrElse IsDBNull(ucbLaeZu.ActiveRow.Cells("Einheit").Value) Then
             lblEH.Text = "%"
         Else : lblEH.Text = ucbLaeZu.ActiveRow.Cells("Einheit").Value
         End If
