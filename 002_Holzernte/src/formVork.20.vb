@@ -31,6 +31,7 @@ Partial Public Class formVork
 
             If ugrLose.ActiveRow.Cells("IDLosNr").Value Is DBNull.Value Then
                 ucbeLos.Value = 0
+                lblKollNr.Text = ugrLose.ActiveRow.Cells("IDKollektiv").Text
                 lbllosNr.Text = "0"
             Else
                 ucbeLos.Value = ugrLose.ActiveRow.Cells("IDLosNr").Value
@@ -195,8 +196,8 @@ Partial Public Class formVork
                 ucbeBHDmax.Value = ugrLose.ActiveRow.Cells("BHDMax_cm").Value
             End If
 
-            ' The group caption is set only in the Else branch. For a null value the box is
-            ' cleared, but the caption keeps the text from the lot shown before.
+            ' The group caption follows the box. For a null value the box is cleared, and
+            ' cbRind_CheckedChanged sets the caption for an unchecked box.
             If ugrLose.ActiveRow.Cells("DmDzmRind").Value Is DBNull.Value Then
                 cbRind.Checked = False
             Else
