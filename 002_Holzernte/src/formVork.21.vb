@@ -104,10 +104,10 @@ Partial Public Class formVork
                 ucbeLMax.Value = 0
             Else
                 ucbeLMax.Value = ucbVorSort.ActiveRow.Cells("LaengeMax_m").Value
-                ' CInt rounds before comparing, so a maximum length of 8.4 m or 8.5 m leaves the
-                ' next-section grade disabled, while 8.6 m enables it. When the preset has no
-                ' maximum length, the enabled state stays as it was before.
-                If CInt(ucbeLMax.Value) > 8 Then
+                ' Any maximum length above 8 m, fractional values included, enables the
+                ' next-section grade. When the preset has no maximum length, the enabled state
+                ' stays as it was before.
+                If CSng(ucbeLMax.Value) > 8 Then
                     ucbgutnSTH.Enabled = True
                     lblgutn.Enabled = True
                 Else
