@@ -190,6 +190,7 @@ Partial Public Class formVork
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            retcode = False
         End Try
 
         proofLossingle = retcode
@@ -247,6 +248,9 @@ Partial Public Class formVork
             Return retcode
 
         Catch ex As Exception
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then
+                reader.Close()
+            End If
             MsgBox(ex.Message)
             Return False
         End Try
