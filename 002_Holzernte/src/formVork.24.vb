@@ -144,6 +144,7 @@ Partial Public Class formVork
                             blnproofsingle = False
                         Else
                             showprogress()
+                            blnproofsingle = True
                             '===========================================================================================
                             Dim Ergebnis As String = String.Empty
                             If Me.Text = "Vorkalkulation" Then
@@ -201,6 +202,7 @@ Partial Public Class formVork
                 End If
             End If
         Catch ex As Exception
+            blnerfolg = False
             MsgBox(ex.Message)
         End Try
         Return blnerfolg
