@@ -26,7 +26,7 @@ Partial Public Class formVork
         End If
         ' ucbgutnSTH is enabled only when the maximum length is over 8 and ucbHKSSort is 1. Any
         ' other case, including a blank length that was set to 0, disables it.
-        If CSng(ucbeLMax.Value) > 8 And CInt(ucbHKSSort.Value) = 1 Then
+        If IsNumeric(ucbeLMax.Text) AndAlso CSng(ucbeLMax.Value) > 8 And CInt(ucbHKSSort.Value) = 1 Then
             ucbgutnSTH.Enabled = True
             lblgutn.Enabled = True
         Else
@@ -155,14 +155,15 @@ Partial Public Class formVork
     End Sub
     ''' <summary>
     ''' Replaces the grades of the selected harvest with the defaults for each species and
-    ''' collective in M2BaKollInfo. The deletes run before the loop and there is no transaction, so
-    ''' an exception part way through leaves the old grades gone and only the earlier species
-    ''' copied.
+    ''' collective in M2BaKollInfo. The deletes and the copy run in one transaction on DBConnection2,
+    ''' so an exception part way through leaves the old grades in place.
     ''' </summary>
     Private Sub btncopyGuttbpgVork_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncopyGuttbpgVork.Click
-        ' These are declared once outside the loop. A species and collective with no M2BHD rows
-        ' keeps the bounds of the previous pass, or 0 on the first pass.
+        ' These are declared once outside the loop and reset to 0 for each species and collective,
+        ' so one with no M2BHD rows gets bounds of 0.
         Dim intmin As Integer, intmax As Integer
+        Dim reader2 As OleDb.OleDbDataReader = Nothing
+        Dim trans As OleDb.OleDbTransaction = Nothing
         Try
             Cursor.Current = Cursors.WaitCursor
 
@@ -176,11 +177,12 @@ Partial Public Class formVork
                 ' open for later handlers.
                 If DBConnection1.State = ConnectionState.Closed Then DBConnection1.Open()
                 If DBConnection2.State = ConnectionState.Closed Then DBConnection2.Open()
+                trans = DBConnection2.BeginTransaction()
 
                 '### M3GueteBHD Values für definierte BAs löschen
                 strsql = strDelete & " FROM M3GueteBHD" & _
                          "  WHERE (IDHieb = ?)"
-                sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection1)
+                sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2, trans)
                 ' OLE DB binds "?" parameters by position and ignores the name, so the order of
                 ' AddWithValue calls must match the order of the placeholders.
                 sqlCommand.Parameters.AddWithValue("?", CInt(ucbHiebID.Value))
@@ -189,7 +191,13 @@ Partial Public Class formVork
                 '### M3GueteIL Values für definierte BAs löschen
                 strsql = strDelete & " FROM M3GueteIL " & _
                          " WHERE (IDHieb = ?)"
-                sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection1)
+                sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2, trans)
+                sqlCommand.Parameters.AddWithValue("?", CInt(ucbHiebID.Value))
+                sqlCommand.ExecuteNonQuery()
+
+                strsql = strDelete & " FROM M3GueteStamm " & _
+                         " WHERE (IDHieb = ?)"
+                sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2, trans)
                 sqlCommand.Parameters.AddWithValue("?", CInt(ucbHiebID.Value))
                 sqlCommand.ExecuteNonQuery()
 
@@ -206,14 +214,15 @@ Partial Public Class formVork
                         inthieb = CInt(reader.GetValue(0))
                         intBA = CInt(reader.GetValue(1))
                         intKoll = CInt(reader.GetValue(2))
+                        intmin = 0 : intmax = 0 : intKrNutzPr = 0
 
                         '###  kleinster vorkommender BHD -Wert
                         strsql = "SELECT IDHieb, IDBa, IDKollektiv, Min(BHD_cmmR) AS Erster " & _
                                  " FROM M2BHD " & _
                                  " GROUP BY IDHieb, IDBa, IDKollektiv " & _
                                  " HAVING((IDHieb= " & inthieb.ToString & ") AND (IDBa= " & intBA.ToString & ") AND (IDKollektiv = " & intKoll.ToString & ")) ORDER BY IDHieb, IDBa, IDKollektiv, Min(BHD_cmmR) "
-                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2)
-                        Dim reader2 As OleDb.OleDbDataReader = sqlCommand.ExecuteReader()
+                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2, trans)
+                        reader2 = sqlCommand.ExecuteReader()
                         If reader2.HasRows = True Then
                             reader2.Read()
                             ' Column 3 is the aggregate. If every BHD_cmmR in the group is null,
@@ -227,7 +236,7 @@ Partial Public Class formVork
                                  " FROM M2BHD " & _
                                  " GROUP BY IDHieb, IDBa, IDKollektiv " & _
                                  " HAVING((IDHieb= " & inthieb.ToString & ") AND (IDBa= " & intBA.ToString & ") AND (IDKollektiv = " & intKoll.ToString & ")) ORDER BY IDHieb, IDBa, IDKollektiv, Max(BHD_cmmR) "
-                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2)
+                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2, trans)
                         reader2 = sqlCommand.ExecuteReader()
                         If reader2.HasRows = True Then
                             reader2.Read()
@@ -238,13 +247,13 @@ Partial Public Class formVork
                         '### Kronennutzungsprozent
                         strsql = "SELECT Def1BaZuordnung.IDBa, Def1BaZuordnung.Krone " & _
                                      " FROM Def1BaZuordnung WHERE (((Def1BaZuordnung.IDBa)= " & intBA & "))"
-                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2)
+                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2, trans)
                         reader2 = sqlCommand.ExecuteReader()
                         If reader2.HasRows = True Then
                             reader2.Read()
                             ' A true crown flag becomes 100 % crown use and false becomes 0 %.
-                            ' With no Def1BaZuordnung row, intKrNutzPr keeps whatever value it had
-                            ' before.
+                            ' With no Def1BaZuordnung row, intKrNutzPr stays at the 0 set at the
+                            ' start of the pass.
                             If CBool(reader2.GetValue(1)) Then
                                 intKrNutzPr = 100
                             Else
@@ -269,7 +278,7 @@ Partial Public Class formVork
                                  " M3_KroneNutz_pz  =  " & intKrNutzPr.ToString & "," & _
                                  " M3_GueteLaengeID  =  1" & _
                                  " WHERE (IDHieb = " & inthieb.ToString & " AND IDBa = " & intBA.ToString & " AND IDKollektiv = " & intKoll.ToString & ")"
-                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2)
+                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2, trans)
                         sqlCommand.ExecuteNonQuery()
 
 
@@ -278,13 +287,13 @@ Partial Public Class formVork
                                  " SELECT " & inthieb & " AS IDHIEB, Vor3GueteIL.IDBa, " & intKoll & " AS IDKoll, " & _
                                  " Vor3GueteIL.IDGuete, Vor3GueteIL.StammAnt_pz, Vor3GueteIL.IDHerkunft, Vor3GueteIL.IDGQual " & _
                                  " FROM Vor3GueteIL WHERE (((Vor3GueteIL.IDBa)= " & intBA & ") AND ((Vor3GueteIL.IDHerkunft)= " & intherkunft & ") AND ((Vor3GueteIL.IDGQual)=" & intGstand & ")) ;"
-                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2)
+                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2, trans)
                         sqlCommand.ExecuteNonQuery()
 
                         strsql = "INSERT INTO M3GueteBHD ( IDHieb, IDBa, IDKollektiv, IDBHD, IDHerkunft, IDGQual )" & _
                                  " SELECT " & inthieb & " AS IDHIEB, Vor3GueteBHD.IDBa, " & intKoll & " AS IDKoll, Vor3GueteBHD.IDBHD, Vor3GueteBHD.IDHerkunft, Vor3GueteBHD.IDGQual" & _
                                  " FROM Vor3GueteBHD WHERE (((Vor3GueteBHD.IDBa)=" & intBA & ") AND ((Vor3GueteBHD.IDHerkunft)=" & intherkunft & ") AND ((Vor3GueteBHD.IDGQual)=" & intGstand & ")) ;"
-                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2)
+                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2, trans)
                         sqlCommand.ExecuteNonQuery()
 
                         strsql = "INSERT INTO M3GueteStamm ( IDHieb, IDBa, IDKollektiv, IDBHD, IDGueteKoll,  StammAnt_pz, GueteID1, Laenge1_m, GueteID2, Laenge2_m, GueteID3 ) " & _
@@ -293,11 +302,13 @@ Partial Public Class formVork
                                            " Vor3GueteStamm.Laenge1_m, Vor3GueteStamm.GueteID2, Vor3GueteStamm.Laenge2_m, Vor3GueteStamm.GueteID3 " & _
                                  " FROM Vor3GueteStamm " & _
                                  " WHERE (((Vor3GueteStamm.IDHerkunft) = " & intherkunft & ") AND ((Vor3GueteStamm.IDBa)=" & intBA & ") AND ((Vor3GueteStamm.IDGQual)=" & intGstand & ")) ;"
-                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2)
+                        sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection2, trans)
                         sqlCommand.ExecuteNonQuery()
                     End While
                 End If
                 reader.Close()
+                trans.Commit()
+                trans = Nothing
 
             End If
 
@@ -311,6 +322,9 @@ Partial Public Class formVork
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
+            If reader2 IsNot Nothing AndAlso Not reader2.IsClosed Then reader2.Close()
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+            If trans IsNot Nothing Then trans.Rollback()
             Cursor.Current = Cursors.Default
             ' The edit flag is cleared on OK, cancel and error alike.
             blnedit = False
