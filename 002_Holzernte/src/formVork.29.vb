@@ -109,9 +109,9 @@ Partial Public Class formVork
                     ' findehmenge runs only when the lot number differs from the previous row's,
                     ' skipped rows included. The first row with lot 0 does not trigger it, so
                     ' intehmenge keeps its preset 1.
-                    If Not i = CType(reader.GetValue(3), Integer) Then
+                    If Not i = endnummer Then
 
-                        findehmenge(CType(reader.GetValue(0), Integer), CType(reader.GetValue(1), Integer), CType(reader.GetValue(2), Integer), CType(reader.GetValue(3), Integer))
+                        findehmenge(CType(reader.GetValue(0), Integer), CType(reader.GetValue(1), Integer), CType(reader.GetValue(2), Integer), endnummer)
 
                     End If
 
@@ -157,7 +157,7 @@ weiter:
 
                     ' Runs for skipped rows too, so the lot change test compares with the last row
                     ' read, not the last row copied.
-                    i = CType(reader.GetValue(3), Integer)
+                    i = endnummer
                     showprogress()
 
 
@@ -261,6 +261,7 @@ next1:
         Catch ex As Exception
             ' By the time the class table fails, the assortment prices may already be saved.
             copyresM4alle = False
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
             MsgBox(ex.Message)
         End Try
 
