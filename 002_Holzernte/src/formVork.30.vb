@@ -333,7 +333,6 @@ Partial Public Class formVork
       If CBool(ucbTA.ActiveRow.Cells("Motormanuell").Value) = CBool(clsDB.intFalse) Then
         grpSachMan.Show()
         grpSachMot.Hide()
-        grpSachMot.Show()
       Else
         grpSachMan.Hide()
         grpSachMot.Show()
@@ -417,7 +416,7 @@ Partial Public Class formVork
         ' Example: selection 1 with nudBHD at 7 gives " AND (M4Los.BHDMax_cm <= 7) ".
         strLBHD = " AND (M4Los.BHDMax_cm <= " & nudBHD.Value.ToString & ") "
       Case 2
-        strLBHD = " AND ((M4Los.BHDMin_cm = 0) AND (M4Los.BHDMin_cm >= " & nudBHD.Value.ToString & ")) "
+        strLBHD = " AND ((M4Los.BHDMin_cm = 0) OR (M4Los.BHDMin_cm >= " & nudBHD.Value.ToString & ")) "
       Case Else
         strLBHD = ""
     End Select
