@@ -248,7 +248,7 @@ Partial Public Class formVork
             RowTA("StckAnzahl") = 0
             ' A text that is not numeric makes CDbl throw, and that ends in the Catch.
             If IsNothing(ucbStLK.Value) Then   'String ==> double wandeln
-                If IsNothing(ucbStLK.Text) Then
+                If String.IsNullOrEmpty(ucbStLK.Text) Then
                     RowTA("StckLohnKosten") = 0
                 Else
                     RowTA("StckLohnKosten") = CDbl(ucbStLK.Text)
@@ -274,7 +274,7 @@ Partial Public Class formVork
 
 
             If IsNothing(ucbArbeiter.Value) Then
-                If IsNothing(ucbArbeiter.Text) Then
+                If String.IsNullOrEmpty(ucbArbeiter.Text) Then
                     RowTA("ZeitArbZeit") = 0
                 Else
                     RowTA("ZeitArbZeit") = CDbl(ucbArbeiter.Text)
@@ -285,7 +285,7 @@ Partial Public Class formVork
             RowTA("ZeitMSZeit") = uneMS.Value
 
             If IsNothing(ucbAnzahl.Value) Then
-                If IsNothing(ucbAnzahl.Text) Then
+                If String.IsNullOrEmpty(ucbAnzahl.Text) Then
                     RowTA("ZeitLeistungMaschine") = 0
                 Else
                     RowTA("ZeitLeistungMaschine") = CDbl(ucbAnzahl.Text)
@@ -436,7 +436,7 @@ Partial Public Class formVork
             Else
                 intTAIndex = ugrTA.ActiveRow.Index
             End If
-        Else
+        ElseIf intTAIndex >= 0 Then
             ' With no active row, the last stored sub-task is reactivated.
             ugrTA.Rows(intTAIndex).Activate()
         End If
@@ -560,9 +560,13 @@ Partial Public Class formVork
             lblBezug.Text = ucbLZ.ActiveRow.Cells("BezugEinheit").Value
             ucbLEH.Value = ucbLZ.ActiveRow.Cells("EinheitZeitID").Value
             ucbAnzahl.PerformAction(UltraComboAction.FirstRow) 'ersten Eintrag auswählen und Spaltenbreite einstellen
-            ucbAnzahl.Value = ucbAnzahl.ActiveRow.Cells("WertLeistungMaschine").Value '      Leistung
+            If ucbAnzahl.ActiveRow IsNot Nothing Then
+                ucbAnzahl.Value = ucbAnzahl.ActiveRow.Cells("WertLeistungMaschine").Value '      Leistung
+            End If
             ucbArbeiter.PerformAction(UltraComboAction.FirstRow)
-            ucbArbeiter.Value = ucbArbeiter.ActiveRow.Cells("WertArbeiter").Value
+            If ucbArbeiter.ActiveRow IsNot Nothing Then
+                ucbArbeiter.Value = ucbArbeiter.ActiveRow.Cells("WertArbeiter").Value
+            End If
         End If
 
     End Sub
