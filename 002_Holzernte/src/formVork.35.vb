@@ -339,10 +339,9 @@ Partial Public Class formVork
                     .BegrenzungArtID = CShort(ucbBegr.Value)
                 End If
 
-                ' If ucbHKSB is empty, the value is 0 whatever ucbBegr holds. Otherwise it comes
-                ' from ucbHKSB when ucbBegr is 3, and from nudBHD in every other case, including
-                ' an empty ucbBegr.
-                If IsNothing(ucbHKSB.Value) Then
+                ' If ucbBegr is 3, the value comes from ucbHKSB, or is 0 when ucbHKSB is empty.
+                ' It comes from nudBHD in every other case, including an empty ucbBegr.
+                If CInt(ucbBegr.Value) = 3 AndAlso IsNothing(ucbHKSB.Value) Then
                     .BegrenzungWert = 0
 
                 ElseIf CInt(ucbBegr.Value) = 3 Then
