@@ -185,6 +185,7 @@ Partial Public Class formVork
                 sqlcmd.CommandText = strsql
                 sqlcmd.ExecuteNonQuery()
 
+                Dim lstBaKopiert As New List(Of Integer)
                 While reader.Read() = True
                     intBA = reader.GetValue(1)
                     intKoll = reader.GetValue(2)
@@ -293,22 +294,26 @@ Partial Public Class formVork
                     sqlcmd.ExecuteNonQuery()
 
                     ' Änderungen M6 2011/3
+                    ' Baumart-bezogene Zuschläge nur einmal je Baumart kopieren
+                    If Not lstBaKopiert.Contains(intBA) Then
 
-                    strsql = "INSERT INTO M6ZuschlagBaumESTuKSV ( IDHieb, IDTeilarbeit, IDBa, Entrindet, Hoehenstufe, SummeZuschlagB )" &
-                    " SELECT " & CStr(inthieb) & ", M6ZuschlagBaumESTuKSV.IDTeilarbeit, M6ZuschlagBaumESTuKSV.IDBa, M6ZuschlagBaumESTuKSV.Entrindet, M6ZuschlagBaumESTuKSV.Hoehenstufe, M6ZuschlagBaumESTuKSV.SummeZuschlagB" &
-                    " FROM M6ZuschlagBaumESTuKSV" &
-                    " WHERE ((M6ZuschlagBaumESTuKSV.IDHieb = " & CStr(intquelle) & ") AND (M6ZuschlagBaumESTuKSV.IDBa= " & CStr(intBA) & ")) ;"
-                    sqlcmd.CommandText = strsql
-                    sqlcmd.ExecuteNonQuery()
+                        strsql = "INSERT INTO M6ZuschlagBaumESTuKSV ( IDHieb, IDTeilarbeit, IDBa, Entrindet, Hoehenstufe, SummeZuschlagB )" &
+                        " SELECT " & CStr(inthieb) & ", M6ZuschlagBaumESTuKSV.IDTeilarbeit, M6ZuschlagBaumESTuKSV.IDBa, M6ZuschlagBaumESTuKSV.Entrindet, M6ZuschlagBaumESTuKSV.Hoehenstufe, M6ZuschlagBaumESTuKSV.SummeZuschlagB" &
+                        " FROM M6ZuschlagBaumESTuKSV" &
+                        " WHERE ((M6ZuschlagBaumESTuKSV.IDHieb = " & CStr(intquelle) & ") AND (M6ZuschlagBaumESTuKSV.IDBa= " & CStr(intBA) & ")) ;"
+                        sqlcmd.CommandText = strsql
+                        sqlcmd.ExecuteNonQuery()
 
-                    ' KW LM                                                                                    M6ZuschlagBaumWV
-                    strsql = "INSERT INTO M6ZuschlagBaumWV ( IDHieb, IDTeilarbeit, IDBa, Kurzholz, Vermessen )" &
-                        " SELECT " & CStr(inthieb) & ", M6ZuschlagBaumWV.IDTeilarbeit, M6ZuschlagBaumWV.IDBa, " &
-                                    " M6ZuschlagBaumWV.Kurzholz, M6ZuschlagBaumWV.Vermessen" &
-                        " FROM M6ZuschlagBaumWV" &
-                        " WHERE ((M6ZuschlagBaumWV.IDHieb = " & CStr(intquelle) & ") AND (M6ZuschlagBaumWV.IDBa = " & CStr(intBA) & ")) ;"
-                    sqlcmd.CommandText = strsql
-                    sqlcmd.ExecuteNonQuery()
+                        ' KW LM                                                                                    M6ZuschlagBaumWV
+                        strsql = "INSERT INTO M6ZuschlagBaumWV ( IDHieb, IDTeilarbeit, IDBa, Kurzholz, Vermessen )" &
+                            " SELECT " & CStr(inthieb) & ", M6ZuschlagBaumWV.IDTeilarbeit, M6ZuschlagBaumWV.IDBa, " &
+                                        " M6ZuschlagBaumWV.Kurzholz, M6ZuschlagBaumWV.Vermessen" &
+                            " FROM M6ZuschlagBaumWV" &
+                            " WHERE ((M6ZuschlagBaumWV.IDHieb = " & CStr(intquelle) & ") AND (M6ZuschlagBaumWV.IDBa = " & CStr(intBA) & ")) ;"
+                        sqlcmd.CommandText = strsql
+                        sqlcmd.ExecuteNonQuery()
+                        lstBaKopiert.Add(intBA)
+                    End If
 
 
 
