@@ -42,7 +42,7 @@ Partial Public Class formVork
             ' and IDs show the same harvests.
             ucbHieb.DisplayLayout.Bands(0).ColumnFilters("Jahr").FilterConditions.Clear()
             ucbHiebID.DisplayLayout.Bands(0).ColumnFilters("Jahr").FilterConditions.Clear()
-            If Not txtJahr.Text Is Nothing Then
+            If Not String.IsNullOrEmpty(txtJahr.Text) Then
                 ucbHieb.DisplayLayout.Bands(0).ColumnFilters("Jahr").FilterConditions.Add(FilterComparisionOperator.Equals, txtJahr.Text)
                 ucbHiebID.DisplayLayout.Bands(0).ColumnFilters("Jahr").FilterConditions.Add(FilterComparisionOperator.Equals, txtJahr.Text)
             End If
@@ -142,7 +142,7 @@ Partial Public Class formVork
             Windows.Forms.Cursor.Current = Cursors.WaitCursor
             ' The checks run in input order: year, then office, then authority. Only the first
             ' missing value is reported.
-            If txtJahr.Text Is Nothing Then
+            If String.IsNullOrEmpty(txtJahr.Text) Then
                 MsgBox("Bitte geben Sie ein Forstwirtschaftsjahr ein!")
                 Exit Sub
             ElseIf ucbAdr.Value Is Nothing Then
