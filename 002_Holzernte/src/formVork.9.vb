@@ -52,13 +52,13 @@ Partial Public Class formVork
                     End If
                 End If
             End If
-            ' This runs for every survey type, not only sampling. CInt rounds to a whole number,
-            ' so M2_Groesse always gets an integer. decStpr stays 0 when the form is neither 1 nor
+            ' This runs for every survey type, not only sampling. CDec keeps fractional sizes,
+            ' so M2_Groesse gets the value as entered. decStpr stays 0 when the form is neither 1 nor
             ' 2.
             If CInt(ucbForm.Value) = 1 Then
-                decStpr = CInt(ucbRadius.Value)
+                decStpr = CDec(ucbRadius.Value)
             ElseIf CInt(ucbForm.Value) = 2 Then
-                decStpr = CInt(ucbFlaeche.Value)
+                decStpr = CDec(ucbFlaeche.Value)
             End If
             ' An optimisation type is demanded only when sort type 2 is chosen.
             If CInt(ucbDefSort.Value) = 2 Then
@@ -74,21 +74,21 @@ Partial Public Class formVork
             intchecked = intFalse
             ' OleDb ignores parameter names and binds `?` strictly by position. The AddWithValue
             ' calls below must stay in the same order as the placeholders in this text.
-            strsql = ("UPDATE M1HiebID SET " & "Variante = ?, " & "VarInfo = ?, " & "EinKZ = 1, Betriebsklasse = ?, " & "Distr = ?" & ", Abt = ?, Be = ?, " & "Revier = ?, " & "Teilflaeche = ?, " & "IDKalkulationsart = 1, " & "DringID = ?, " & "NutzartID = ?, " & "Hiebsflaeche_ha = '")
+            strsql = ("UPDATE M1HiebID SET " & "Variante = ?, " & "VarInfo = ?, " & "EinKZ = 1, Betriebsklasse = ?, " & "Distr = ?" & ", Abt = ?, Be = ?, " & "Revier = ?, " & "Teilflaeche = ?, " & "IDKalkulationsart = 1, " & "DringID = ?, " & "NutzartID = ?, " & "Hiebsflaeche_ha = ")
             ' The area and size values are written into the SQL text, not passed as parameters.
             ' Concatenating a Decimal uses the current culture, so a German setting yields a
             ' comma.
             If strDBTyp = "Access" Then
-                strsql = strsql & nudHbsfl.Value & "'"
+                strsql = strsql & "'" & nudHbsfl.Value & "'"
             Else
                 ' Outside Access, REPLACE turns the decimal comma into a point. For example, 2,5
                 ' is sent as ' 2,5' and becomes ' 2.5'; the leading space comes from the literal.
                 strsql = strsql & " REPLACE (' " & nudHbsfl.Value & "',',','.') "
             End If
-            strsql = strsql & ", M2_ErhebungsArtID = ?, M2_StichprobeFormID = ?, M2_AnzProbe = ?, M2_Groesse = '"
+            strsql = strsql & ", M2_ErhebungsArtID = ?, M2_StichprobeFormID = ?, M2_AnzProbe = ?, M2_Groesse = "
 
             If strDBTyp = "Access" Then
-                strsql = strsql & decStpr & "'"
+                strsql = strsql & "'" & decStpr & "'"
             Else
                 strsql = strsql & " REPLACE (' " & decStpr & "',',','.') "
             End If
@@ -133,6 +133,7 @@ Partial Public Class formVork
     ''' </summary>
     Private Function loadEnergieholz() As Boolean
         Try
+            loadEnergieholz = True
             ' The table is cleared, not removed, so the grid keeps the same DataTable. Fill
             ' appends or merges by key, so without Clear the rows of the previously selected
             ' harvest would remain.
@@ -162,6 +163,7 @@ Partial Public Class formVork
             ugrEnergie.DataSource = dsvork.Tables("M4EnergieholzNutzung")
         Catch ex As Exception
             MsgBox(ex.Message)
+            loadEnergieholz = False
         Finally
             Cursor.Current = Cursors.Default
         End Try
