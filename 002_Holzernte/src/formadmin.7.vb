@@ -220,9 +220,11 @@ Partial Public Class formadmin
                 End If
             End If
         Catch ex As Exception
-            ' When opening or querying fails, the error text is shown and e.Cancel stays False, so
-            ' the new Standard value is committed unchecked.
+            ' When opening or querying fails, the error text is shown and the edit is cancelled, so
+            ' no Standard value is committed unchecked.
             MsgBox(ex.Message)
+            e.Cancel = True
+            If clsDB.reader IsNot Nothing AndAlso Not clsDB.reader.IsClosed Then clsDB.reader.Close()
         End Try
 
     End Sub
