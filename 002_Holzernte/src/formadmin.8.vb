@@ -126,10 +126,11 @@ Partial Public Class formadmin
     ''' keeps the cell's previous value. Exactly 100 is accepted.
     ''' </summary>
     Private Sub ugrBaumzu_BeforeCellUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeCellUpdateEventArgs) Handles ugrBaumzu.BeforeCellUpdate
+        Dim dblWert As Double
         If e.Cell.Column.Key = "WassergehaltLutro_PZ" Then
             ' The cell text is converted to a number for this comparison, so the check sees what
             ' the user typed rather than the committed value.
-            If e.Cell.Text > 100.0 Then
+            If Not Double.TryParse(e.Cell.Text, dblWert) OrElse dblWert > 100.0 Then
                 strmessage = "Der Wassergehalt Lutro darf 100 % nicht übersteigen!"
                 MsgBox(strmessage, MsgBoxStyle.Critical, "Achtung")
                 e.Cancel = True
@@ -137,7 +138,7 @@ Partial Public Class formadmin
         End If
         If e.Cell.Column.Key = "WassergehaltFrisch_PZ" Then
             ' Same rule for the fresh water content. Each check runs only for its own column key.
-            If e.Cell.Text > 100.0 Then
+            If Not Double.TryParse(e.Cell.Text, dblWert) OrElse dblWert > 100.0 Then
                 strmessage = "Der Wassergehalt Frisch darf 100 % nicht übersteigen!"
                 MsgBox(strmessage, MsgBoxStyle.Critical, "Achtung")
                 e.Cancel = True
