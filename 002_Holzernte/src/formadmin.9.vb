@@ -422,22 +422,26 @@ Partial Public Class formadmin
 
 
     ''' <summary>
-    ''' Only the first selected row is checked, and its first cell is compared as a string with
+    ''' Each selected row is checked, and its first cell is compared as a string with
     ''' strpbIDFStaat and then strpbIDWStaat. Setting e.Cancel stops the whole delete, including any
     ''' other selected rows. If that cell is null, CStr throws, the catch only shows the message,
     ''' and the delete is not cancelled.
     ''' </summary>
     Private Sub ugrStaat_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles ugrStaat.BeforeRowsDeleted
         Try
-            If CStr(e.Rows(0).Cells(0).Value) = strpbIDFStaat Then
-                strmessage = "Sie versuchen den aktuellen Initialisierungs-Staat zu löschen. " & vbCrLf & "                   Das ist nicht möglich!      "
-                MsgBox(strmessage, MsgBoxStyle.Critical, "Achtung")
-                e.Cancel = True
-            ElseIf CStr(e.Rows(0).Cells(0).Value) = strpbIDWStaat Then
-                strmessage = "Sie versuchen den aktuellen Initialisierungs-Waldort-Staat zu löschen. " & vbCrLf & "                     Das ist nicht möglich!      "
-                MsgBox(strmessage, MsgBoxStyle.Critical, "Achtung")
-                e.Cancel = True
-            End If
+            For Each row As UltraGridRow In e.Rows
+                If CStr(row.Cells(0).Value) = strpbIDFStaat Then
+                    strmessage = "Sie versuchen den aktuellen Initialisierungs-Staat zu löschen. " & vbCrLf & "                   Das ist nicht möglich!      "
+                    MsgBox(strmessage, MsgBoxStyle.Critical, "Achtung")
+                    e.Cancel = True
+                    Exit For
+                ElseIf CStr(row.Cells(0).Value) = strpbIDWStaat Then
+                    strmessage = "Sie versuchen den aktuellen Initialisierungs-Waldort-Staat zu löschen. " & vbCrLf & "                     Das ist nicht möglich!      "
+                    MsgBox(strmessage, MsgBoxStyle.Critical, "Achtung")
+                    e.Cancel = True
+                    Exit For
+                End If
+            Next
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -452,15 +456,19 @@ Partial Public Class formadmin
     Private Sub ugrBL_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles ugrBL.BeforeRowsDeleted
 
         Try
-            If CInt(e.Rows(0).Cells(0).Value) = intpbIDFBL Then
-                strmessage = "Sie versuchen das aktuelle Initialisierungs-Bundesland zu löschen. " & vbCrLf & "                   Das ist nicht möglich!      "
-                MsgBox(strmessage, MsgBoxStyle.Critical, "Achtung")
-                e.Cancel = True
-            ElseIf CInt(e.Rows(0).Cells(0).Value) = intpbIDWBL Then
-                strmessage = "Sie versuchen das aktuelle Initialisierungs-Waldort-Bundesland zu löschen. " & vbCrLf & "                     Das ist nicht möglich!      "
-                MsgBox(strmessage, MsgBoxStyle.Critical, "Achtung")
-                e.Cancel = True
-            End If
+            For Each row As UltraGridRow In e.Rows
+                If CInt(row.Cells(0).Value) = intpbIDFBL Then
+                    strmessage = "Sie versuchen das aktuelle Initialisierungs-Bundesland zu löschen. " & vbCrLf & "                   Das ist nicht möglich!      "
+                    MsgBox(strmessage, MsgBoxStyle.Critical, "Achtung")
+                    e.Cancel = True
+                    Exit For
+                ElseIf CInt(row.Cells(0).Value) = intpbIDWBL Then
+                    strmessage = "Sie versuchen das aktuelle Initialisierungs-Waldort-Bundesland zu löschen. " & vbCrLf & "                     Das ist nicht möglich!      "
+                    MsgBox(strmessage, MsgBoxStyle.Critical, "Achtung")
+                    e.Cancel = True
+                    Exit For
+                End If
+            Next
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
