@@ -510,8 +510,8 @@ Partial Public Class formstamm
             ugrGutIL.Focus()
             btnIL.Hide()
 
-            ' The last row is activated only when the grid holds more than one row.
-            If ugrGute.Rows.Count > 1 Then
+            ' The last row is activated whenever the grid holds at least one row.
+            If ugrGute.Rows.Count > 0 Then
                 lib_ultragrid.rowakt = ugrGute.Rows(ugrGute.Rows.Count - 1)
                 ugrGute.ActiveRow = lib_ultragrid.rowakt
                 ugrGute.ActiveRow.RefreshSortPosition()
