@@ -411,7 +411,7 @@ Partial Public Class formstamm
                 ucbeLMax.Value = RowSorti.Item("LaengeMax_m")
                 ' The next-section grade is offered only for type 1 with a maximum length over 8
                 ' m. For example, 8 stays locked and 8.5 unlocks.
-                If CSng(RowSorti.Item("LaengeMax_m")) > 8 And CShort(ucbHKSSort.Value) = 1 Then
+                If Not IsDBNull(RowSorti.Item("LaengeMax_m")) AndAlso CSng(RowSorti.Item("LaengeMax_m")) > 8 And CShort(ucbHKSSort.Value) = 1 Then
                     ucbgutnSTH.Enabled = True
                     lblgutn.Enabled = True
                 Else
@@ -447,7 +447,11 @@ Partial Public Class formstamm
                     txtBemerk.Text = RowSorti.Item("Bemerkung")
                 End If
                 'Reset the first guete and last guete
-                intfirstgut = ucbSorti.ActiveRow.Cells("GueteVonID").Value 'für Changqualityinput, Tabelle GueteKlasse
+                If IsDBNull(ucbSorti.ActiveRow.Cells("GueteVonID").Value) Then
+                    intfirstgut = 0
+                Else
+                    intfirstgut = ucbSorti.ActiveRow.Cells("GueteVonID").Value 'für Changqualityinput, Tabelle GueteKlasse
+                End If
                 ' A missing upper grade becomes 0, the same as an empty combo on save.
                 If IsDBNull(ucbSorti.ActiveRow.Cells("GueteBisID").Value) Then
                     intlastgut = 0
