@@ -34,8 +34,8 @@ Partial Public Class formstamm
             MsgBox("Bitte geben Sie einen numerischen Wert ein!", MsgBoxStyle.OkOnly)
             ucbeLMax.Focus()
         Else
-            ' The checks only run while the editor is still in edit mode.
-            If ucbeLMax.Editor.IsInEditMode = True Then
+            ' The checks run once the editor has left edit mode.
+            If ucbeLMax.Editor.IsInEditMode = False Then
                 If CSng(ucbeLMax.Value) > 8 And CShort(ucbHKSSort.Value) = 1 Then
                     ucbgutnSTH.Enabled = True
                     lblgutn.Enabled = True
@@ -439,6 +439,7 @@ Partial Public Class formstamm
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            Return True
         Finally
             reader.Close()
         End Try
@@ -464,6 +465,7 @@ Partial Public Class formstamm
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            Return True
         Finally
             reader.Close()
         End Try
@@ -509,8 +511,10 @@ Partial Public Class formstamm
             lblZmincm.Hide()
             lblzugmin.Hide()
         Else
-            uneLZugMincm.Show()
-            lblZmincm.Show()
+            If IsNothing(ucbHKSSort.ActiveRow) OrElse CInt(ucbHKSSort.ActiveRow.Cells("ZugBezGrID").Value) = 1 Then
+                uneLZugMincm.Show()
+                lblZmincm.Show()
+            End If
             lblzugmin.Show()
         End If
     End Sub

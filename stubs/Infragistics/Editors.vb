@@ -114,7 +114,10 @@ Namespace Infragistics.Win.UltraWinEditors
         End Sub
 
         Protected Overrides Sub OnLeave(e As EventArgs)
+            ' Edit mode has ended when AfterExitEditMode is raised, though the control still holds the focus.
+            Editor.Owner = Nothing
             RaiseEvent AfterExitEditMode(Me, EventArgs.Empty)
+            Editor.Owner = Me
             MyBase.OnLeave(e)
         End Sub
     End Class
