@@ -9,7 +9,7 @@ Partial Public Class formstamm
 #Region "Forstamt"
 
     ''' <summary>
-    ''' Only the first row of the deletion batch is checked. Setting Cancel stops every row in the
+    ''' Every row of the deletion batch is checked. Setting Cancel stops every row in the
     ''' batch from being deleted.
     ''' </summary>
     Private Sub ugrForst_BeforeRowsDeleted(sender As Object, e As BeforeRowsDeletedEventArgs) Handles ugrForst.BeforeRowsDeleted
@@ -17,12 +17,14 @@ Partial Public Class formstamm
 
             ' Assumes cell 0 holds the forestry office ID. A DBNull there makes CInt throw, and
             ' the Catch below only shows the message.
-            If CInt(e.Rows(0).Cells(0).Value) = intpbIDFHerkunft Then
-                strmessage = "Sie versuchen das aktuelle Initialisierungs-Forstamt zu löschen. " & vbCrLf & "                      Das ist nicht möglich!      "
-                MsgBox(strmessage, MsgBoxStyle.Critical, "Achtung")
-                e.Cancel = True
-                Exit Sub
-            End If
+            For Each row As UltraGridRow In e.Rows
+                If CInt(row.Cells(0).Value) = intpbIDFHerkunft Then
+                    strmessage = "Sie versuchen das aktuelle Initialisierungs-Forstamt zu löschen. " & vbCrLf & "                      Das ist nicht möglich!      "
+                    MsgBox(strmessage, MsgBoxStyle.Critical, "Achtung")
+                    e.Cancel = True
+                    Exit Sub
+                End If
+            Next
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -125,8 +127,8 @@ Partial Public Class formstamm
             If CInt(ucbLohnform.Value) = 2 Then
                 grpDuV.Show()
             Else
-                ' Needs a selected row in ucbTA. Nothing here throws, and this method has no Try.
-                If Not CBool(ucbTA.ActiveRow.Cells("Motormanuell").Value) Then
+                ' Uses the selected row in ucbTA; without one grpRotte stays hidden.
+                If ucbTA.ActiveRow IsNot Nothing AndAlso Not CBool(ucbTA.ActiveRow.Cells("Motormanuell").Value) Then
                     grpRotte.Show()
                 End If
             End If
@@ -327,8 +329,9 @@ Partial Public Class formstamm
             grpZeitlohn.Show()
             grpStckLohn.Hide()
             grpEST.Hide()
-            ' Needs a selected row in ucbTA; there is no Nothing check here.
-            If CBool(ucbTA.ActiveRow.Cells("Motormanuell").Value) = CBool(clsDB.intFalse) Then
+            ' Uses the selected row in ucbTA; without one the Sach groups stay as they are.
+            If ucbTA.ActiveRow Is Nothing Then
+            ElseIf CBool(ucbTA.ActiveRow.Cells("Motormanuell").Value) = CBool(clsDB.intFalse) Then
                 grpSachMan.Show()
                 grpSachMot.Hide()
             Else
