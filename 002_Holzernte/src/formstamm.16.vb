@@ -303,9 +303,8 @@ Partial Public Class formstamm
                 btnExceltbpgArbeit.Enabled = True
 
                 'neue TA-Verfahren selektieren
-                If ugrTA.Rows.Count > 1 Then
-                    ' The last grid row is taken to be the new sub-task. With only one row, no row
-                    ' is activated here.
+                If ugrTA.Rows.Count > 0 Then
+                    ' The last grid row is taken to be the new sub-task.
                     rowakt = ugrTA.Rows(ugrTA.Rows.Count - 1)
                     ugrTA.ActiveRow = rowakt
                     ugrTA.ActiveRow.RefreshSortPosition()
