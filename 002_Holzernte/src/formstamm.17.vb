@@ -130,6 +130,8 @@ Partial Public Class formstamm
             nudArbp.Enabled = False
             nudMSm.Enabled = False
             nudMSp.Enabled = False
+            lblESTWZGeldfakt.Enabled = False
+            uneESTWZGFakt.Enabled = False
 
             'STAED
             If CInt(ucbTA.Value) = 30 And CInt(ucbTarif.Value) = 10 Then
