@@ -31,19 +31,20 @@ Partial Public Class formstamm
             If blnedit Or blneditsort Then
                 If tbctrlstamm.SelectedTab.Name <> tbpg1.Name Then
                     strmessage = " Wollen Sie den Editiervorgang abbrechen ? "
-                    ' msgbres is not reset in this handler. When no prompt is shown, Case 1 and
-                    ' Case 4 below read the answer given to an earlier prompt.
+                    ' msgbres is reset only when no edit is pending. When an edit is pending but no
+                    ' prompt is shown, Case 1 and Case 4 below read the answer given to the earlier prompt.
                     msgbres = MsgBox(strmessage, vbYesNo, "Achtung")
 
                     If msgbres = vbYes Then 'Eingabe abbrechen
 
-                        ' Only one flag is cleared per answer. If both are set, blnedit stays True
-                        ' after the sort edit is cancelled.
+                        ' Cancelling clears both flags, so blnedit is also cleared when the sort
+                        ' edit is cancelled.
                         If blneditsort Then 'setzen Variable
 
                             btnnewtbpgbassort.Enabled = True
                             ucbSorti.Enabled = True
                             blneditsort = False
+                            blnedit = False
 
                         Else
                             blnedit = False
@@ -76,6 +77,8 @@ Partial Public Class formstamm
                         End Select
                     End If
                 End If
+            Else
+                msgbres = vbYes
             End If
 
             Select Case tbctrlstamm.SelectedIndex
@@ -311,6 +314,7 @@ Partial Public Class formstamm
 
             'gesamter Inhalt Tab Sortimente neu anziehen
             fillgutKoll()
+            blnedit = False
 
         Catch excError As Exception
 
@@ -318,10 +322,9 @@ Partial Public Class formstamm
 
         Finally
 
-            ' Finally also runs on every Exit Sub above, so the cursor is reset and blnedit is
-            ' cleared even when the check or a save fails.
+            ' Finally also runs on every Exit Sub above, so the cursor is reset even when the
+            ' check or a save fails.
             Cursor.Current = Cursors.Default
-            blnedit = False
 
         End Try
 
