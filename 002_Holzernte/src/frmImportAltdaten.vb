@@ -74,6 +74,7 @@ Public Class frmImportAltdaten
     Private Sub txtOrdner_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOrdner.TextChanged
 
         Call InitPruefeHiebe()
+        oImport = Nothing
 
         ' The label only warns; the buttons still run when HIEB.MDB is missing.
         If Not My.Computer.FileSystem.FileExists(txtOrdner.Text & "\HIEB.MDB") Then
@@ -243,8 +244,8 @@ Public Class frmImportAltdaten
 
             If clsGlobal.cnnDbHieb IsNot Nothing Then
 
-                ' The importer from the last harvest import is reused. After a check only, oImport
-                ' is Nothing, and a new importer is created for the folder in txtOrdner.
+                ' The importer from the last harvest import is reused. After a check only or a change of
+                ' the folder, oImport is Nothing, and a new importer is created for the folder in txtOrdner.
                 If Me.oImport IsNot Nothing Then
                     oImportAltdaten = Me.oImport
                 Else
