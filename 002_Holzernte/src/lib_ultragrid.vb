@@ -110,7 +110,7 @@ Module lib_ultragrid
             MsgBox(x.Message)
 
             ds.Tables(strtabelle).RejectChanges()
-            If grid.Rows.Count > 1 Then
+            If grid.Rows.Count > 1 AndAlso rowakt IsNot Nothing Then
                 rowakt.Expanded = True
             End If
             dbupdateDGV = False
