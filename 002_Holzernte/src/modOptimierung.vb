@@ -59,7 +59,7 @@ Module modOptimierung
 
             For p = arrLaenge.Length - 1 To 0 Step -1
 
-                strFilter = "Laenge_cm = " & arrLaenge(p).ToString & " and Wert > 0 "
+                strFilter = "Laenge_cm = " & arrLaenge(p).ToString & " and Wert > 0 and IDHieb = " & Key.IdHieb.ToString & " and IDBa = " & Key.IdBa.ToString & " and IDKollektiv = " & Key.IdKollektiv.ToString
                 strSort = "Wert DESC, GueteBisID ASC, DmMin_mm ASC, DzMin_mm ASC"
                 ' OriginalRows also returns rows marked Deleted after their lot was closed, which
                 ' is why each row's state is checked below.
@@ -223,6 +223,8 @@ Module modOptimierung
                 p = p + shtLaenge_cm - 1
                 obaum.HoeheAkt = shtHoehe_cm * 0.01
 
+            Else
+                Exit For
             End If
 
         Next
@@ -318,8 +320,9 @@ Module modOptimierung
     End Function
 
     ''' <summary>
-    ''' Reads the existing M5LosWertAuftrag rows for the Hieb, appends one order row per length and
-    ''' lot value, and writes the new rows back through the adapter.
+    ''' Reads the M5LosWertAuftrag layout, leaves out the rows already stored for the Hieb (they stay
+    ''' in the table), appends one order row per length and lot value, and writes the new rows back
+    ''' through the adapter.
     ''' </summary>
     Public Function FnGetAuftragsListe(ByVal AktuellerKey As clsGlobal.stcKeyKollektiv, ByVal shtHiebOptimierungsArtID As Short) As System.Data.DataTable
         Dim tblLosWert, tblLosWertNachHKS As System.Data.DataTable
@@ -355,6 +358,7 @@ Module modOptimierung
         DeleteCommand.Value = AktuellerKey.IdHieb
         dt = New DataTable
         da.Fill(dt)
+        dt.Clear()
 
 
         Select Case shtHiebOptimierungsArtID
@@ -448,6 +452,8 @@ Module modOptimierung
                             shtAnzahlAuftraege = (sngLMax_cm - sngLMin_cm) / sngLRund_cm + 1
                         ElseIf sngLMax_cm = sngLMin_cm Then
                             shtAnzahlAuftraege = 1
+                        Else
+                            shtAnzahlAuftraege = 0
                         End If
 
                         If shtAnzahlAuftraege > 0 And bolPruefeLaengeNachMindestlaenge = True Then
@@ -823,7 +829,7 @@ Module modOptimierung
                     ' Merged pieces with different grades are marked -1.
                     If sortMe.Guete <> oSort.Guete Then sortMe.Guete = -1
 
-                    arlSchnittstueckListe.Insert(arlSchnittstueckListe.Count - 1, sortMe)
+                    arlSchnittstueckListe.Add(sortMe)
                     arlSchnittstueckListe.TrimToSize()
                 Else
                     arlSchnittstueckListe.Add(oSort) 'als Klammerstamm anlegen
