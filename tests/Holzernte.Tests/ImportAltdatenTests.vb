@@ -134,4 +134,13 @@ Public Class ImportAltdatenTests
         Assert.Equal(2, Anzahl("Vor6Teilarbeit WHERE IDHerkunft = 71 AND IDVerfahren = 3 AND LohnformID = 1 AND BaID = 71"))
     End Sub
 
+    <Fact>
+    Public Sub VorgabepreisBehaeltDenKaeuferUndDieBemerkung()
+        Sqlite(Path.Combine(Altdaten, "FORSTAMT.MDB"), "UPDATE Holzpreise SET Bemerkung = 'Rahmenvertrag' WHERE Ba = 91")
+        Ctl(Of TabControl)("tabImportHE71").SelectedIndex = 1
+        Ctl(Of CheckBox)("cbxHolzPreise").Checked = True
+        Klicke("pbtImportVorgabe")
+        Assert.Equal("Säge Nord|Rahmenvertrag", Wert("SELECT Kaeufer || '|' || IFNULL(Bemerkung, '') FROM Vor5Holzpreise WHERE BaID = 71 AND HerkunftID = 71"))
+    End Sub
+
 End Class
