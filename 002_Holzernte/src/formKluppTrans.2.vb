@@ -242,7 +242,7 @@ Doitagain:
                     uddHieb.DisplayLayout.Bands(0).ColumnFilters("IDHerkunft").FilterConditions.Clear()
                     uddHieb.DisplayLayout.Bands(0).ColumnFilters("IDFBNummer").FilterConditions.Clear()
 
-                    If Not ugrKlupp.ActiveRow.Cells("Jahr").Text Is DBNull.Value Then
+                    If Not String.IsNullOrEmpty(ugrKlupp.ActiveRow.Cells("Jahr").Text) Then
                         uddHieb.DisplayLayout.Bands(0).ColumnFilters("Jahr").FilterConditions.Add(FilterComparisionOperator.Equals, ugrKlupp.ActiveRow.Cells("Jahr").Text)
                     End If
                     If Not ugrKlupp.ActiveRow.Cells("IDHerkunft").Value Is DBNull.Value Then
