@@ -141,6 +141,17 @@ Public Class KluppeTests
     End Sub
 
     <Fact>
+    Public Sub ZweiteUebertragungErhaeltEinenNeuenNamen()
+        Dim strErster As String = Empfange()
+        ' The proposed name holds the time to the second.
+        Threading.Thread.Sleep(1100)
+        Dim strZweiter As String = Empfange()
+        Assert.NotEqual(strErster, strZweiter)
+        Assert.Equal(File.ReadAllText(Beispiel), File.ReadAllText(Path.Combine(Import, strErster)))
+        Assert.Equal(File.ReadAllText(Beispiel), File.ReadAllText(Path.Combine(Import, strZweiter)))
+    End Sub
+
+    <Fact>
     Public Sub LeereUebertragungWirdGemeldet()
         File.WriteAllText(Path.Combine(Ordner, "KluppSpeicher.txt"), "")
         Dim Texte = Klicke("btnKluppexe")
