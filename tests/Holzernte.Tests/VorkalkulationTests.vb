@@ -167,6 +167,20 @@ Public Class VorkalkulationTests
     End Sub
 
     <Fact>
+    Public Sub StichprobeSpeichertDenKreisradiusUngerundet()
+        Assert.Empty(Oeffne())
+        Dim intHieb As Integer = NeuerHieb(9)
+        ' A sample of circles with the shipped radius of 12.62 m.
+        Combo("ucbErh").Value = 2
+        DirectCast(Teil(frm, "nudHbsfl"), NumericUpDown).Value = 2
+        Combo("ucbForm").Value = 1
+        DirectCast(Teil(frm, "uceAnzahl"), Infragistics.Win.UltraWinEditors.UltraComboEditor).Value = 5
+        Combo("ucbRadius").Value = 12.62F
+        Assert.Empty(Klicke("btnSavetbpgVorkInfo"))
+        Assert.Equal("2|1|5|12.62", Wert("SELECT M2_ErhebungsArtID, M2_StichprobeFormID, M2_AnzProbe, ROUND(M2_Groesse, 2) FROM M1HiebID WHERE IDHieb = " & intHieb))
+    End Sub
+
+    <Fact>
     Public Sub HiebKopieren()
         Assert.Empty(Oeffne())
         Dim intHieb As Integer = HiebMitBestand(7)
