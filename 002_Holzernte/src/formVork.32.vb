@@ -71,7 +71,7 @@ Partial Public Class formVork
                 RowTA("BegrenzungsartID") = ucbBegr.Value
             End If
 
-            If IsNothing(ucbHKSB.Value) Then
+            If CInt(ucbBegr.Value) = 3 AndAlso IsNothing(ucbHKSB.Value) Then
                 RowTA("Begrenzung") = 0
             Else
                 ' Limitation type 3 takes the combo value and every other type takes nudBHD. An
