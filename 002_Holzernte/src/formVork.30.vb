@@ -98,8 +98,8 @@ Partial Public Class formVork
         grpDuV.Show()
       Else
         ' grpRotte only appears for own crews on a wage model other than 2 when the task is not
-        ' motor-manual. On this path ucbTA must have an active row.
-        If CBool(ucbTA.ActiveRow.Cells("Motormanuell").Value) = CBool(clsDB.intFalse) Then
+        ' motor-manual. Without an active row in ucbTA it stays hidden.
+        If ucbTA.ActiveRow IsNot Nothing AndAlso CBool(ucbTA.ActiveRow.Cells("Motormanuell").Value) = CBool(clsDB.intFalse) Then
           grpRotte.Show()
         End If
       End If
@@ -329,8 +329,9 @@ Partial Public Class formVork
       grpZeitlohn.Show()
       grpStckLohn.Hide()
       grpEST.Hide()
-      ' Reads ucbTA.ActiveRow, so a task must be selected before the wage model.
-      If CBool(ucbTA.ActiveRow.Cells("Motormanuell").Value) = CBool(clsDB.intFalse) Then
+      ' Reads ucbTA.ActiveRow; without a selected task the Sach groups stay as they are.
+      If ucbTA.ActiveRow Is Nothing Then
+      ElseIf CBool(ucbTA.ActiveRow.Cells("Motormanuell").Value) = CBool(clsDB.intFalse) Then
         grpSachMan.Show()
         grpSachMot.Hide()
       Else
