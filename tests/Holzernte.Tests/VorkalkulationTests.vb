@@ -339,6 +339,19 @@ Public Class VorkalkulationTests
     End Sub
 
     <Fact>
+    Public Sub ModellFuerBaumartInZweiKollektivenKopiertBaumartZuschlaegeEinmal()
+        Modell(1)
+        Sqlite(Path.Combine(Ordner, "netHIEB.accdb"), "INSERT INTO M6ZuschlagBaumWV(IDHieb,IDTeilarbeit,IDBa,Kurzholz,Vermessen) VALUES (50,1,1,-1,0)")
+        Assert.Empty(Oeffne())
+        Dim intHieb As Integer = HiebMitBestand(7)
+        Sqlite(Path.Combine(Ordner, "netHIEB.accdb"), "INSERT INTO M2BaKollInfo(IDHieb,IDBa,IDKollektiv,HoehenArtID) VALUES (" & intHieb & ",1,2,1)")
+        Combo("ucbModell").Value = 50
+        Assert.Empty(Klicke("btncopyModell"))
+        Assert.Equal("1|1|-1", Wert("SELECT IDTeilarbeit, IDBa, Kurzholz FROM M6ZuschlagBaumWV WHERE IDHieb = " & intHieb))
+        Assert.Equal("1|1|999|3", Wert("SELECT IDBa, IDKollektiv, IDBHD, IDGQual FROM M3GueteBHD WHERE IDHieb = " & intHieb))
+    End Sub
+
+    <Fact>
     Public Sub ModellOhnePassendeBaumartLaesstNachfolgendeSpeicherungenWirken()
         Modell(6)
         Assert.Empty(Oeffne())
