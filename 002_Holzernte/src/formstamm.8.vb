@@ -302,7 +302,7 @@ Partial Public Class formstamm
                 btnIL.Hide()
 
                 'Scroll Grid an Ende und neusetzen Activerow
-                If ugrGute.Rows.Count > 1 Then
+                If ugrGute.Rows.Count > 0 Then
                     rowakt = ugrGute.Rows(ugrGute.Rows.Count - 1)
                     ugrGute.ActiveRow = rowakt
                     ugrGute.ActiveRow.RefreshSortPosition()
