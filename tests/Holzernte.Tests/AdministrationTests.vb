@@ -247,6 +247,29 @@ Public Class AdministrationTests
     End Sub
 
     <Fact>
+    Public Sub InitialisierungsStaatBleibtAuchHinterAnderenZeilen()
+        ' A second state sorts before the program's own state "D"; both are selected and deleted.
+        Sqlite(strHieb, "INSERT INTO Def1Staat(IDStaat, StaatNr, Germ, Standard, DerbholzZopf_cmmR) VALUES ('A', 2, 'Österreich', 0, 7)")
+        CType(Teil(frm, "btnZurtbctrladmin"), Button).PerformClick()
+        CType(Teil(haupt, "AdministrationToolStripMenuItem"), ToolStripMenuItem).PerformClick()
+        Application.DoEvents()
+        Dim frmNeu = haupt.MdiChildren.OfType(Of formadmin).Single()
+        Dim ugr As UltraGrid = Teil(frmNeu, "ugrStaat")
+        CType(Teil(frmNeu, "tbctrladmin"), TabControl).SelectedTab = CType(ugr.Parent, TabPage)
+        Application.DoEvents()
+        Dim dgv = CType(ugr.Controls(0), DataGridView)
+        For Each r As DataGridViewRow In dgv.Rows
+            r.Selected = True
+        Next
+        Using m As New Meldungen
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New KeyEventArgs(Keys.Delete)})
+            Assert.Contains(m.Texte, Function(t) t.Contains("Initialisierungs-Staat"))
+        End Using
+        Assert.Equal("A,D", Wert("SELECT group_concat(IDStaat) FROM (SELECT IDStaat FROM Def1Staat ORDER BY IDStaat)"))
+        CType(Teil(frmNeu, "DbConnection1"), IDbConnection).Close()
+    End Sub
+
+    <Fact>
     Public Sub ZurueckSchliesstDieAdministration()
         Dim mnu As ToolStripMenuItem = Teil(haupt, "AdministrationToolStripMenuItem")
         Assert.False(mnu.Enabled)
