@@ -496,6 +496,8 @@ Partial Public Class formVork
             nudArbp.Enabled = False
             nudMSm.Enabled = False
             nudMSp.Enabled = False
+            lblESTWZGeldfakt.Enabled = False
+            uneESTWZGFakt.Enabled = False
             btnSeilZuB.Visible = False
             btnAufarbVerm.Visible = False
 
