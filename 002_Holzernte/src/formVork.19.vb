@@ -172,8 +172,10 @@ Partial Public Class formVork
             lblZmincm.Hide()
             lblzugmin.Hide()
         Else
-            uneLZugMincm.Show()
-            lblZmincm.Show()
+            If IsNothing(ucbHKSSort.ActiveRow) OrElse CInt(ucbHKSSort.ActiveRow.Cells("ZugBezGrID").Value) = 1 Then
+                uneLZugMincm.Show()
+                lblZmincm.Show()
+            End If
             lblzugmin.Show()
         End If
     End Sub
