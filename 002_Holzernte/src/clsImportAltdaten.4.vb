@@ -145,9 +145,9 @@ Partial Public Class clsImportAltdaten
 
                If okHerkunftID = False Then
                   okHieb = False
-                  strBemerkg = "erforderl. HerkunftID (" & clsM1Hieb.IDHerkunft & ") nicht in Tabelle [Def1Forstamt]"
+                  strBemerkg = "erforderl. HerkunftID (" & result & ") nicht in Tabelle [Def1Forstamt]"
                   Dim strMsg As String = "Tabelle [M1HiebID], Spalte [HerkunftID]  wird mit Wert=0 eingetragen. " & _
-                     "HerkunftID=" & clsM1Hieb.IDHerkunft & " kann weder aus netHieb-Datenbank, Tabelle [Def1Forstamt] ermittelt werden " & _
+                     "HerkunftID=" & result & " kann weder aus netHieb-Datenbank, Tabelle [Def1Forstamt] ermittelt werden " & _
                      "noch aus den Parameter StaatID, BundeslandID " & strStaatID & "," & shtBundeslandID & " der " & _
                      "FORSTAMT.mdb-Initialisierungsdatei INI und der angeg. ForstamtID=" & shtIniForstamtID & " ermittelt werden. "
 
