@@ -1,3 +1,0 @@
-Partial Public Class formadmin
-    Inherits System.Windows.Forms.Form
-End Class

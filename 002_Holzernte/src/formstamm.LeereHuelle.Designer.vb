@@ -1,4 +1,0 @@
-Partial Class formstamm
-    Inherits System.Windows.Forms.Form
-
-End Class
