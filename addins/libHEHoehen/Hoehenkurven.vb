@@ -1,4 +1,4 @@
-''' <summary>Height-curve add-on (clsDB.19, clsDB_Ressourcen, clsSerie: height class; frmSoTafel: height).</summary>
+''' <summary>Height-curve add-on (clsDB.ResBaHiebErntekosten, clsDB_Ressourcen, clsSerie: height class; frmSoTafel: height).</summary>
 Public Interface IfvaHoehenkurven
     Function GetHoehenStufe(ByVal HoehenstufeID As Integer, ByVal Bhd_cm As Single, ByVal Hoehe_m As Single) As Short
     Function GetHg_m(ByVal HerkunftID As Integer, ByVal Bhd_cm As Single, ByVal HoehenStufe As Integer) As Single

@@ -1,4 +1,4 @@
-''' <summary>Form class of a form number (clsDB.19, clsDB_Ressourcen: mean form number of a species).</summary>
+''' <summary>Form class of a form number (clsDB.ResBaHiebErntekosten, clsDB_Ressourcen: mean form number of a species).</summary>
 Public Interface IfvaFormQ03
     Function GetFormstufe(ByVal FormZahl As Single) As Short
 End Interface
