@@ -431,13 +431,13 @@ Doitagain:
 
         Dim strBestand As String = String.Empty
         Dim strAufnahme As String = String.Empty
-        Dim objWriter As System.IO.StreamReader = Nothing
+        Dim objReader As System.IO.StreamReader = Nothing
         Try
             readklupp = True
 
-            objWriter = New System.IO.StreamReader(inistr)
+            objReader = New System.IO.StreamReader(inistr)
             Dim objBuffer As String
-            objBuffer = objWriter.ReadLine()
+            objBuffer = objReader.ReadLine()
             Do While objBuffer IsNot Nothing
                 'Start einlesen
                 lstKlupp.Items.Add(objBuffer)
@@ -538,10 +538,10 @@ Doitagain:
                     dsKluppTrans.Tables("ResKluppeHoehe").Rows.Add(rowKluppHoehen)
                 End If
                 'Lesen der nächsten Datenzeile
-                objBuffer = objWriter.ReadLine()
+                objBuffer = objReader.ReadLine()
             Loop
 
-            objWriter.Close()
+            objReader.Close()
 
             ' ResKluppeBHD schreiben
             daKluppBHD.Update(dsKluppTrans, "ResKluppeBHD")
@@ -558,8 +558,8 @@ Doitagain:
             readklupp = False
 
         Finally
-            If objWriter IsNot Nothing Then
-                objWriter.Close()
+            If objReader IsNot Nothing Then
+                objReader.Close()
             End If
         End Try
 
