@@ -590,11 +590,10 @@ Partial Public Class clsDB
 
                     replv("GesErloes") = intBruttoErloes
 
-                    ' Costs of sort 4 are written only when the species is already in hstLos. The
-                    ' species is added further down, after this check, so the first sort-4 row of
-                    ' each species gets no GesKosten and later sort-4 rows of the same species do.
-                    ' Moving the Add above this line would change that.
-                    If sngResKostenSum > 0 And Not (shtHksSorteID = 4 And hstLos.ContainsKey(shtBa) = False) Then
+                    ' The costs of sort 4 are summed over all lots of the species, so they are
+                    ' written only to its first sort-4 row, while the species is not yet in
+                    ' hstLos. The species is added further down, after this check.
+                    If sngResKostenSum > 0 And Not (shtHksSorteID = 4 And hstLos.ContainsKey(shtBa) = True) Then
                         replv("GesKosten") = sngResKostenSum
                     End If
 
