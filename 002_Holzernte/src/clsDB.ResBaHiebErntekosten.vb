@@ -223,7 +223,7 @@ Partial Public Class clsDB
                  "FROM M6Teilarbeit INNER JOIN (ResKostzeit INNER JOIN Def1BaZuordnung ON " &
                      "ResKostzeit.BaID = Def1BaZuordnung.IDBa) " &
                      "ON (M6Teilarbeit.IDTeilarbeit = ResKostzeit.IDTeilarbeit) AND (M6Teilarbeit.IDHieb = ResKostzeit.IDHieb) " &
-                 "WHERE (((M6Teilarbeit.IDHieb)= [?] ) AND ((M6Teilarbeit.TeilarbeitArtID)>100) AND ((ResKostzeit.BaID)=[?])) " &
+                 "WHERE (((M6Teilarbeit.IDHieb)= ? ) AND ((M6Teilarbeit.TeilarbeitArtID)>100) AND ((ResKostzeit.BaID)= ? )) " &
                  "GROUP BY Def1BaZuordnung.Germ, ResKostzeit.BaID;"
 
         If cnnDbHieb.State = ConnectionState.Closed Then
