@@ -205,8 +205,8 @@ Partial Public Class clsDB
 
 #Region "Partial clsDb: ErntekostenEholz"
     ''' <summary>
-    ''' Sums the costs of sub-works with TeilarbeitArtID above 100 for one harvest and species. A
-    ''' NULL sum returns 0.
+    ''' Sums the costs of sub-works with TeilarbeitArtID above 100 for one harvest and species. No
+    ''' row or a NULL sum returns 0.
     ''' </summary>
     Public Shared Function GetErntekostenEHolz(ByVal intHiebID As Integer,
                                                ByVal shtBaID As Short) _
@@ -241,8 +241,7 @@ Partial Public Class clsDB
             cmdDb.Connection = cnnDbHieb
             cmdDb.CommandText = strSQL
             drDb = cmdDb.ExecuteReader
-            drDb.Read()
-            If Not drDb.IsDBNull(0) Then
+            If drDb.Read() AndAlso Not drDb.IsDBNull(0) Then
                 sngRueckgabe = drDb.GetValue(0)
             End If
             If Not drDb Is Nothing AndAlso Not drDb.IsClosed Then
