@@ -114,13 +114,13 @@ Partial Public Class clsDB
                             End If
                         End If
                         ' The form level follows the same rule, recomputed from the mean form
-                        ' factor, and only when the tree count is above 0.
+                        ' factor, and only when the tree count is above 0 and the sum is not null.
                         If CInt(objDataRow("AnzKoll")) = 1 Then
                             drNew("FStufeID") = objDataRow("IdFStufe")
                         Else
                             Dim objFormZahlKomp As Object = GetFormQ03Komponente()
                             If Not objFormZahlKomp Is Nothing Then
-                                If cntGesamt_Stck > 0 Then
+                                If cntGesamt_Stck > 0 AndAlso Not TypeOf objDataRow("SumFormigkeitsZahl") Is DBNull Then
                                     drNew("FStufeID") = objFormZahlKomp.GetFormstufe(CType(objDataRow("SumFormigkeitsZahl"), Single) / cntGesamt_Stck)
                                 End If
                             End If

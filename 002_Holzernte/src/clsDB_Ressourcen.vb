@@ -187,8 +187,9 @@ Partial Public Class clsDB
                                 If Not objFKKomp Is Nothing Then
                                     ' The form class is recomputed from the mean form factor,
                                     ' which is the form-factor sum divided by the tree count. The
-                                    ' count guard prevents a division by zero.
-                                    If nrGesamt_Stck > 0 Then drNeu("FStufeID") = _
+                                    ' count guard prevents a division by zero, and a DBNull sum
+                                    ' leaves the class unset.
+                                    If nrGesamt_Stck > 0 AndAlso Not (TypeOf drResKoll.Item("SumFormigkeitsZahl") Is DBNull) Then drNeu("FStufeID") = _
                                              objFKKomp.GetFormstufe(CSng(drResKoll.Item("SumFormigkeitsZahl")) / nrGesamt_Stck)
                                 End If
                             End If
