@@ -169,7 +169,9 @@ Module modOptimierung
                 ' The default row state leaves out orders deleted when their lot was closed.
                 rowaTree = tblOptiAuftrag.Select(strFilter, strSort)
 
+                ' Without the order there is no length to move on by, so the chain ends here.
                 If rowaTree.Length = 0 Then
+                    Exit For
                 Else
                     Dim shtGuete, i1 As Short
                     Dim sngLaengeTei_m As Single
