@@ -147,6 +147,7 @@ Partial Public Class formstamm
                         rowteil("GueteID1") = DBNull.Value
                         Me.ucbgut21.Focus()
                         blnsave = False
+                        dsStamm.Tables("Vor3GueteStamm").RejectChanges()
                         GoTo SchlussTeilKoll
                     Else
                         rowteil("GueteID1") = Me.ucbgut21.Value

@@ -302,4 +302,40 @@ Public Class StammdatenTests
         Assert.True(CType(Teil(haupt, "StammdatenToolStripMenuItem"), ToolStripMenuItem).Enabled)
     End Sub
 
+    ' Species 1, quality 3 (picked from its list, which opens the splits), BHD class 30 with
+    ' split 1 of 60 % grade 1 and split 2 of 20 % grade 2; then class 30 is opened for editing.
+    Private Sub GueteMitZweiTeilkollektiven()
+        Tab(1)
+        Klicke("btnNewtbpgbasgut")
+        C(Of UltraCombo)("ucbgutban").Value = 1
+        Waehle("ucbgutQualn", 3)
+        C(Of UltraNumericEditor)("uneBHD").Value = 30
+        C(Of UltraComboEditor)("ucbePr1").Value = 60
+        C(Of UltraCombo)("ucbgut11").Value = 1
+        C(Of UltraComboEditor)("ucbePr2").Value = 20
+        C(Of UltraCombo)("ucbgut21").Value = 2
+        Klicke("btnSavetbpgbasgut")
+        Klicke("btnworktbpgBasGtu")
+        Waehle("ucbGutBHD", 30)
+    End Sub
+
+    ' A split saved without its first grade stays unsaved: the next save of another diameter
+    ' class writes none of its edits.
+    <Fact>
+    Public Sub TeilkollektivOhneErsteGueteWirdSpaeterNichtGeschrieben()
+        GueteMitZweiTeilkollektiven()
+
+        ' Split 2 gets 30 % with its grade cleared; then a new class 40 is saved.
+        C(Of UltraComboEditor)("ucbePr2").Value = 30
+        C(Of UltraCombo)("ucbgut21").Value = Nothing
+        Klicke("btnSavetbpgbasgut")
+        Klicke("btnnewBHD")
+        C(Of UltraNumericEditor)("uneBHD").Value = 40
+        C(Of UltraComboEditor)("ucbePr1").Value = 50
+        C(Of UltraCombo)("ucbgut11").Value = 1
+        Klicke("btnSavetbpgbasgut")
+        Assert.Equal("50|1", Wert("SELECT StammAnt_pz, GueteID1 FROM Vor3GueteStamm WHERE IDBHD = 40"))
+        Assert.Equal("20|2", Wert("SELECT StammAnt_pz, GueteID1 FROM Vor3GueteStamm WHERE IDBHD = 30 AND IDGueteKoll = 2"))
+    End Sub
+
 End Class
