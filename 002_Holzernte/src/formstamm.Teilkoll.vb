@@ -67,6 +67,7 @@ Partial Public Class formstamm
                         MsgBox("Bitte geben Sie eine Güteklasse ein!")
                         Me.ucbgut11.Focus()
                         blnsave = False
+                        dsStamm.Tables("Vor3GueteStamm").RejectChanges()
                         GoTo SchlussStamm
                     Else
                         rowteil("GueteID1") = Me.ucbgut11.Value

@@ -336,6 +336,20 @@ Public Class StammdatenTests
         Klicke("btnSavetbpgbasgut")
         Assert.Equal("50|1", Wert("SELECT StammAnt_pz, GueteID1 FROM Vor3GueteStamm WHERE IDBHD = 40"))
         Assert.Equal("20|2", Wert("SELECT StammAnt_pz, GueteID1 FROM Vor3GueteStamm WHERE IDBHD = 30 AND IDGueteKoll = 2"))
+
+        ' Split 1 of class 30 gets 70 % with its grade cleared; then class 40 is saved again.
+        Waehle("ucbGutBHD", 30)
+        C(Of UltraComboEditor)("ucbePr1").Value = 70
+        C(Of UltraCombo)("ucbgut11").Value = Nothing
+        Using m As New Meldungen
+            Klicke("btnSavetbpgbasgut")
+            Assert.Contains(m.Texte, Function(t) t.Contains("Güteklasse"))
+        End Using
+        Waehle("ucbGutBHD", 40)
+        C(Of UltraComboEditor)("ucbePr1").Value = 55
+        Klicke("btnSavetbpgbasgut")
+        Assert.Equal("55", Wert("SELECT StammAnt_pz FROM Vor3GueteStamm WHERE IDBHD = 40"))
+        Assert.Equal("60|1", Wert("SELECT StammAnt_pz, GueteID1 FROM Vor3GueteStamm WHERE IDBHD = 30 AND IDGueteKoll = 1"))
     End Sub
 
 End Class
