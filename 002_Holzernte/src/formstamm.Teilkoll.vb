@@ -63,7 +63,7 @@ Partial Public Class formstamm
                     rowteil("StammAnt_pz") = Me.ucbePr1.Value
                     ' The first grade is mandatory. Without it the function stops here, returns
                     ' False and skips the remaining splits.
-                    If IsNothing(Me.ucbgut11.Value) Then
+                    If IsNothing(Me.ucbgut11.Value) Or IsDBNull(Me.ucbgut11.Value) Then
                         MsgBox("Bitte geben Sie eine Güteklasse ein!")
                         Me.ucbgut11.Focus()
                         blnsave = False
@@ -144,7 +144,7 @@ Partial Public Class formstamm
                     rowteil("IDBHD") = intBHD
                     rowteil("IDGueteKoll") = intGueteKoll
                     rowteil("StammAnt_pz") = Me.ucbePr2.Value
-                    If IsNothing(Me.ucbgut21.Value) Then
+                    If IsNothing(Me.ucbgut21.Value) Or IsDBNull(Me.ucbgut21.Value) Then
                         rowteil("GueteID1") = DBNull.Value
                         Me.ucbgut21.Focus()
                         blnsave = False
@@ -218,7 +218,7 @@ SchlussTeilKoll:
                     rowteil("IDBHD") = intBHD
                     rowteil("IDGueteKoll") = intGueteKoll
                     rowteil("StammAnt_pz") = Me.ucbePr3.Value
-                    If IsNothing(Me.ucbgut31.Value) Then
+                    If IsNothing(Me.ucbgut31.Value) Or IsDBNull(Me.ucbgut31.Value) Then
                         rowteil("GueteID1") = DBNull.Value
                         Me.ucbgut31.Focus()
                         blnsave = False
@@ -293,7 +293,7 @@ Schlussteilkoll1:
                     rowteil("IDBHD") = intBHD
                     rowteil("IDGueteKoll") = intGueteKoll
                     rowteil("StammAnt_pz") = Me.ucbePr4.Value
-                    If IsNothing(Me.ucbgut41.Value) Then
+                    If IsNothing(Me.ucbgut41.Value) Or IsDBNull(Me.ucbgut41.Value) Then
                         rowteil("GueteID1") = DBNull.Value
                         Me.ucbgut41.Focus()
                         blnsave = False

@@ -352,4 +352,18 @@ Public Class StammdatenTests
         Assert.Equal("60|1", Wert("SELECT StammAnt_pz, GueteID1 FROM Vor3GueteStamm WHERE IDBHD = 30 AND IDGueteKoll = 1"))
     End Sub
 
+    ' Setting a split to 0 % empties its grades; a share entered again without a grade is not
+    ' saved.
+    <Fact>
+    Public Sub TeilkollektivNachNullProzentBrauchtEineGuete()
+        GueteMitZweiTeilkollektiven()
+        Dim ucbePr2 = C(Of UltraComboEditor)("ucbePr2")
+        For Each intPr In {0, 30}
+            ucbePr2.Value = intPr
+            GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ucbePr2, {EventArgs.Empty})
+        Next
+        Klicke("btnSavetbpgbasgut")
+        Assert.Equal("20|2", Wert("SELECT StammAnt_pz, GueteID1 FROM Vor3GueteStamm WHERE IDBHD = 30 AND IDGueteKoll = 2"))
+    End Sub
+
 End Class
