@@ -57,6 +57,7 @@ Partial Public Class formVork
                         MsgBox("Bitte geben Sie eine Güteklasse ein!")
                         ucbgut11.Focus()
                         bln = False
+                        dsvork.Tables("M3GueteStamm").RejectChanges()
                         ' Grade 1 is required whenever a percentage is set. Leaving here sets bln
                         ' to False, so the check below skips collectives 2 to 4 and the function
                         ' returns False.
@@ -137,8 +138,10 @@ Partial Public Class formVork
                     datarow.Item("StammAnt_pz") = ucbePr2.Value
                     If IsNothing(ucbgut21.Value) Then
                         datarow.Item("GueteID1") = DBNull.Value
+                        MsgBox("Bitte geben Sie eine Güteklasse ein!")
                         ucbgut21.Focus()
                         bln = False
+                        dsvork.Tables("M3GueteStamm").RejectChanges()
                         Exit Try
                     Else
                         datarow.Item("GueteID1") = ucbgut21.Value
@@ -208,6 +211,7 @@ Partial Public Class formVork
                     datarow.Item("StammAnt_pz") = ucbePr3.Value
                     If IsNothing(ucbgut31.Value) Then
                         datarow.Item("GueteID1") = DBNull.Value
+                        MsgBox("Bitte geben Sie eine Güteklasse ein!")
                         ucbgut31.Focus()
                         bln = False
                         dsvork.Tables("M3GueteStamm").RejectChanges()
@@ -280,6 +284,7 @@ Partial Public Class formVork
                     datarow.Item("StammAnt_pz") = ucbePr4.Value
                     If IsNothing(ucbgut41.Value) Then
                         datarow.Item("GueteID1") = DBNull.Value
+                        MsgBox("Bitte geben Sie eine Güteklasse ein!")
                         ucbgut41.Focus()
                         bln = False
                         dsvork.Tables("M3GueteStamm").RejectChanges()

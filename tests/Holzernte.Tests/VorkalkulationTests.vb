@@ -391,4 +391,41 @@ Public Class VorkalkulationTests
                      Wert("SELECT IDLosNr, group_concat(IDGuete, '') FROM (SELECT IDLosNr, IDGuete FROM M5Holzpreise WHERE IDHieb = " & intHieb & " ORDER BY IDLosNr, IDGuete) GROUP BY IDLosNr"))
     End Sub
 
+    ''' <summary>Grades collective i as Gueten does, with partial collective 1 of intPr1 % grade B and partial collective 2 of intPr2 % of grade objGut21 and sngLang21 m; returns the messages.</summary>
+    Private Function Teilkollektive(ByVal i As Integer, ByVal intPr1 As Integer, ByVal intPr2 As Integer, ByVal objGut21 As Object, Optional ByVal sngLang21 As Single = 0) As List(Of String)
+        Dim Texte As New List(Of String)
+        Grid("ugrGute").ActiveRow = Grid("ugrGute").Rows(i)
+        Texte.AddRange(Klicke("btnworktbpgVorkGut"))
+        Combo("ucbgutQual").Value = 3
+        If Grid("ugrGutIL").Rows.Count = 0 Then
+            frm.BindingContext(Teil(frm, "dsvork"), "M2BaKoll.M2BaKollM3GueteIL").AddNew()
+            Grid("ugrGutIL").ActiveRow.Cells("IDGuete").Value = 5
+            Grid("ugrGutIL").ActiveRow.Cells("StammAnt_pz").Value = 100
+            Grid("ugrGutIL").UpdateData()
+        End If
+        Teil(frm, "ucbePr1").Value = intPr1
+        Teil(frm, "ucbgut11").Value = 2
+        Teil(frm, "ucbePr2").Value = intPr2
+        Teil(frm, "ucbgut21").Value = objGut21
+        Teil(frm, "ucbelang21").Value = sngLang21
+        Texte.AddRange(Klicke("btnSavetbpgvorkgut"))
+        Return Texte
+    End Function
+
+    <Fact>
+    Public Sub TeilkollektivOhneGueteWirdGemeldetUndSpaeterNichtGeschrieben()
+        Assert.Empty(Oeffne())
+        Dim intHieb As Integer = HiebMitBestand(7)
+        Assert.Empty(Reiter(2))
+        Teilkollektive(0, 60, 40, 3)
+        Assert.Equal("1|2|60.0" & vbLf & "2|3|40.0", Wert("SELECT IDGueteKoll, GueteID1, StammAnt_pz FROM M3GueteStamm WHERE IDHieb = " & intHieb & " ORDER BY IDGueteKoll"))
+        ' The grade of partial collective 2 cleared: the save is refused with a message.
+        Assert.Contains(Teilkollektive(0, 60, 40, Nothing), Function(s) s.Contains("Bitte geben Sie eine Güteklasse ein!"))
+        ' Editing is cancelled and fir is graded next; spruce keeps what was stored.
+        KlickeJa("btnchoosetbpgvorkgut")
+        Teilkollektive(1, 100, 0, Nothing)
+        Assert.Equal("1|1|2|60.0" & vbLf & "1|2|3|40.0" & vbLf & "2|1|2|100.0",
+                     Wert("SELECT IDBa, IDGueteKoll, GueteID1, StammAnt_pz FROM M3GueteStamm WHERE IDHieb = " & intHieb & " ORDER BY IDBa, IDGueteKoll"))
+    End Sub
+
 End Class
