@@ -109,73 +109,73 @@ Partial Public Class formVork
 
             ' In each collective, a length in section n needs a grade in section n and a follow-up
             ' grade in section n + 1.
-            If IsNothing(ucbgut11.Text) And CInt(ucbelang11.Value) > 0 Then
+            If ucbgut11.Text = vbNullString And CInt(ucbelang11.Value) > 0 Then
                 writestr = writestr & "FEHLER : Länge ohne Güte im GüteKollektiv 1 Abschnitt 1" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut12.Text) And CInt(ucbelang11.Value) > 0 Then
+            If ucbgut12.Text = vbNullString And CInt(ucbelang11.Value) > 0 Then
                 writestr = writestr & "FEHLER : Fehlende Folge-Güte-Angabe im GüteKollektiv 1 Abschnitt 2" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut12.Text) And CInt(ucbelang12.Value) > 0 Then
+            If ucbgut12.Text = vbNullString And CInt(ucbelang12.Value) > 0 Then
                 writestr = writestr & "FEHLER : Länge ohne Güte im GüteKollektiv 1 Abschnitt 2" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut13.Text) And CInt(ucbelang12.Value) > 0 Then
+            If ucbgut13.Text = vbNullString And CInt(ucbelang12.Value) > 0 Then
                 writestr = writestr & "FEHLER : Fehlende Folge-Güte-Angabe im GüteKollektiv 1 Abschnitt 3" & vbCrLf
                 proofGutSingle = False
             End If
 
             ' kollektiv 2
-            If IsNothing(ucbgut21.Text) And CInt(ucbelang21.Value) > 0 Then
+            If ucbgut21.Text = vbNullString And CInt(ucbelang21.Value) > 0 Then
                 writestr = writestr & "FEHLER : Länge ohne Güte im GüteKollektiv 2 Abschnitt 1" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut22.Text) And CInt(ucbelang21.Value) > 0 Then
+            If ucbgut22.Text = vbNullString And CInt(ucbelang21.Value) > 0 Then
                 writestr = writestr & "FEHLER : Fehlende Folge-Güte-Angabe im GüteKollektiv 2 Abschnitt 2" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut22.Text) And CInt(ucbelang22.Value) > 0 Then
+            If ucbgut22.Text = vbNullString And CInt(ucbelang22.Value) > 0 Then
                 writestr = writestr & "FEHLER : Länge ohne Güte im GüteKollektiv 2 Abschnitt 2" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut23.Text) And CInt(ucbelang22.Value) > 0 Then
+            If ucbgut23.Text = vbNullString And CInt(ucbelang22.Value) > 0 Then
                 writestr = writestr & "FEHLER : Fehlende Folge-Güte-Angabe im GüteKollektiv 2 Abschnitt 3" & vbCrLf
                 proofGutSingle = False
             End If
 
             ' kollektiv 3
-            If IsNothing(ucbgut31.Text) And CInt(ucbelang31.Value) > 0 Then
+            If ucbgut31.Text = vbNullString And CInt(ucbelang31.Value) > 0 Then
                 writestr = writestr & "FEHLER : Länge ohne Güte im GüteKollektiv 3 Abschnitt 1" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut32.Text) And CInt(ucbelang31.Value) > 0 Then
+            If ucbgut32.Text = vbNullString And CInt(ucbelang31.Value) > 0 Then
                 writestr = writestr & "FEHLER : Fehlende Folge-Güte-Angabe im GüteKollektiv 3 Abschnitt 2" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut32.Text) And CInt(ucbelang32.Value) > 0 Then
+            If ucbgut32.Text = vbNullString And CInt(ucbelang32.Value) > 0 Then
                 writestr = writestr & "FEHLER : Länge ohne Güte im GüteKollektiv 3 Abschnitt 2" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut33.Text) And CInt(ucbelang32.Value) > 0 Then
+            If ucbgut33.Text = vbNullString And CInt(ucbelang32.Value) > 0 Then
                 writestr = writestr & "FEHLER : Fehlende Folge-Güte-Angabe im GüteKollektiv 3 Abschnitt 3" & vbCrLf
                 proofGutSingle = False
             End If
 
             ' kollektiv 4
-            If IsNothing(ucbgut41.Text) And CInt(ucbelang41.Value) > 0 Then
+            If ucbgut41.Text = vbNullString And CInt(ucbelang41.Value) > 0 Then
                 writestr = writestr & "FEHLER : Länge ohne Güte im GüteKollektiv 4 Abschnitt 1" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut42.Text) And CInt(ucbelang41.Value) > 0 Then
+            If ucbgut42.Text = vbNullString And CInt(ucbelang41.Value) > 0 Then
                 writestr = writestr & "FEHLER : Fehlende Folge-Güte-Angabe im GüteKollektiv 4 Abschnitt 2" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut42.Text) And CInt(ucbelang42.Value) > 0 Then
+            If ucbgut42.Text = vbNullString And CInt(ucbelang42.Value) > 0 Then
                 writestr = writestr & "FEHLER : Länge ohne Güte im GüteKollektiv 4 Abschnitt 2" & vbCrLf
                 proofGutSingle = False
             End If
-            If IsNothing(ucbgut43.Text) And CInt(ucbelang42.Value) > 0 Then
+            If ucbgut43.Text = vbNullString And CInt(ucbelang42.Value) > 0 Then
                 writestr = writestr & "FEHLER : Fehlende Folge-Güte-Angabe im GüteKollektiv 4 Abschnitt 3" & vbCrLf
                 proofGutSingle = False
             End If

@@ -413,6 +413,17 @@ Public Class VorkalkulationTests
     End Function
 
     <Fact>
+    Public Sub GueteLaengeOhneGueteWirdGemeldet()
+        Assert.Empty(Oeffne())
+        Dim intHieb As Integer = HiebMitBestand(7)
+        Assert.Empty(Reiter(2))
+        ' A length of 4 m in partial collective 2, whose grade is left empty.
+        Teilkollektive(0, 100, 0, Nothing, 4)
+        Assert.Contains("FEHLER : Länge ohne Güte im GüteKollektiv 2 Abschnitt 1", Fehlerliste())
+        Assert.Equal("0", Wert("SELECT Count(*) FROM M3GueteStamm WHERE IDHieb = " & intHieb))
+    End Sub
+
+    <Fact>
     Public Sub TeilkollektivOhneGueteWirdGemeldetUndSpaeterNichtGeschrieben()
         Assert.Empty(Oeffne())
         Dim intHieb As Integer = HiebMitBestand(7)
