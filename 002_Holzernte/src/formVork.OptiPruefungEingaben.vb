@@ -43,17 +43,17 @@ Partial Public Class formVork
             'init 
             intoptiw = ucbDefOpt.Value
 
-            ' The two queries differ only by Energieholzlos. Adding or moving a column here shifts
-            ' every GetValue ordinal used on sqlReader below.
+            ' The two queries differ only by Energieholzlos, which stands last, so the GetValue
+            ' ordinals used on sqlReader below fit both. Adding or moving a column shifts them.
             If clsGlobal.flagDBVersion82andHigher Then
                 'init          
                 strsql = "SELECT IDHieb, M4Los.IDBa, IDKollektiv, IDLosNr, Sortiment, " & _
-                         " HKSSorteID, Prioritaet, GueteVonID, GueteBisID, NaechstAbschnittGute, Energieholzlos, Klammerstamm, Baumfallende, " & _
+                         " HKSSorteID, Prioritaet, GueteVonID, GueteBisID, NaechstAbschnittGute, Klammerstamm, Baumfallende, " & _
                          " KranBaum, KranWipfel, LaengeMin_m, LaengeMax_m, ZugBezgrID, ZugabeWert, ZugabeEinheit, " & _
                          " ZugabeMin_cm, LaengeRund_m, EinheitMengeID, BHDMin_cm, BHDMax_cm, " & _
                          " DmDzmRind, DmMin_cm, DmMax_cm, DzMin_cm, DzMax_cm, Entrindet, " & _
                          " Mittenring, Vermessen, Abgelaengt, Gesetzt, Abgelegt, MengeMin, MengeMax, IDSortiment, " & _
-                         clsDB.strSprache & " AS Baumart, NbLb, DfMin_cm, DfMax_cm " & _
+                         clsDB.strSprache & " AS Baumart, NbLb, DfMin_cm, DfMax_cm, Energieholzlos " & _
                          " FROM  Def1BaZuordnung INNER JOIN M4Los ON Def1BaZuordnung.IDBa = M4Los.IDBa " & _
                          " WHERE (IDHieb = ?) AND IDLosnr >= 0 " & _
                          " ORDER BY M4Los.IDBa, IDKollektiv, IDLosNr "
