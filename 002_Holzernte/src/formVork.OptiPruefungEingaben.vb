@@ -21,6 +21,9 @@ Partial Public Class formVork
         'init 
         writestr = "Fehlerliste: Optimierung " & vbNewLine
 
+        Dim sqlReader As OleDbDataReader = Nothing
+        Dim reader1 As OleDbDataReader = Nothing
+        Dim reader2 As OleDbDataReader = Nothing
         Try
             If DBConnection1.State = ConnectionState.Closed Then
                 DBConnection1.Open()
@@ -32,8 +35,6 @@ Partial Public Class formVork
             If DBConnection2.State = ConnectionState.Closed Then
                 DBConnection2.Open()
             End If
-
-            Dim sqlReader, reader1, reader2 As OleDbDataReader
 
             'init 
             Dim intoptiw As Integer
@@ -298,9 +299,13 @@ Partial Public Class formVork
             sqlReader.Close()
 
         Catch ex As Exception
-            ' Readers still open at this point are not closed here.
+            ' Readers still open at this point are closed in the Finally block.
             MsgBox(ex.Message)
             proofOpti = False
+        Finally
+            If reader2 IsNot Nothing AndAlso Not reader2.IsClosed Then reader2.Close()
+            If reader1 IsNot Nothing AndAlso Not reader1.IsClosed Then reader1.Close()
+            If sqlReader IsNot Nothing AndAlso Not sqlReader.IsClosed Then sqlReader.Close()
         End Try
     End Function
 #End Region
