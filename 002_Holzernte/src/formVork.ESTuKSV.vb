@@ -183,7 +183,7 @@ Partial Public Class formVork
                 While dsvork.Tables("ZuschlagBaumEST").Rows.Count > i
                     rowZuschlagB = dsvork.Tables("ZuschlagBaumEST").Rows(i)
                     intBA = rowZuschlagB("IDBa")
-                    strSql = "SELECT MIN(M2BaKollInfo.HStufeID) FROM M2BaKollInfo GROUP BY M2BaKollInfo.IDHieb, M2BaKollInfo.IDBa, M2BaKollInfo.HStufeID HAVING (M2BaKollInfo.IDHieb = " & inthieb & ") AND (M2BaKollInfo.IDBa = " & intBA & ")"
+                    strSql = "SELECT MIN(M2BaKollInfo.HStufeID) FROM M2BaKollInfo GROUP BY M2BaKollInfo.IDHieb, M2BaKollInfo.IDBa HAVING (M2BaKollInfo.IDHieb = " & inthieb & ") AND (M2BaKollInfo.IDBa = " & intBA & ")"
                     sqlCommand = New OleDb.OleDbCommand(strSql, DBConnection1)
                     reader = sqlCommand.ExecuteReader()
                     If reader.HasRows Then
@@ -307,7 +307,7 @@ Partial Public Class formVork
                 While dsvork.Tables("ZuschlagBaumEST").Rows.Count > i
                     rowZuschlagB = dsvork.Tables("ZuschlagBaumEST").Rows(i)
                     intBA = rowZuschlagB("IDBa")
-                    strSql = "SELECT MIN(M2BaKollInfo.HStufeID) FROM M2BaKollInfo GROUP BY M2BaKollInfo.IDHieb, M2BaKollInfo.IDBa, M2BaKollInfo.HStufeID HAVING (M2BaKollInfo.IDHieb = " & inthieb & ") AND (M2BaKollInfo.IDBa = " & intBA & ")"
+                    strSql = "SELECT MIN(M2BaKollInfo.HStufeID) FROM M2BaKollInfo GROUP BY M2BaKollInfo.IDHieb, M2BaKollInfo.IDBa HAVING (M2BaKollInfo.IDHieb = " & inthieb & ") AND (M2BaKollInfo.IDBa = " & intBA & ")"
                     sqlCommand = New OleDb.OleDbCommand(strSql, DBConnection1)
                     reader = sqlCommand.ExecuteReader()
                     If reader.HasRows Then
