@@ -192,6 +192,7 @@ Partial Public Class formVork
                         daZuschlagB.Update(dsvork, "ZuschlagBaumEST")
                         dsvork.Tables("ZuschlagBaumEST").AcceptChanges()
                     End If
+                    reader.Close()
                     i += 1
                 End While
             Else
@@ -206,6 +207,8 @@ Partial Public Class formVork
                 dsvork.Tables("ZuschlagBaumEST").RejectChanges()
             End If
             openESTuKSV = False
+        Finally
+            If Not reader Is Nothing Then reader.Close()
         End Try
     End Function
 
@@ -316,6 +319,7 @@ Partial Public Class formVork
                         daZuschlagB.Update(dsvork, "ZuschlagBaumEST")
                         dsvork.Tables("ZuschlagBaumEST").AcceptChanges()
                     End If
+                    reader.Close()
                     i += 1
                 End While
             Else
@@ -329,6 +333,8 @@ Partial Public Class formVork
                 dsvork.Tables("ZuschlagBaumEST").RejectChanges()
             End If
             openESTuKSVModelldefinition = False
+        Finally
+            If Not reader Is Nothing Then reader.Close()
         End Try
     End Function
 
