@@ -328,8 +328,9 @@ Partial Public Class formVork
 
     ''' <summary>
     ''' Rejects a new species restriction while lots with another IDBa are assigned to this hieb and
-    ''' work step. The query and the filter built below both use intBaub, the value held before the
-    ''' drop-down, not the new selection.
+    ''' work step. The query checks the lots against the new selection; on a conflict intBaub, the
+    ''' value held before the drop-down, is restored. The filter built below uses intBaub, not the
+    ''' new selection.
     ''' </summary>
     Private Sub ucbBauB_AfterCloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ucbBauB.AfterCloseUp
         'Auswahl Baumartgruppe (Nadelholz, Laubholz, Alle Baumarten) aktualisieren
@@ -347,7 +348,7 @@ Partial Public Class formVork
             'vorhandene Lose, die nicht der Baumart-Begrenzung auf TA-Ebene entsprechen, prüfen 
             strsql = "SELECT IDHieb, IDTeilarbeit, IDBa " &
                      "FROM M6TeilarbeitLos " &
-                     "WHERE (IDHieb = " & inthieb & " ) AND (IDTeilarbeit = " & intTA & " ) AND (IDBa <> " & intBaub & ") "
+                     "WHERE (IDHieb = " & inthieb & " ) AND (IDTeilarbeit = " & intTA & " ) AND (IDBa <> " & CInt(ucbBauB.Value) & ") "
             sqlCommand = New OleDb.OleDbCommand(strsql, DBConnection1)
             reader = sqlCommand.ExecuteReader
             If reader.HasRows Then
@@ -380,8 +381,8 @@ Partial Public Class formVork
 
     ''' <summary>
     ''' The current restriction is stored before the list opens. AfterCloseUp checks the existing
-    ''' lots against this stored value and restores it if they conflict, so this handler must run
-    ''' before every selection.
+    ''' lots against the new selection and restores this stored value if they conflict, so this
+    ''' handler must run before every selection.
     ''' </summary>
     Private Sub ucbBauB_BeforeDropDown(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ucbBauB.BeforeDropDown
         'aktuelle Baumartbegrenzung auf TA-Ebene zwischenpeichern
