@@ -329,8 +329,8 @@ Partial Public Class formVork
     ''' <summary>
     ''' Rejects a new species restriction while lots with another IDBa are assigned to this hieb and
     ''' work step. The query checks the lots against the new selection; on a conflict intBaub, the
-    ''' value held before the drop-down, is restored. The filter built below uses intBaub, not the
-    ''' new selection.
+    ''' value held before the drop-down, is restored. The filter built below uses the restriction
+    ''' that stands after the check.
     ''' </summary>
     Private Sub ucbBauB_AfterCloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles ucbBauB.AfterCloseUp
         'Auswahl Baumartgruppe (Nadelholz, Laubholz, Alle Baumarten) aktualisieren
@@ -365,11 +365,11 @@ Partial Public Class formVork
             End If
 
             ' -3 selects all species and leaves strLbaub empty. Any other value builds a filter on
-            ' intBaub, e.g. intBaub 2 gives " AND (IDBa = 2) ".
+            ' the restriction, e.g. 2 gives " AND (IDBa = 2) ".
             If CInt(ucbBauB.Value) = -3 Then
                 strLbaub = ""
             Else
-                strLbaub = " AND (IDBa = " & intBaub.ToString & ") "
+                strLbaub = " AND (IDBa = " & CInt(ucbBauB.Value).ToString & ") "
             End If
 
         Catch exc As Exception
