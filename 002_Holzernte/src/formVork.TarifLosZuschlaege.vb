@@ -547,6 +547,10 @@ Partial Public Class formVork
             ' Undoes the unsaved edits in the table so the grid does not show values that were not
             ' stored.
             dsvork.Tables("ZuschlagBaumWV").RejectChanges()
+        Finally
+            ' The reader is closed also when the harvest has no result rows or an error ends the
+            ' reading.
+            If Not clsDB.reader Is Nothing Then clsDB.reader.Close()
         End Try
 
     End Sub
