@@ -720,8 +720,8 @@ Public Class frmSoTafel
             strSql = "SELECT M6Teilarbeit.TeilarbeitArtID" & _
                     " FROM M6Teilarbeit" & _
                     " WHERE (((M6Teilarbeit.IDHieb)= ? )" & _
-                    " AND ((M6Teilarbeit.TeilarbeitArtID)<10))" & _
-                    " OR (((M6Teilarbeit.TeilarbeitArtID)=30)); "
+                    " AND (((M6Teilarbeit.TeilarbeitArtID)<10)" & _
+                    " OR ((M6Teilarbeit.TeilarbeitArtID)=30))); "
 
             If clsDB.DBConnection1.State = ConnectionState.Closed Then clsDB.DBConnection1.Open()
 
