@@ -1475,7 +1475,7 @@ Public Class frmSoTafel
         Dim dbCmd As OleDb.OleDbCommand
         Dim pmtIdHieb As OleDb.OleDbParameter
         Dim pmtIdBa As OleDb.OleDbParameter
-        Dim dbReader As OleDb.OleDbDataReader
+        Dim dbReader As OleDb.OleDbDataReader = Nothing
 
         dbCmd = New OleDb.OleDbCommand
         pmtIdHieb = New OleDb.OleDbParameter
@@ -1522,6 +1522,7 @@ Public Class frmSoTafel
             vbNewLine & " Methode:" & vbTab & ex.TargetSite.ToString & vbNewLine & " Stack:" & vbNewLine & " Fehler" _
                     & ex.StackTrace.ToString & vbNewLine & "------------------------------")
         Finally
+            If dbReader IsNot Nothing AndAlso Not dbReader.IsClosed Then dbReader.Close()
             GetVolumenSorte = VolumenSorte
         End Try
 
