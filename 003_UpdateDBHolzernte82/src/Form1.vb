@@ -381,11 +381,6 @@ Public Class Form1
 
         Dim vRet As Version = Nothing
         GetDBVersion = Nothing
-        ' State 0 is ConnectionState.Closed. The connection opened here stays open for the later
-        ' steps, which open it again only if it is closed.
-        If oleDBConnection.State = 0 Then
-            oleDBConnection.Open()
-        End If
 
         'Get current version of DB
         Dim strDBVersion As String
@@ -399,6 +394,11 @@ Public Class Form1
         strSQL = "SELECT Version, Major, Minor, Revision, Buildnummer FROM Version"
         cmd = New OleDbCommand(strSQL, oleDBConnection)
         Try
+            ' State 0 is ConnectionState.Closed. The connection opened here stays open for the later
+            ' steps, which open it again only if it is closed.
+            If oleDBConnection.State = 0 Then
+                oleDBConnection.Open()
+            End If
             dr = cmd.ExecuteReader
             ' Only the first row is read. The result of Read is not checked, so on an empty
             ' Version table IsDBNull throws, the general catch logs it, and the result is Nothing.

@@ -76,4 +76,35 @@ Public Class UpdateDBTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UpdateOhneDatenbankzugriffOderProgrammsicherungAendertNichts()
+        Using m As New Meldungen
+            ' The path that the folder check puts in for a database it did not find, with the
+            ' database backup turned off: the click ends with the status, the program keeps running.
+            Dim frm As Form = Starten("   ???   \netHieb.accdb", False)
+            Assert.Contains("Kein Zugriff auf Tabelle Version.", Teil(frm, "tbStatus").Text)
+            Assert.EndsWith("Update beendet.", Teil(frm, "tbStatus").Text)
+            frm.Close()
+            Assert.Empty(m.Texte)
+
+            ' A program backup that fails stops the update: neither the database nor the program
+            ' folder is changed.
+            Directory.CreateDirectory(Path.Combine(strOrdner, "App"))
+            Dim strVorher As String = Sqlite(strDB, ".dump")
+            frm = New Form1
+            frm.Show()
+            Teil(frm, "tbPfadNameHiebDB").Text = strDB
+            Teil(frm, "tbStandardpfad").Text = strOrdner
+            Teil(frm, "cbxBackupDB").Checked = False
+            Teil(frm, "cbxUmfangProg").Checked = True
+            Teil(frm, "cbxBackupEXE").Checked = True
+            Teil(frm, "tbExePfad").Text = Path.Combine(strOrdner, "App", "Holzernte.exe")
+            Teil(frm, "butStart").PerformClick()
+            frm.Close()
+            Assert.Contains(m.Texte, Function(t) t.Contains("Hinweis zur Selbsthilfe"))
+            Assert.Equal(strVorher, Sqlite(strDB, ".dump"))
+            Assert.Empty(Directory.GetFiles(Path.Combine(strOrdner, "App")))
+        End Using
+    End Sub
+
 End Class
