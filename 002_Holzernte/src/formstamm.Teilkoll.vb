@@ -146,6 +146,7 @@ Partial Public Class formstamm
                     rowteil("StammAnt_pz") = Me.ucbePr2.Value
                     If IsNothing(Me.ucbgut21.Value) Or IsDBNull(Me.ucbgut21.Value) Then
                         rowteil("GueteID1") = DBNull.Value
+                        MsgBox("Bitte geben Sie eine Güteklasse ein!")
                         Me.ucbgut21.Focus()
                         blnsave = False
                         dsStamm.Tables("Vor3GueteStamm").RejectChanges()
@@ -220,6 +221,7 @@ SchlussTeilKoll:
                     rowteil("StammAnt_pz") = Me.ucbePr3.Value
                     If IsNothing(Me.ucbgut31.Value) Or IsDBNull(Me.ucbgut31.Value) Then
                         rowteil("GueteID1") = DBNull.Value
+                        MsgBox("Bitte geben Sie eine Güteklasse ein!")
                         Me.ucbgut31.Focus()
                         blnsave = False
                         dsStamm.Tables("Vor3GueteStamm").RejectChanges()
@@ -295,6 +297,7 @@ Schlussteilkoll1:
                     rowteil("StammAnt_pz") = Me.ucbePr4.Value
                     If IsNothing(Me.ucbgut41.Value) Or IsDBNull(Me.ucbgut41.Value) Then
                         rowteil("GueteID1") = DBNull.Value
+                        MsgBox("Bitte geben Sie eine Güteklasse ein!")
                         Me.ucbgut41.Focus()
                         blnsave = False
                         dsStamm.Tables("Vor3GueteStamm").RejectChanges()

@@ -319,8 +319,8 @@ Public Class StammdatenTests
         Waehle("ucbGutBHD", 30)
     End Sub
 
-    ' A split saved without its first grade stays unsaved: the next save of another diameter
-    ' class writes none of its edits.
+    ' A split saved without its first grade is refused with a message and stays unsaved: the
+    ' next save of another diameter class writes none of its edits.
     <Fact>
     Public Sub TeilkollektivOhneErsteGueteWirdSpaeterNichtGeschrieben()
         GueteMitZweiTeilkollektiven()
@@ -328,7 +328,10 @@ Public Class StammdatenTests
         ' Split 2 gets 30 % with its grade cleared; then a new class 40 is saved.
         C(Of UltraComboEditor)("ucbePr2").Value = 30
         C(Of UltraCombo)("ucbgut21").Value = Nothing
-        Klicke("btnSavetbpgbasgut")
+        Using m As New Meldungen
+            Klicke("btnSavetbpgbasgut")
+            Assert.Contains(m.Texte, Function(t) t.Contains("Güteklasse"))
+        End Using
         Klicke("btnnewBHD")
         C(Of UltraNumericEditor)("uneBHD").Value = 40
         C(Of UltraComboEditor)("ucbePr1").Value = 50
@@ -352,8 +355,8 @@ Public Class StammdatenTests
         Assert.Equal("60|1", Wert("SELECT StammAnt_pz, GueteID1 FROM Vor3GueteStamm WHERE IDBHD = 30 AND IDGueteKoll = 1"))
     End Sub
 
-    ' Setting a split to 0 % empties its grades; a share entered again without a grade is not
-    ' saved.
+    ' Setting a split to 0 % empties its grades; a share entered again without a grade is
+    ' refused with a message and not saved.
     <Fact>
     Public Sub TeilkollektivNachNullProzentBrauchtEineGuete()
         GueteMitZweiTeilkollektiven()
@@ -362,7 +365,10 @@ Public Class StammdatenTests
             ucbePr2.Value = intPr
             GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ucbePr2, {EventArgs.Empty})
         Next
-        Klicke("btnSavetbpgbasgut")
+        Using m As New Meldungen
+            Klicke("btnSavetbpgbasgut")
+            Assert.Contains(m.Texte, Function(t) t.Contains("Güteklasse"))
+        End Using
         Assert.Equal("20|2", Wert("SELECT StammAnt_pz, GueteID1 FROM Vor3GueteStamm WHERE IDBHD = 30 AND IDGueteKoll = 2"))
     End Sub
 
