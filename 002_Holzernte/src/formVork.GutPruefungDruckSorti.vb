@@ -217,9 +217,10 @@ Partial Public Class formVork
             reader.Close()
 
         Catch ex As Exception
-            ' On any exception the message is shown and the result reached so far is returned;
-            ' checks after the failing line do not run.
+            ' On any exception the message is shown and the check fails; checks after the
+            ' failing line do not run.
             MsgBox(ex.Message)
+            proofGutSingle = False
         End Try
     End Function
     Private Sub btnExceltbpgvorkgut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExceltbpgvorkgut.Click

@@ -421,6 +421,12 @@ Public Class VorkalkulationTests
         Teilkollektive(0, 100, 0, Nothing, 4)
         Assert.Contains("FEHLER : Länge ohne Güte im GüteKollektiv 2 Abschnitt 1", Fehlerliste())
         Assert.Equal("0", Wert("SELECT Count(*) FROM M3GueteStamm WHERE IDHieb = " & intHieb))
+        ' The length removed and the Aufarbeitungszopf set to 0: the check stops at its first line
+        ' with a message, and the save is refused as well.
+        Teil(frm, "ucbelang21").Value = 0
+        Teil(frm, "ucbeBHDv").Value = 0
+        Assert.Single(Klicke("btnSavetbpgvorkgut"))
+        Assert.Equal("0", Wert("SELECT Count(*) FROM M3GueteStamm WHERE IDHieb = " & intHieb))
     End Sub
 
     <Fact>
