@@ -311,7 +311,7 @@ Partial Public Class formVork
                 .ZuschlagUnternehmer_pz = nudUZ.Value
 
                 'allgemeines Feld LohnNebenKosten_pz
-                .LohnNebenKosten_pz = nudLNKPZ.Value
+                .LohnNebenKosten_pz = nudStLNK.Value
 
             End With
 
