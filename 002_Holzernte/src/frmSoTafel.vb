@@ -486,6 +486,7 @@ Public Class frmSoTafel
 
             'neue ID-Serie
             SerienID_M0Serien = InsertSerienRecord(sortentafel)
+            If SerienID_M0Serien = 0 Then Return
             '
             ' Serien-Klasse bereitstellen
             serie = New clsSerie(SerienID_M0Serien, clsDB.strSprache)
@@ -561,8 +562,8 @@ Public Class frmSoTafel
             ' Unhandled errors go both into the form-wide error list and to FehlerAusgabe.
             Call FehlerAusgabe(ex, True)
         Finally
-            ' This block also runs after the early Return when the user answers No, so the cursor
-            ' is always restored.
+            ' This block also runs after the early Returns (the user answers No, or no series row
+            ' was created), so the cursor is always restored.
             ToolStripProgressBar1.Value = 0
             StatusStrip1.Refresh()
             Me.Cursor = Cursors.Default
