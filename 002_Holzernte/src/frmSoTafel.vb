@@ -456,8 +456,9 @@ Public Class frmSoTafel
         Dim SchnittstellenDB As clsHESchnittstellen
         Dim ArrayListDatensaetze As ArrayList
 
-        ' CheckEingaben checks only that fields are filled. Ranges are checked in the Validating
-        ' handlers, which mark fields but do not block this run.
+        ' CheckEingaben checks that fields are filled and that the diameter step is above 0.
+        ' Other ranges are checked in the Validating handlers, which mark fields but do not block
+        ' this run.
         If Not CheckEingaben() Then
             MsgBox("Eingaben unvollständig")
             Return
@@ -1530,8 +1531,9 @@ Public Class frmSoTafel
     End Function
 
     ''' <summary>
-    ''' Checks that the required fields are filled. ErrorProvider is cleared first, so marks from
-    ''' the Validating handlers disappear. Crown fields are required only when chkKrone is checked.
+    ''' Checks that the required fields are filled and that the diameter step is above 0. ErrorProvider
+    ''' is cleared first, so marks from the Validating handlers disappear. Crown fields are required
+    ''' only when chkKrone is checked.
     ''' </summary>
     Private Function CheckEingaben() As Boolean
         Dim kEingabenOK As Boolean = True
@@ -1544,6 +1546,11 @@ Public Class frmSoTafel
 
         If Not IsNumeric(txtBHDVon.Text) Then
             ErrorProvider1.SetError(txtBHDVon, "fehlende Angabe")
+            kEingabenOK = False
+        End If
+
+        If Val(txtBHDStufe.Text) <= 0 Then
+            ErrorProvider1.SetError(txtBHDStufe, "Wertebereich überschritten ( 1-100)")
             kEingabenOK = False
         End If
 
